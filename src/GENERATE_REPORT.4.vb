@@ -1,11 +1,6 @@
 Partial Public Class GENERATE_REPORT
     Inherits System.Windows.Forms.Form
 
-    Private Shared Function SqlText(ByVal value As String) As String
-        If value Is Nothing Then Return value
-        Return value.Replace("'", "''")
-    End Function
-
     Private Sub TSDSAVE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSTSAVE.Click
         Dim SaveInfor As Boolean = False
 

@@ -1,4 +1,3 @@
-Imports System.IO.File
 Partial Public Class PRODUCT_INFO
     Inherits System.Windows.Forms.Form
 

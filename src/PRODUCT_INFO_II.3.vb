@@ -1,4 +1,3 @@
-Imports CrystalDecisions
 Imports CrystalDecisions.CrystalReports
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared

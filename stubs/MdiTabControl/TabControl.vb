@@ -1,0 +1,97 @@
+' Stand-in for MdiTabControl.TabControl, a third-party tabbed-MDI control that no registry serves.
+' It holds only the members the program uses: each form added through TabPages.Add is shown
+' inside a new, selected tab, and closing the form removes its tab.
+Public Class TabControl
+    Inherits UserControl
+
+    Public Enum TabAlignment
+        Top
+        Bottom
+    End Enum
+
+    Public Enum Weight
+        Soft
+        Medium
+        Strong
+    End Enum
+
+    Public Enum FlowDirection
+        LeftToRight
+        RightToLeft
+    End Enum
+
+    Private ReadOnly Tabs As New System.Windows.Forms.TabControl
+    Private ReadOnly Pages As TabPageCollection
+
+    Public Property Alignment As TabAlignment
+    Public Property BackHighColor As Color
+    Public Property BorderColor As Color
+    Public Property BorderColorDisabled As Color
+    Public Property ControlButtonBackHighColor As Color
+    Public Property MenuRenderer As ToolStripRenderer
+    Public Property SmoothingMode As Drawing2D.SmoothingMode
+    Public Property TabBackHighColor As Color
+    Public Property TabBackHighColorDisabled As Color
+    Public Property TabBackLowColor As Color
+    Public Property TabBackLowColorDisabled As Color
+    Public Property TabBorderEnhanced As Boolean
+    Public Property TabBorderEnhanceWeight As Weight
+    Public Property TabCloseButtonImage As Image
+    Public Property TabCloseButtonImageDisabled As Image
+    Public Property TabCloseButtonImageHot As Image
+    Public Property TabIconSize As Size
+    Public Property TabOffset As Integer
+    Public Property TabPadLeft As Integer
+    Public Property TabPadRight As Integer
+    Public Property TabsDirection As FlowDirection
+    Public Property TabTop As Integer
+
+    Public Sub New()
+        Tabs.Dock = DockStyle.Fill
+        Controls.Add(Tabs)
+        Pages = New TabPageCollection(Tabs)
+    End Sub
+
+    Public ReadOnly Property TabPages As TabPageCollection
+        Get
+            Return Pages
+        End Get
+    End Property
+
+    Public Class TabPageCollection
+        Private ReadOnly Tabs As System.Windows.Forms.TabControl
+
+        Friend Sub New(tabs As System.Windows.Forms.TabControl)
+            Me.Tabs = tabs
+        End Sub
+
+        Public ReadOnly Property Count As Integer
+            Get
+                Return Tabs.TabPages.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(index As Integer) As TabPage
+            Get
+                Return Tabs.TabPages(index)
+            End Get
+        End Property
+
+        Public Function Add(form As Form) As TabPage
+            Dim page As New TabPage(form.Text)
+            form.TopLevel = False
+            form.FormBorderStyle = FormBorderStyle.None
+            form.Dock = DockStyle.Fill
+            page.Controls.Add(form)
+            Tabs.TabPages.Add(page)
+            Tabs.SelectedTab = page
+            AddHandler form.TextChanged, Sub() page.Text = form.Text
+            AddHandler form.FormClosed, Sub()
+                                            Tabs.TabPages.Remove(page)
+                                            page.Dispose()
+                                        End Sub
+            form.Show()
+            Return page
+        End Function
+    End Class
+End Class

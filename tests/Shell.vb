@@ -1,0 +1,69 @@
+' Test helper: starts the program the way its start does (My.Application with MAINFORM as the main
+' form) on a UI thread of its own, runs test code on that thread, and answers the message boxes
+' the program shows, keeping their texts.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Module Shell
+    Private Main As gartaza.MAINFORM
+    Public ReadOnly Messages As New List(Of String)
+    Public ReadOnly Answers As New Queue(Of DialogResult)
+
+    Public Function MainWindow() As gartaza.MAINFORM
+        If Main IsNot Nothing Then Return Main
+        Dim ui As New Thread(Sub() Call New gartaza.My.MyApplication().Run(New String() {}))
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.IsBackground = True
+        ui.Start()
+        Main = WaitFor(Of gartaza.MAINFORM)()
+        Run(Sub()
+                Dim watcher As New Windows.Forms.Timer With {.Interval = 100}
+                AddHandler watcher.Tick, AddressOf AnswerMessageBoxes
+                watcher.Start()
+            End Sub)
+        Return Main
+    End Function
+
+    Public Sub Run(action As Action)
+        Main.Invoke(action)
+    End Sub
+
+    Public Function Run(Of T)(action As Func(Of T)) As T
+        Return CType(Main.Invoke(action), T)
+    End Function
+
+    ' Starts an action that opens a modal window and returns at once.
+    Public Sub Post(action As Action)
+        Main.BeginInvoke(action)
+    End Sub
+
+    Public Function WaitFor(Of T As Form)(Optional seconds As Integer = 20) As T
+        Dim deadline = Now.AddSeconds(seconds)
+        Do While Now < deadline
+            Try
+                For Each f As Form In Application.OpenForms
+                    If TypeOf f Is T AndAlso f.IsHandleCreated AndAlso f.Visible Then Return CType(f, T)
+                Next
+            Catch ex As InvalidOperationException
+            End Try
+            Thread.Sleep(100)
+        Loop
+        Throw New TimeoutException(GetType(T).Name & " did not open")
+    End Function
+
+    Public Function LastMessage() As String
+        SyncLock Messages
+            Return If(Messages.Count = 0, "", Messages(Messages.Count - 1))
+        End SyncLock
+    End Function
+
+    Private Sub AnswerMessageBoxes(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If f.GetType.Name <> "MessageBoxForm" OrElse Not f.Visible Then Continue For
+            Dim text = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            SyncLock Messages
+                Messages.Add(CStr(text.GetValue(f)))
+            End SyncLock
+            f.DialogResult = If(Answers.Count > 0, Answers.Dequeue, DialogResult.OK)
+        Next
+    End Sub
+End Module

@@ -303,7 +303,9 @@ Partial Public Class MAINFORM
                 C_NO += 1
                 MDITAB.TabPages.Add(ACT)
             Case "M2_5_1"
-
+                Dim ACT As New MASTER_DAYBOOK_ENTRY
+                ACT.Text = "daybook"
+                MDITAB.TabPages.Add(ACT)
             Case "M2_3_16"
                 Dim ACT As New frmStaffattendance
                 ACT.Text = "Attendance"
@@ -364,7 +366,8 @@ Partial Public Class MAINFORM
                 Dim obj As New MASTER_PRODUCT_ANALYSIS
                 MDITAB.TabPages.Add(obj)
             Case "M2_5_7"
-
+                Dim ACT As New MANAGE_REPORT
+                MDITAB.TabPages.Add(ACT)
             Case "M3_1"
                 Using frm As New BACKUP_DB
                     frm.SERVER_NAME.Text = SERVERNAME.Text

@@ -50,6 +50,29 @@ Public Module Shell
         Throw New TimeoutException(GetType(T).Name & " did not open")
     End Function
 
+    ''' <summary>Logs in through Logon as a user does; returns the message it showed, or "" when none.</summary>
+    Public Function Login(connection As String, user As String, password As String) As String
+        Dim main = MainWindow()
+        Dim before = Messages.Count
+        Post(Sub() main.LOGIN_MENU_CLICK(main.Login_Menu, EventArgs.Empty))
+        Dim logon = WaitFor(Of gartaza.Logon)()
+        Run(Sub()
+                logon.Connectiontxt.Text = connection
+                logon.Usernametxt.Text = user
+                logon.Passwordtxt.Text = password
+                logon.btnShow.PerformClick()
+            End Sub)
+        Dim deadline = Now.AddSeconds(20)
+        Do While Run(Function() logon.Visible) AndAlso Messages.Count = before AndAlso Now < deadline
+            Thread.Sleep(100)
+        Loop
+        If Run(Function() logon.Visible) Then Run(Sub() logon.DialogResult = DialogResult.Cancel)
+        Thread.Sleep(300)
+        SyncLock Messages
+            Return If(Messages.Count > before, Messages(before), "")
+        End SyncLock
+    End Function
+
     Public Function LastMessage() As String
         SyncLock Messages
             Return If(Messages.Count = 0, "", Messages(Messages.Count - 1))

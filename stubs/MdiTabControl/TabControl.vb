@@ -87,6 +87,9 @@ Public Class TabControl
             Tabs.SelectedTab = page
             AddHandler form.TextChanged, Sub() page.Text = form.Text
             AddHandler form.FormClosed, Sub()
+                                            If Tabs.SelectedTab Is page AndAlso Tabs.TabPages.Count > 1 Then
+                                                Tabs.SelectedIndex = If(Tabs.SelectedIndex = 0, 1, Tabs.SelectedIndex - 1)
+                                            End If
                                             Tabs.TabPages.Remove(page)
                                             page.Dispose()
                                         End Sub

@@ -21,15 +21,11 @@ Public Class Dialog2
 
     Private Sub Dialog2_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Dim Prefix As String = CStr(Tag).Replace("*", "").ToUpper & "_"
-        Dim Cmd As New SqlCommand("SELECT M.REPORTID,M.HEADERTEXT,M.CLICK,IsNull((SELECT MANUAL FROM Report_ConfigQuery R WHERE R.REPORTID=M.REPORTID),'None') FROM MENU_SETTINGS M WHERE M.REPORTID LIKE @Prefix AND M.VISIBLITY='True' ORDER BY LEN(M.REPORTID),M.REPORTID", Con_Open)
-        Cmd.Parameters.AddWithValue("@Prefix", Prefix & "%")
-        Dim Rows As New DataTable
-        Using DA As New SqlDataAdapter(Cmd)
-            DA.Fill(Rows)
-        End Using
+        Dim Rows As DataTable = Get_Datatable("SELECT M.REPORTID,M.HEADERTEXT,M.CLICK,IsNull((SELECT MANUAL FROM Report_ConfigQuery R WHERE R.REPORTID=M.REPORTID),'None') FROM MENU_SETTINGS M WHERE M.VISIBLITY='True' ORDER BY LEN(M.REPORTID),M.REPORTID")
         Dim Nodes As New Dictionary(Of String, TreeNode)
         For Each Row As DataRow In Rows.Rows
             Dim ID As String = Row(0).ToString
+            If Not ID.ToUpper.StartsWith(Prefix) Then Continue For
             Dim Node As New TreeNode(Row(1).ToString) With {.Name = ID, .Tag = Row}
             Dim Parent As String = If(ID.Contains("_"), ID.Substring(0, ID.LastIndexOf("_"c)), "")
             If Nodes.ContainsKey(Parent) Then Nodes(Parent).Nodes.Add(Node) Else TreeView1.Nodes.Add(Node)

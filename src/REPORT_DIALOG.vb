@@ -2,8 +2,8 @@
 ''' Parameters of a GUI or Crystal report (MAINFORM.MENUCLICK): the caller sets reportid and reads
 ''' Tfromdate/Ttodate.Value and Ttextname1..3.Text after OK. When the report's
 ''' Report_ConfigQuery.DIALOGQUERY (lines of name, query, label, show, cells split by ChrW(14),
-''' ' stored as U+0986) describes fromdate, todate or textname1..3, its label names the box, show 0
-''' hides it and a query fills the box's suggestions; otherwise every box is shown.
+''' quotes stored as U+0986) describes fromdate, todate or textname1..3, its label names the box,
+''' show 0 hides it and a query fills the box's suggestions; otherwise every box is shown.
 ''' Enter = OK, Esc = Cancel.
 ''' </summary>
 Public Class REPORT_DIALOG
@@ -20,6 +20,8 @@ Public Class REPORT_DIALOG
     ''' <summary>The boxes by their DIALOGQUERY name, each with its label.</summary>
     Private ReadOnly Boxes As New Dictionary(Of String, Control)
     Private ReadOnly Labels As New Dictionary(Of String, Label)
+    ''' <summary>The boxes DIALOGQUERY hides (show 0).</summary>
+    Private ReadOnly Hidden As New List(Of String)
 
     Public Sub New()
         Text = "REPORT"
@@ -42,25 +44,29 @@ Public Class REPORT_DIALOG
     End Sub
 
     Private Sub AddBox(ByVal Name As String, ByVal Caption As String, ByVal Box As Control)
-        Dim Caption_Label As New Label With {.Text = Caption, .AutoSize = False, .Size = New Size(100, 20), .TextAlign = ContentAlignment.MiddleLeft}
+        Dim Caption_Label As New Label With {.Text = Caption, .AutoSize = True}
         Boxes.Add(Name, Box)
         Labels.Add(Name, Caption_Label)
         Controls.Add(Caption_Label)
         Controls.Add(Box)
     End Sub
 
-    ''' <summary>Stacks the shown boxes from the top and puts the buttons below them.</summary>
+    ''' <summary>Stacks the shown boxes from the top, right of the widest label, and puts the buttons below them.</summary>
     Private Sub PlaceBoxes()
+        Dim X As Integer = 100
+        For Each Name As String In Boxes.Keys
+            If Not Hidden.Contains(Name) Then X = Math.Max(X, Labels(Name).PreferredWidth + 24)
+        Next
         Dim Y As Integer = 12
         For Each Name As String In Boxes.Keys
-            If Not Boxes(Name).Visible Then Continue For
-            Labels(Name).Location = New Point(12, Y)
-            Boxes(Name).Location = New Point(116, Y)
+            If Hidden.Contains(Name) Then Continue For
+            Labels(Name).Location = New Point(12, Y + 3)
+            Boxes(Name).Location = New Point(X, Y)
             Y += 30
         Next
-        Cancel_Button.Location = New Point(316 - Cancel_Button.Width, Y + 6)
+        Cancel_Button.Location = New Point(X + 200 - Cancel_Button.Width, Y + 6)
         OK_Button.Location = New Point(Cancel_Button.Left - OK_Button.Width - 6, Y + 6)
-        ClientSize = New Size(328, Cancel_Button.Bottom + 12)
+        ClientSize = New Size(X + 212, Cancel_Button.Bottom + 12)
     End Sub
 
     Private Sub REPORT_DIALOG_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
@@ -78,11 +84,15 @@ Public Class REPORT_DIALOG
             Dim Name As String = Cells(0).ToLower
             If Cells.Length < 4 OrElse Not Boxes.ContainsKey(Name) Then Continue For
             If Cells(2) <> "" Then Labels(Name).Text = Cells(2)
-            Boxes(Name).Visible = (Val(Cells(3)) <> 0)
-            Labels(Name).Visible = Boxes(Name).Visible
+            If Val(Cells(3)) = 0 Then Hidden.Add(Name)
+            Boxes(Name).Visible = Not Hidden.Contains(Name)
+            Labels(Name).Visible = Not Hidden.Contains(Name)
             If TypeOf Boxes(Name) Is TextBox AndAlso Cells(1) <> "" AndAlso Cells(1).ToLower <> "none" Then FillSuggestions(CType(Boxes(Name), TextBox), Cells(1))
         Next
         PlaceBoxes()
+        For Each Name As String In Boxes.Keys
+            If Not Hidden.Contains(Name) Then ActiveControl = Boxes(Name) : Exit For
+        Next
     End Sub
 
     ''' <summary>The first column of the query's rows become the box's suggestions.</summary>

@@ -9,7 +9,7 @@ Public Module Shell
     Public ReadOnly Answers As New Queue(Of DialogResult)
 
     Public Function MainWindow() As gartaza.MAINFORM
-        If Main IsNot Nothing Then Return Main
+        If Main IsNot Nothing AndAlso Not Main.IsDisposed Then Return Main
         Dim ui As New Thread(Sub() Call New gartaza.My.MyApplication().Run(New String() {}))
         ui.SetApartmentState(ApartmentState.STA)
         ui.IsBackground = True
@@ -72,6 +72,35 @@ Public Module Shell
             Return If(Messages.Count > before, Messages(before), "")
         End SyncLock
     End Function
+
+    ''' <summary>Clicks a control of the program as a user does (Labels have no PerformClick).</summary>
+    Public Sub Click(control As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    Public Function Home() As gartaza.AGSForm
+        Return Run(Function() Application.OpenForms.OfType(Of gartaza.AGSForm).Last)
+    End Function
+
+    ''' <summary>Opens the home page's launcher through one of its labels and chooses the item with that REPORTID.</summary>
+    Public Sub Launch(label As Func(Of gartaza.AGSForm, Label), reportId As String)
+        Dim home = Shell.Home()
+        Post(Sub() Click(label(home)))
+        Dim launcher = WaitFor(Of gartaza.Dialog2)()
+        Post(Sub()
+                 launcher.TreeView1.SelectedNode = launcher.TreeView1.Nodes.Find(reportId, True).Single
+                 launcher.OK_Button.PerformClick()
+             End Sub)
+    End Sub
+
+    ''' <summary>Closes every window of the program but the shell and its home page.</summary>
+    Public Sub CloseTabs()
+        Run(Sub()
+                For Each f In Application.OpenForms.Cast(Of Form).ToList
+                    If Not TypeOf f Is gartaza.MAINFORM AndAlso Not TypeOf f Is gartaza.AGSForm Then f.Close()
+                Next
+            End Sub)
+    End Sub
 
     Public Function LastMessage() As String
         SyncLock Messages

@@ -12,9 +12,10 @@ fi
 [ -f stubs/SqlServer/SqlServer.vbproj ] || return 0
 dotnet build stubs/SqlServer/SqlServer.vbproj -nologo -v q
 if [ "${2:-}" = fresh ] || [ ! -f data/gartaza.db ]; then
-  mono build/sqlserver/SqlServer.exe --create gartaza src/Database/schema.sql src/Database/seed.sql
+  mono build/sqlserver/SqlServer.exe --create gartaza src/Database/schema.sql src/Database/seed.sql $(ls src/Database/seed.*.sql 2>/dev/null)
 fi
-if ! pgrep -f "mono build/sqlserver/SqlServer.exe$" >/dev/null; then
+if ! { [ -f build/sqlserver.pid ] && kill -0 "$(cat build/sqlserver.pid)" 2>/dev/null; }; then
   mono build/sqlserver/SqlServer.exe > build/sqlserver.log 2>&1 &
+  echo $! > build/sqlserver.pid
   for i in $(seq 50); do grep -q listening build/sqlserver.log && break; sleep 0.2; done
 fi

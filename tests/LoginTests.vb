@@ -6,7 +6,7 @@ Public Class LoginTests
         Assert.Equal("Logout", Shell.Run(Function() main.Login_Menu.Text))
         Assert.Equal("DEMO TRADERS", Shell.Run(Function() main.CompanyName.Text))
         Assert.Equal("ADMIN", Shell.Run(Function() main.Username.Text))
-        Assert.Equal("127.0.0.1", Shell.Run(Function() main.SERVERNAME.Text))
+        Assert.Equal("LOCAL", Shell.Run(Function() CStr(main.SERVERNAME.Tag)))
         Assert.Equal("2026-2027", Shell.Run(Function() CStr(main.Usertype.Tag)))
         Assert.Equal("ADMIN", Shell.Run(Function() main.Usertype.Text))
         Assert.True(Shell.Run(Function() main.GENERAL_OPTIONS_1.ContainsKey("NOTDUPLICATEBARCODE")))

@@ -32,6 +32,7 @@ Public Class Dialog2
             Nodes(ID) = Node
         Next
         TreeView1.ExpandAll()
+        If TreeView1.Nodes.Count > 0 Then TreeView1.SelectedNode = TreeView1.Nodes(0)
     End Sub
 
     Private Sub Choose() Handles TreeView1.DoubleClick, OK_Button.Click

@@ -33,6 +33,9 @@ Friend Module Native
     Declare Function sqlite3_bind_null Lib "sqlite3" (stmt As IntPtr, i As Integer) As Integer
     Declare Function sqlite3_changes Lib "sqlite3" (db As IntPtr) As Integer
     Declare Function sqlite3_errmsg16 Lib "sqlite3" (db As IntPtr) As IntPtr
+    Declare Function sqlite3_backup_init Lib "sqlite3" (dest As IntPtr, destName As String, src As IntPtr, srcName As String) As IntPtr
+    Declare Function sqlite3_backup_step Lib "sqlite3" (backup As IntPtr, pages As Integer) As Integer
+    Declare Function sqlite3_backup_finish Lib "sqlite3" (backup As IntPtr) As Integer
 End Module
 
 Public Class Param
@@ -108,14 +111,7 @@ Public Class Session
         Directory.CreateDirectory(Path.GetDirectoryName(file))
         conn = New SqliteConnection("Data Source=" & file & ";Version=3;Pooling=False")
         conn.Open()
-        Dim base = GetType(SqliteConnection).GetField("_sql", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(conn)
-        Dim f As FieldInfo = Nothing, t = base.GetType()
-        While f Is Nothing AndAlso t IsNot Nothing
-            f = t.GetField("_sql", BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
-            t = t.BaseType
-        End While
-        Dim h = f.GetValue(base)
-        db = CType(GetType(Runtime.InteropServices.CriticalHandle).GetField("handle", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(h), IntPtr)
+        db = HandleOf(conn)
         DbName = If(name.ToLowerInvariant() = "master", "master", Path.GetFileNameWithoutExtension(file))
         TranCount = 0 : schemaSeen = -1
         Run("PRAGMA busy_timeout=10000")
@@ -126,6 +122,18 @@ Public Class Session
     Public Sub Close()
         If conn IsNot Nothing Then conn.Close() : conn.Dispose() : conn = Nothing
     End Sub
+
+    ''' <summary>The sqlite3* handle of an open connection.</summary>
+    Private Shared Function HandleOf(c As SqliteConnection) As IntPtr
+        Dim base = GetType(SqliteConnection).GetField("_sql", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(c)
+        Dim f As FieldInfo = Nothing, t = base.GetType()
+        While f Is Nothing AndAlso t IsNot Nothing
+            f = t.GetField("_sql", BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
+            t = t.BaseType
+        End While
+        Dim h = f.GetValue(base)
+        Return CType(GetType(Runtime.InteropServices.CriticalHandle).GetField("handle", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(h), IntPtr)
+    End Function
 
     Private Sub CreateCatalogViews()
         Dim objs = " FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%' AND name NOT LIKE '\_\_%' ESCAPE '\'"
@@ -206,7 +214,7 @@ Public Class Session
             Case "SAVE"
                 Return New Result()
             Case "BACKUP", "RESTORE"
-                Return BackupRestore(verb, st)
+                Return BackupRestore(verb, st, params)
             Case "DECLARE", "PRINT", "EXEC", "EXECUTE", "IF", "WHILE", "RETURN", "GRANT", "DENY", "REVOKE", "MERGE"
                 Throw New SqlError(50000, verb & " statements are not supported by this SQL Server stand-in.")
         End Select
@@ -247,9 +255,77 @@ Public Class Session
         Return New Result()
     End Function
 
-    ''' <summary>Hook for BACKUP DATABASE x TO DISK='file' / RESTORE DATABASE x FROM DISK='file' (a later issue).</summary>
-    Private Function BackupRestore(verb As String, st As List(Of Node)) As Result
-        Throw New SqlError(3013, verb & " DATABASE is terminating abnormally. (" & verb & " is not supported by this SQL Server stand-in yet.)")
+    ''' <summary>What starts a backup file, followed by the database name, a line feed and a copy of its SQLite file.</summary>
+    Private Const BackupMark = "TAPE SQL Server stand-in backup of "
+
+    ''' <summary>BACKUP DATABASE x TO DISK = 'file' / RESTORE DATABASE x FROM DISK = 'file' [WITH ...]: x and the file may be
+    ''' @parameters; a relative file is in the data folder; WITH options are ignored (a backup overwrites the file, a restore
+    ''' replaces the database). A restore writes the backup's pages into the live file with SQLite's backup API under
+    ''' SQLite's locks, so the other connections to that database stay open and read the restored data.</summary>
+    Private Function BackupRestore(verb As String, st As List(Of Node), params As List(Of Param)) As Result
+        Dim fail = Function(number As Integer, message As String) New SqlError(3013, verb & " DATABASE is terminating abnormally.") With {.First = New SqlError(number, message)}
+        Dim value = Function(nd As Node) As String
+                        If nd.Kind <> NK.Word OrElse Not nd.Text.StartsWith("@") Then Return nd.Text
+                        Dim p = If(params, New List(Of Param)).FirstOrDefault(Function(x) String.Equals("@" & x.Name.TrimStart("@"c), nd.Text, StringComparison.OrdinalIgnoreCase))
+                        If p Is Nothing Then Throw New SqlError(137, "Must declare the scalar variable """ & nd.Text & """.", 15)
+                        Return CStr(p.Value)
+                    End Function
+        Dim toFrom = If(verb = "BACKUP", "TO", "FROM")
+        If st.Count < 7 OrElse Not st(1).Is("DATABASE") OrElse Not st(3).Is(toFrom) OrElse Not st(4).Is("DISK") OrElse Not st(5).IsOp("=") Then
+            Throw New SqlError(50000, "Only " & verb & " DATABASE name " & toFrom & " DISK = 'file' is supported by this SQL Server stand-in.")
+        End If
+        Dim name = value(st(2)), device = Path.Combine(DataFolder, value(st(6)))
+        Dim tmp = Path.GetTempFileName()
+        Try
+            If verb = "BACKUP" Then
+                If DbFile(name) Is Nothing Then Throw fail(911, "Database '" & name & "' does not exist. Make sure that the name is entered correctly.")
+                Dim source As New Session()
+                source.Open(name)
+                Try
+                    source.Run("VACUUM INTO '" & tmp.Replace("'", "''") & "'")
+                Finally
+                    source.Close()
+                End Try
+                Try
+                    Using f = File.Create(device)
+                        Dim head = Encoding.UTF8.GetBytes(BackupMark & source.DbName & vbLf)
+                        f.Write(head, 0, head.Length)
+                        Dim data = File.ReadAllBytes(tmp)
+                        f.Write(data, 0, data.Length)
+                    End Using
+                Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException
+                    Throw fail(3201, "Cannot open backup device '" & device & "'. Operating system error 3(The system cannot find the path specified.).")
+                End Try
+                Return New Result()
+            End If
+            If String.Equals(name, DbName, StringComparison.OrdinalIgnoreCase) Then Throw fail(3102, "RESTORE cannot process database '" & name & "' because it is in use by this session. It is recommended that the master database be used when performing this operation.")
+            If Not File.Exists(device) Then Throw fail(3201, "Cannot open backup device '" & device & "'. Operating system error 2(The system cannot find the file specified.).")
+            Dim bytes = File.ReadAllBytes(device)
+            Dim lf = Array.IndexOf(bytes, CByte(10))
+            If lf < 0 OrElse Not Encoding.UTF8.GetString(bytes, 0, lf).StartsWith(BackupMark) OrElse bytes.Length < lf + 17 OrElse Encoding.ASCII.GetString(bytes, lf + 1, 16) <> "SQLite format 3" & ChrW(0) Then
+                Throw fail(3241, "The media family on device '" & device & "' is incorrectly formed. SQL Server cannot process this media family.")
+            End If
+            Using f = File.Create(tmp)
+                f.Write(bytes, lf + 1, bytes.Length - lf - 1)
+            End Using
+            Dim target As New Session()
+            target.Open(name, create:=True)
+            Try
+                Using source As New SqliteConnection("Data Source=" & tmp & ";Version=3;Pooling=False")
+                    source.Open()
+                    Dim b = sqlite3_backup_init(target.db, "main", HandleOf(source), "main")
+                    Dim rc = If(b = IntPtr.Zero, 1, sqlite3_backup_step(b, -1))
+                    If b <> IntPtr.Zero Then sqlite3_backup_finish(b)
+                    If rc <> 101 Then Throw fail(3101, "Exclusive access could not be obtained because the database is in use.")
+                End Using
+            Finally
+                target.Close()
+            End Try
+            Interlocked.Increment(schemaVersion)
+            Return New Result()
+        Finally
+            File.Delete(tmp)
+        End Try
     End Function
 
     ''' <summary>BEGIN/COMMIT/ROLLBACK TRAN (nested BEGINs only count); the result carries the ENVCHANGE of the outer one.</summary>

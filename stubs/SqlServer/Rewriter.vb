@@ -37,6 +37,8 @@ End Class
 Public Class SqlError
     Inherits Exception
     Public Number As Integer, Severity As Integer
+    ''' <summary>An error reported just before this one (SQL Server reports e.g. 3241, then 3013).</summary>
+    Public First As SqlError
     Public Sub New(number As Integer, message As String, Optional severity As Integer = 16)
         MyBase.New(message)
         Me.Number = number : Me.Severity = severity

@@ -343,6 +343,7 @@ Public Class TdsConnection
             Dim r = results(i)
             Dim more = If(i < results.Count - 1 OrElse inProc, 1, 0)
             If r.Err IsNot Nothing Then
+                If r.Err.First IsNot Nothing Then w.ErrorToken(r.Err.First.Number, r.Err.First.Severity, r.Err.First.Message)
                 w.ErrorToken(r.Err.Number, r.Err.Severity, r.Err.Message)
                 w.Done(doneToken, more Or &H2, 0, 0)
                 Continue For

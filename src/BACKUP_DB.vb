@@ -16,14 +16,14 @@ Public Class BACKUP_DB
     Public AUTOBACK As Boolean
 
     Friend WithEvents Label1 As New Label With {.Text = "Server", .AutoSize = True, .Location = New Point(12, 15)}
-    Friend WithEvents SERVER_NAME As New TextBox With {.Location = New Point(110, 12), .Width = 280}
+    Friend WithEvents SERVER_NAME As New TextBox With {.Location = New Point(110, 12), .Width = 400}
     Friend WithEvents Label2 As New Label With {.Text = "Company", .AutoSize = True, .Location = New Point(12, 45)}
-    Friend WithEvents COMPANY_NAME As New TextBox With {.Location = New Point(110, 42), .Width = 280}
+    Friend WithEvents COMPANY_NAME As New TextBox With {.Location = New Point(110, 42), .Width = 400}
     Friend WithEvents Label3 As New Label With {.Text = "File location", .AutoSize = True, .Location = New Point(12, 75)}
-    Friend WithEvents FILELOCATION2 As New TextBox With {.Location = New Point(110, 72), .Width = 280}
-    Friend WithEvents BTN_Browse As New Button With {.Text = "...", .Location = New Point(394, 71), .Size = New Size(30, 23)}
-    Friend WithEvents OK_Button As New Button With {.Text = "OK", .Location = New Point(268, 110), .Size = New Size(75, 26)}
-    Friend WithEvents Cancel_Button As New Button With {.Text = "Cancel", .DialogResult = Windows.Forms.DialogResult.Cancel, .Location = New Point(349, 110), .Size = New Size(75, 26)}
+    Friend WithEvents FILELOCATION2 As New TextBox With {.Location = New Point(110, 72), .Width = 400}
+    Friend WithEvents BTN_Browse As New Button With {.Text = "...", .Location = New Point(514, 71), .Size = New Size(30, 23)}
+    Friend WithEvents OK_Button As New Button With {.Text = "OK", .Location = New Point(388, 110), .Size = New Size(75, 26)}
+    Friend WithEvents Cancel_Button As New Button With {.Text = "Cancel", .DialogResult = Windows.Forms.DialogResult.Cancel, .Location = New Point(469, 110), .Size = New Size(75, 26)}
 
     Public Sub New()
         Text = "BACKUP"
@@ -32,7 +32,7 @@ Public Class BACKUP_DB
         MinimizeBox = False
         ShowInTaskbar = False
         StartPosition = FormStartPosition.CenterParent
-        ClientSize = New Size(436, 148)
+        ClientSize = New Size(556, 148)
         Controls.AddRange(New Control() {Label1, SERVER_NAME, Label2, COMPANY_NAME, Label3, FILELOCATION2, BTN_Browse, OK_Button, Cancel_Button})
         AcceptButton = OK_Button
         CancelButton = Cancel_Button
@@ -88,6 +88,9 @@ Public Class BACKUP_DB
             End Try
             MsgBox(If(Restore, "Restored from ", "Backed up to ") & FILELOCATION2.Text, MsgBoxStyle.Information)
             Return True
+        Catch ex As SqlException
+            MsgBox(String.Join(vbCrLf, ex.Errors.Cast(Of SqlError).Select(Function(Er) Er.Message)), MsgBoxStyle.Critical)
+            Return False
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             Return False

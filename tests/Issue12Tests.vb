@@ -22,8 +22,8 @@ Public Class Issue12Tests
             Assert.Equal(If(source = file, "CHENNAI", "CHANGED"), city())
         Next
         Assert.Equal("Restored from " & file, Shell.LastMessage())
-        Assert.Contains("The media family on device '" & notBackup & "' is incorrectly formed", Shell.Messages(Shell.Messages.Count - 2))
-        Assert.Contains("RESTORE DATABASE is terminating abnormally.", Shell.Messages(Shell.Messages.Count - 2))
+        Assert.Equal("The media family on device '" & notBackup & "' is incorrectly formed. SQL Server cannot process this media family." &
+                     vbCrLf & "RESTORE DATABASE is terminating abnormally.", Shell.Messages(Shell.Messages.Count - 2))
         IO.File.Delete(notBackup)
         Thread.Sleep(300)
         Assert.False(Shell.Run(Function() restore.Visible))

@@ -97,10 +97,10 @@ Public Class MASTER_OP_STOCK
             End If
             If e.KeyCode = Keys.Add Then
                 ' Inp = 1 makes AddData store this exact quantity instead of adding one.
-                AddData(Val(PGrid.CurrentRow.Cells(Quantity.Name).Value) + 1, Val(PGrid.CurrentRow.Cells(BatchNo.Name).Value), 1)
+                AddData(Val(PGrid.CurrentRow.Cells(Quantity.Name).Value) + 1, CStr(PGrid.CurrentRow.Cells(BatchNo.Name).Value), 1)
             End If
             If e.KeyCode = Keys.Subtract Then
-                AddData(Val(PGrid.CurrentRow.Cells(Quantity.Name).Value) - 1, Val(PGrid.CurrentRow.Cells(BatchNo.Name).Value), 1)
+                AddData(Val(PGrid.CurrentRow.Cells(Quantity.Name).Value) - 1, CStr(PGrid.CurrentRow.Cells(BatchNo.Name).Value), 1)
             End If
 
             ' Up/Down move the grid selection while focus stays in the barcode box, keeping the
@@ -142,7 +142,7 @@ Public Class MASTER_OP_STOCK
                 End If
                 ' F9 sets the current row's quantity to the typed value; a negative value is
                 ' ignored by AddData.
-                AddData(nQty, Val(PGrid.CurrentRow.Cells(BatchNo.Name).Value), 1)
+                AddData(nQty, CStr(PGrid.CurrentRow.Cells(BatchNo.Name).Value), 1)
             End If
         Catch ex As Exception
         End Try

@@ -489,7 +489,25 @@ Public Class Rewriter
         Next
         Functions(L)
         Plus(L)
+        Divide(L)
         Top(L)
+    End Sub
+
+    ''' <summary>a / b with a decimal or float side becomes a * 1.0 / b: SQLite keeps whole decimals as integers
+    ''' and would divide them as integers, where SQL Server divides decimals exactly.</summary>
+    Private Sub Divide(L As List(Of Node))
+        For j = L.Count - 2 To 1 Step -1
+            If Not L(j).IsOp("/") OrElse IsArithOp(L(j - 1)) Then Continue For
+            Dim s = j, e = j + 1
+            While s > 0 AndAlso Not IsBoundary(L(s - 1)) AndAlso Not L(s - 1).IsOp("-") AndAlso Not L(s - 1).IsOp("+")
+                s -= 1
+            End While
+            While e + 1 < L.Count AndAlso Not IsBoundary(L(e + 1)) AndAlso Not (IsArithOp(L(e + 1)) AndAlso Not L(e + 1).IsOp("."))
+                e += 1
+            End While
+            Dim kinds = {TypeOfExpr(L.GetRange(s, j - s)), TypeOfExpr(L.GetRange(j + 1, e - j))}.Select(Function(t) Kind(t))
+            If kinds.Contains("decimal") OrElse kinds.Contains("float") Then L.InsertRange(j, {New Node(NK.Op, "*"), New Node(NK.Num, "1.0")})
+        Next
     End Sub
 
     Private Sub Functions(L As List(Of Node))

@@ -1,6 +1,7 @@
 #!/usr/bin/env bash
-# Sourced by run.sh and test.sh: builds what is asked, gives a display (Xvfb where none is set)
-# and starts the SQL Server stand-in, creating the company database when the data folder has none.
+# Sourced by run.sh and test.sh: builds what is asked, gives a display (Xvfb where none is set),
+# starts the Kerberos realm that stands in for Windows sign-in (stubs/Kerberos/realm.sh) and the SQL Server
+# stand-in, creating the company database when the data folder has none.
 set -e
 cd "$(dirname "${BASH_SOURCE[0]}")"
 export MONO_IOMAP=all
@@ -11,6 +12,7 @@ if [ -z "${DISPLAY:-}" ]; then
 fi
 [ -f stubs/SqlServer/SqlServer.vbproj ] || return 0
 dotnet build stubs/SqlServer/SqlServer.vbproj -nologo -v q
+source stubs/Kerberos/realm.sh
 if [ "${2:-}" = fresh ] || [ ! -f data/gartaza.db ]; then
   mono build/sqlserver/SqlServer.exe --create gartaza src/Database/schema.sql src/Database/seed.sql $(ls src/Database/seed.*.sql 2>/dev/null)
 fi

@@ -30,6 +30,11 @@ Partial Public Class MAINFORM
         Using LG As New Logon
             If LG.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         End Using
+        LOGGEDIN()
+    End Sub
+
+    ''' <summary>Sets the shell up for the session Logon or Login has just opened.</summary>
+    Sub LOGGEDIN()
         Login_Menu.Text = "Logout"
         STOPCLOSE = True
         LOAD_GENERAL_OPTIONS()

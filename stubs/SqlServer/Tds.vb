@@ -314,10 +314,10 @@ Public Class TdsConnection
         Return True
     End Function
 
-    ''' <summary>Hook for Integrated Security (SSPI/Kerberos token in LOGIN7): returns the login name, or Nothing to refuse.
-    ''' Not supported yet (a later issue adds Kerberos), so every such login is refused with error 18456.</summary>
+    ''' <summary>Hook for Integrated Security (SSPI/Kerberos token in LOGIN7): returns the login name, or Nothing to refuse
+    ''' (error 18456). A Kerberos sign-in of the realm of stubs/Kerberos is accepted as its user.</summary>
     Protected Overridable Function AuthenticateSspi(token As Byte()) As String
-        Return Nothing
+        Return Kerberos.Accept(token)
     End Function
 
     ' ---------------- requests ----------------

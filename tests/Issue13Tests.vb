@@ -37,6 +37,10 @@ Public Class Issue13Tests
                       login.TPassword.Text = "admin"
                       login.OK_Button.PerformClick()
                   End Sub)
+        deadline = Now.AddSeconds(20)
+        Do While Shell.Run(Function() main.Login_Menu.Text) = "Login" AndAlso Now < deadline
+            Thread.Sleep(100)
+        Loop
         Assert.Equal("Logout", Shell.Run(Function() main.Login_Menu.Text))
         Assert.Equal({"admin", "gartaza"}, Shell.Run(Function() {main.Username.Text, main.CompanyName.Text}))
         Assert.Contains("Integrated Security=True", gartaza.My.MySettings.Default.ConnectionString)

@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Stand-in for Windows sign-in (Integrated Security=True), sourced by services.sh.
 # Mono's SqlClient signs such a connection in with Kerberos through GSSAPI, so this sets up a
-# Kerberos realm of the project's own in stubs/Kerberos/realm (MIT krb5-kdc, krb5-user): the KDC on
+# Kerberos realm of the project's own in stubs/Kerberos/realm (MIT krb5-kdc, krb5-user): the KDC on port 1088 of
 # the stand-in's loopback address, the signed-in user's principal and the SQL Server stand-in's
 # service principals (MSSQLSvc/<address> and MSSQLSvc/<address>:<port>, as the client names them for
 # a Data Source without and with a port), each with a keytab; starts the KDC and signs the user
@@ -12,9 +12,11 @@ sql_addr=$(setting Address) sql_port=$(setting Port)
 realm=GARTAZA.LOCAL user=$(id -un)
 export KRB5_CONFIG="$realm_dir/krb5.conf" KRB5_KDC_PROFILE="$realm_dir/kdc.conf"
 export KRB5CCNAME="FILE:$realm_dir/user.ccache" KRB5_KTNAME="FILE:$realm_dir/sqlserver.keytab"
-if [ ! -f "$realm_dir/principal" ]; then
-  mkdir -p "$realm_dir"
+if ! grep -qs "^# MSSQLSvc/$sql_addr:$sql_port\$" "$KRB5_CONFIG"; then   # none yet, or made for another address
+  [ -f "$realm_dir/kdc.pid" ] && kill "$(cat "$realm_dir/kdc.pid")" 2>/dev/null || true
+  rm -rf "$realm_dir" && mkdir -p "$realm_dir"
   cat > "$KRB5_CONFIG" <<CONF
+# MSSQLSvc/$sql_addr:$sql_port
 [libdefaults]
   default_realm = $realm
   dns_lookup_kdc = false

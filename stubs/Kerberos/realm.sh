@@ -12,11 +12,11 @@ sql_addr=$(setting Address) sql_port=$(setting Port)
 realm=GARTAZA.LOCAL user=$(id -un)
 export KRB5_CONFIG="$realm_dir/krb5.conf" KRB5_KDC_PROFILE="$realm_dir/kdc.conf"
 export KRB5CCNAME="FILE:$realm_dir/user.ccache" KRB5_KTNAME="FILE:$realm_dir/sqlserver.keytab"
-if ! grep -qs "^# MSSQLSvc/$sql_addr:$sql_port\$" "$KRB5_CONFIG"; then   # none yet, or made for another address
+if ! grep -qs "^# MSSQLSvc/$sql_addr:$sql_port (host name too)\$" "$KRB5_CONFIG"; then   # none yet, or made for another address
   [ -f "$realm_dir/kdc.pid" ] && kill "$(cat "$realm_dir/kdc.pid")" 2>/dev/null || true
   rm -rf "$realm_dir" && mkdir -p "$realm_dir"
   cat > "$KRB5_CONFIG" <<CONF
-# MSSQLSvc/$sql_addr:$sql_port
+# MSSQLSvc/$sql_addr:$sql_port (host name too)
 [libdefaults]
   default_realm = $realm
   dns_lookup_kdc = false
@@ -43,7 +43,8 @@ CONF
 CONF
   touch "$realm_dir/kadm5.acl"
   kdb5_util create -s -r $realm -P "$(head -c 24 /dev/urandom | base64)" >/dev/null
-  for p in $user MSSQLSvc/$sql_addr MSSQLSvc/$sql_addr:$sql_port; do
+  sql_host=$(getent hosts "$sql_addr" | awk '{print $2; exit}')   # 127.0.0.1 is asked for as localhost
+  for p in $user MSSQLSvc/$sql_addr MSSQLSvc/$sql_addr:$sql_port ${sql_host:+MSSQLSvc/$sql_host MSSQLSvc/$sql_host:$sql_port}; do
     kadmin.local -q "addprinc -randkey $p" >/dev/null 2>&1
     kadmin.local -q "ktadd -k $realm_dir/$([ $p = $user ] && echo user || echo sqlserver).keytab $p" >/dev/null 2>&1
   done

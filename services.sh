@@ -1,6 +1,7 @@
 #!/usr/bin/env bash
-# Sourced by run.sh and test.sh: builds what is asked, gives a display (Xvfb where none is set)
-# and starts the SQL Server stand-in, creating the company database when the data folder has none.
+# Sourced by run.sh and test.sh: builds what is asked, gives a display (Xvfb where none is set),
+# starts CUPS with its PDF printer (printers.sh) and the SQL Server stand-in, creating the company
+# database when the data folder has none.
 set -e
 cd "$(dirname "${BASH_SOURCE[0]}")"
 export MONO_IOMAP=all
@@ -9,6 +10,7 @@ if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:97
   pgrep -f "Xvfb $DISPLAY" >/dev/null || { Xvfb $DISPLAY -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 2; }
 fi
+bash printers.sh
 [ -f stubs/SqlServer/SqlServer.vbproj ] || return 0
 dotnet build stubs/SqlServer/SqlServer.vbproj -nologo -v q
 if [ "${2:-}" = fresh ] || [ ! -f data/gartaza.db ]; then

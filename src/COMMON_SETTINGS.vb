@@ -6,11 +6,11 @@
 Public Class COMMON_SETTINGS
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Label1 As New Label With {.Text = "Common settings (1 = on, 0 = off); changes take effect at the next login", .AutoSize = False, .Location = New Point(12, 12), .Size = New Size(456, 20)}
-    Friend WithEvents DGV As New DataGridView With {.Location = New Point(12, 36), .Size = New Size(456, 360), .AllowUserToAddRows = False, .AllowUserToDeleteRows = False,
+    Friend WithEvents Label1 As New Label With {.Text = "Common settings (1 = on, 0 = off); changes take effect at the next login", .AutoSize = False, .Location = New Point(12, 12), .Size = New Size(536, 20)}
+    Friend WithEvents DGV As New DataGridView With {.Location = New Point(12, 36), .Size = New Size(536, 360), .AllowUserToAddRows = False, .AllowUserToDeleteRows = False,
         .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, .RowHeadersVisible = False}
-    Friend WithEvents OK_Button As New Button With {.Text = "OK", .Location = New Point(312, 406), .Size = New Size(75, 26)}
-    Friend WithEvents Cancel_Button As New Button With {.Text = "Cancel", .DialogResult = Windows.Forms.DialogResult.Cancel, .Location = New Point(393, 406), .Size = New Size(75, 26)}
+    Friend WithEvents OK_Button As New Button With {.Text = "OK", .Location = New Point(392, 406), .Size = New Size(75, 26)}
+    Friend WithEvents Cancel_Button As New Button With {.Text = "Cancel", .DialogResult = Windows.Forms.DialogResult.Cancel, .Location = New Point(473, 406), .Size = New Size(75, 26)}
     Private Options As DataTable
 
     Public Sub New()
@@ -20,7 +20,7 @@ Public Class COMMON_SETTINGS
         MinimizeBox = False
         ShowInTaskbar = False
         StartPosition = FormStartPosition.CenterParent
-        ClientSize = New Size(480, 444)
+        ClientSize = New Size(560, 444)
         Controls.AddRange(New Control() {Label1, DGV, OK_Button, Cancel_Button})
         CancelButton = Cancel_Button
     End Sub

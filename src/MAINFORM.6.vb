@@ -1,7 +1,7 @@
 Partial Public Class MAINFORM
 
     ''' <summary>Reads the printers stored by PRINTERFORM (one a line in PRINTER_PATH) into PrinterArrayList.</summary>
-    Private Sub LOAD_PRINTERS(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Sub LOAD_PRINTERS() Handles MyBase.Load
         PrinterArrayList.Clear()
         If IO.File.Exists(PRINTER_PATH) Then PrinterArrayList.AddRange(IO.File.ReadAllLines(PRINTER_PATH))
     End Sub

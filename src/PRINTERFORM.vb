@@ -7,7 +7,7 @@
 Public Class PRINTERFORM
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Label1 As New Label With {.Text = "Printer settings", .AutoSize = False, .Location = New Point(12, 12), .Size = New Size(296, 20)}
+    Friend WithEvents Label1 As New Label With {.Text = "Printers the program prints on", .AutoSize = False, .Location = New Point(12, 12), .Size = New Size(296, 20)}
     Friend Printers(4) As ComboBox
     Friend WithEvents OK_Button As New Button With {.Text = "OK", .Location = New Point(152, 212), .Size = New Size(75, 26)}
     Friend WithEvents Cancel_Button As New Button With {.Text = "Cancel", .DialogResult = Windows.Forms.DialogResult.Cancel, .Location = New Point(233, 212), .Size = New Size(75, 26)}

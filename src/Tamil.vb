@@ -6,10 +6,10 @@
 Public Class Tamil
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Label1 As New Label With {.Text = "Tamil typing / about", .AutoSize = False, .Location = New Point(12, 12), .Size = New Size(356, 80)}
-    Friend WithEvents TamilTyping As New CheckBox With {.Text = "Tamil typing", .AutoSize = True, .Location = New Point(12, 100)}
-    Friend WithEvents OK_Button As New Button With {.Text = "OK", .DialogResult = Windows.Forms.DialogResult.OK, .Location = New Point(212, 132), .Size = New Size(75, 26)}
-    Friend WithEvents Cancel_Button As New Button With {.Text = "Cancel", .DialogResult = Windows.Forms.DialogResult.Cancel, .Location = New Point(293, 132), .Size = New Size(75, 26)}
+    Friend WithEvents Label1 As New Label With {.Text = "Tamil typing / about", .AutoSize = False, .Location = New Point(12, 12), .Size = New Size(356, 56)}
+    Friend WithEvents TamilTyping As New CheckBox With {.Text = "Tamil typing", .AutoSize = True, .Location = New Point(12, 74)}
+    Friend WithEvents OK_Button As New Button With {.Text = "OK", .DialogResult = Windows.Forms.DialogResult.OK, .Location = New Point(212, 102), .Size = New Size(75, 26)}
+    Friend WithEvents Cancel_Button As New Button With {.Text = "Cancel", .DialogResult = Windows.Forms.DialogResult.Cancel, .Location = New Point(293, 102), .Size = New Size(75, 26)}
 
     Public Sub New()
         Text = "TAMIL"
@@ -18,7 +18,7 @@ Public Class Tamil
         MinimizeBox = False
         ShowInTaskbar = False
         StartPosition = FormStartPosition.CenterParent
-        ClientSize = New Size(380, 170)
+        ClientSize = New Size(380, 140)
         Controls.AddRange(New Control() {Label1, TamilTyping, OK_Button, Cancel_Button})
         AcceptButton = OK_Button
         CancelButton = Cancel_Button

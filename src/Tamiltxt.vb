@@ -12,6 +12,11 @@ Public Class Tamiltxt
     Private Latin As String = ""
     Private WordStart, WordLength As Integer
 
+    ''' <summary>Shows its text in a font that holds the Tamil letters (Debian's fonts-meera-inimai; elsewhere the system's fallback).</summary>
+    Public Sub New()
+        Font = New Font("Meera Inimai", Font.Size)
+    End Sub
+
     Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
         MyBase.OnKeyPress(e)
         If e.Handled OrElse Not TamilTyping OrElse [ReadOnly] Then Exit Sub

@@ -1,7 +1,8 @@
 #!/usr/bin/env bash
 # Sourced by run.sh and test.sh: builds what is asked, gives a display (Xvfb where none is set),
-# starts the Kerberos realm that stands in for Windows sign-in (stubs/Kerberos/realm.sh) and the SQL Server
-# stand-in, creating the company database when the data folder has none.
+# starts CUPS with its PDF printer (printers.sh), the Kerberos realm that stands in for Windows sign-in
+# (stubs/Kerberos/realm.sh) and the SQL Server stand-in, creating the company database when the data
+# folder has none.
 set -e
 cd "$(dirname "${BASH_SOURCE[0]}")"
 export MONO_IOMAP=all
@@ -10,6 +11,7 @@ if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:97
   pgrep -f "Xvfb $DISPLAY" >/dev/null || { Xvfb $DISPLAY -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 2; }
 fi
+bash printers.sh
 [ -f stubs/SqlServer/SqlServer.vbproj ] || return 0
 dotnet build stubs/SqlServer/SqlServer.vbproj -nologo -v q
 source stubs/Kerberos/realm.sh

@@ -31,4 +31,11 @@ Partial Public Module General_Class
         DS.WriteXml(SaveDialog.FileName)
         MsgBox("Export Successfully", MsgBoxStyle.Information)
     End Sub
+
+    ''' <summary>
+    ''' Prints a GUI report (MAINFORM.MENUCLICK): Query is its Report_ConfigQuery.MANUALQUERY, Text
+    ''' the report dialog's first text. Only the shape for now: printing comes with a later issue.
+    ''' </summary>
+    Public Sub Set_Print_GUIReportInfo(ByVal Query As Object, ByVal Text As Object, ByVal Flag As Boolean, ByVal ReportId As String, ByVal ReportName As String)
+    End Sub
 End Module

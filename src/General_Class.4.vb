@@ -33,9 +33,123 @@ Partial Public Module General_Class
     End Sub
 
     ''' <summary>
-    ''' Prints a GUI report (MAINFORM.MENUCLICK): Query is its Report_ConfigQuery.MANUALQUERY, Text
-    ''' the report dialog's first text. Only the shape for now: printing comes with a later issue.
+    ''' The rows of a stored report query (Report_ConfigQuery QUERY, MANUALQUERY or LedgerQUERY) of
+    ''' ReportID. When it has placeholders (#fromdate#, #todate#, #textname1#...) REPORT_DIALOG asks
+    ''' for them first; Nothing when the user cancels it. Errors of the query are thrown.
+    ''' </summary>
+    Public Function Run_Report(ByVal ReportID As String, ByVal Query As String, ByVal Ledger As Boolean) As DataTable
+        Dim FromDate As Date = Today, ToDate As Date = Today, Texts() As String = {}
+        If Query.ToLower.Contains("#fromdate#") OrElse Query.ToLower.Contains("#todate#") OrElse Query.ToLower.Contains("#textname") Then
+            Using Dialog As New REPORT_DIALOG With {.reportid = ReportID}
+                If Dialog.ShowDialog() <> DialogResult.OK Then Return Nothing
+                FromDate = Dialog.Tfromdate.Value : ToDate = Dialog.Ttodate.Value
+                Texts = New String() {Dialog.Ttextname1.Text, Dialog.Ttextname2.Text, Dialog.Ttextname3.Text}
+            End Using
+        End If
+        Return Get_ReportTable(Query, Ledger, FromDate, ToDate, Texts)
+    End Function
+
+    ''' <summary>
+    ''' Runs a stored report query: each U+0986 gives back its ', the placeholders #fromdate#, #todate#
+    ''' and #textname1#..#textname9# become parameters (Texts in order, "" past their end) and any other
+    ''' # is a quote, as GENERATE_REPORT.CheckManualQuery reads them. A Ledger query "command~query"
+    ''' runs the command first. Errors are thrown.
+    ''' </summary>
+    Public Function Get_ReportTable(ByVal Query As String, ByVal Ledger As Boolean, ByVal FromDate As Date, ByVal ToDate As Date, ByVal ParamArray Texts() As String) As DataTable
+        Dim Parts() As String = If(Ledger, Query.Split("~"c), New String() {Query})
+        Dim DT As New DataTable
+        For I As Integer = 0 To Parts.Length - 1
+            Using Cmd As New SqlCommand("", Con_Open)
+                Dim SSQL As String = Parts(I).Replace(ChrW(&H986), "'")
+                Dim Values As New Dictionary(Of String, Object) From {{"fromdate", FromDate.Date}, {"todate", ToDate.Date}}
+                For N As Integer = 1 To 9
+                    Values("textname" & N) = If(N <= Texts.Length, Texts(N - 1), "")
+                Next
+                For Each Name As String In Values.Keys
+                    SSQL = Replace(SSQL, "#" & Name & "#", "@" & Name, , , CompareMethod.Text)
+                    Cmd.Parameters.AddWithValue("@" & Name, Values(Name))
+                Next
+                Cmd.CommandText = SSQL.Replace("#", "'")
+                If I < Parts.Length - 1 Then
+                    Cmd.ExecuteNonQuery()
+                Else
+                    Using DA As New SqlDataAdapter(Cmd)
+                        DA.Fill(DT)
+                    End Using
+                End If
+            End Using
+        Next
+        Return DT
+    End Function
+
+    ''' <summary>The printer reports print on: the one chosen in the printer setup (My.Settings.PRINTER1) when installed, else the default.</summary>
+    Public Function Report_Printer() As String
+        For Each Name As String In Printing.PrinterSettings.InstalledPrinters
+            If Name = My.Settings.PRINTER1 Then Return Name
+        Next
+        Return New Printing.PrinterSettings().PrinterName
+    End Function
+
+    ''' <summary>
+    ''' Prints a GUI report (MAINFORM.MENUCLICK): Query is its Report_ConfigQuery.MANUALQUERY, whose
+    ''' #textname1# is Text (the report dialog's first text). Each page has the report's shown
+    ''' Report_ConfigPrint lines (in POrder, with their font, alignment, height and colours) whose
+    ''' PShowIn is All, First (first page) or Middle (later pages), then the column heads and rows;
+    ''' the lines shown in Last close the last page. It prints on Report_Printer.
     ''' </summary>
     Public Sub Set_Print_GUIReportInfo(ByVal Query As Object, ByVal Text As Object, ByVal Flag As Boolean, ByVal ReportId As String, ByVal ReportName As String)
+        Dim Rows, Lines As New DataTable
+        Try
+            Rows = Get_ReportTable(Convert.ToString(Query), False, Today, Today, Convert.ToString(Text))
+            Using DA As New SqlDataAdapter("SELECT PHeaderText,PFont,PAlign,PHeight,PForecolor,PBackcolor,PShowIn FROM Report_ConfigPrint WHERE ReportID=@ID AND PDisplay<>0 ORDER BY POrder", Con_Open)
+                DA.SelectCommand.Parameters.AddWithValue("@ID", ReportId)
+                DA.Fill(Lines)
+            End Using
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End Try
+        Dim Doc As New Printing.PrintDocument With {.DocumentName = ReportName}
+        Doc.PrinterSettings.PrinterName = Report_Printer()
+        Dim Done As Integer = 0, Page As Integer = 0
+        AddHandler Doc.PrintPage, Sub(sender As Object, e As Printing.PrintPageEventArgs)
+                                      Page += 1
+                                      Dim Area As Rectangle = e.MarginBounds, Y As Single = Area.Top
+                                      For Each Line As DataRow In Lines.Rows
+                                          Dim ShowIn As String = Line("PShowIn").ToString
+                                          If ShowIn = "All" OrElse (ShowIn = "First" AndAlso Page = 1) OrElse (ShowIn = "Middle" AndAlso Page > 1) Then Y = PrintLine(e.Graphics, Line, Area, Y)
+                                      Next
+                                      Dim Body As New Font("Arial", 9), Head As New Font("Arial", 9, FontStyle.Bold)
+                                      Dim W As Single = CSng(Area.Width / Math.Max(Rows.Columns.Count, 1)), H As Single = Body.GetHeight(e.Graphics) + 2
+                                      For C As Integer = 0 To Rows.Columns.Count - 1
+                                          e.Graphics.DrawString(Rows.Columns(C).ColumnName, Head, Brushes.Black, New RectangleF(Area.Left + C * W, Y, W, H))
+                                      Next
+                                      Y += H
+                                      e.Graphics.DrawLine(Pens.Black, Area.Left, Y, Area.Right, Y)
+                                      While Done < Rows.Rows.Count AndAlso Y + H <= Area.Bottom
+                                          For C As Integer = 0 To Rows.Columns.Count - 1
+                                              e.Graphics.DrawString(Rows.Rows(Done)(C).ToString, Body, Brushes.Black, New RectangleF(Area.Left + C * W, Y, W, H))
+                                          Next
+                                          Y += H : Done += 1
+                                      End While
+                                      e.HasMorePages = Done < Rows.Rows.Count
+                                      If e.HasMorePages Then Exit Sub
+                                      For Each Line As DataRow In Lines.Rows
+                                          If Line("PShowIn").ToString = "Last" Then Y = PrintLine(e.Graphics, Line, Area, Y)
+                                      Next
+                                  End Sub
+        Doc.Print()
     End Sub
+
+    ''' <summary>Draws one Report_ConfigPrint line at Y across Area; gives the Y below it.</summary>
+    Private Function PrintLine(ByVal G As Graphics, ByVal Line As DataRow, ByVal Area As Rectangle, ByVal Y As Single) As Single
+        Dim Parts() As String = (Line("PFont").ToString & ",,").Split(","c)
+        Dim LineFont As New Font(If(Parts(0) = "", "Arial", Parts(0)), CSng(If(Val(Parts(1)) > 0, Val(Parts(1)), 9)), CType(Val(Parts(2)), FontStyle))
+        Dim Box As New RectangleF(Area.Left, Y, Area.Width, Math.Max(CSng(Val(Line("PHeight").ToString)), LineFont.GetHeight(G)))
+        Dim Format As New StringFormat With {.LineAlignment = StringAlignment.Center}
+        Format.Alignment = CType(Math.Min(Val(Line("PAlign").ToString), 2), StringAlignment)
+        G.FillRectangle(New SolidBrush(Color.FromArgb(CInt(Line("PBackcolor")))), Box)
+        G.DrawString(Line("PHeaderText").ToString.Replace(ChrW(&H986), "'"), LineFont, New SolidBrush(Color.FromArgb(CInt(Line("PForecolor")))), Box, Format)
+        Return Box.Bottom
+    End Function
 End Module

@@ -771,6 +771,17 @@ CREATE TABLE Report_ConfigDialog (
 )
 GO
 
+-- Work table of the Ledger reports (LOAD_REPORT): Report_ConfigQuery.LedgerQUERY is "command~query",
+-- the command fills this table and the query reads it.
+CREATE TABLE Report_Ledger (
+    Date datetime,
+    VNo nvarchar(50),
+    Particulars nvarchar(200),
+    Debit decimal(18,2),
+    Credit decimal(18,2)
+)
+GO
+
 -- MASTER_BILLCLEAR.3/.4.vb (CASH, BANK, DEBITNOTE_BILLS, CREDITNOTE_BILLS), GENERATE_REPORT.5.vb
 -- (PRINTGRID), PRODUCT_INFO.7.vb, PRODUCT_INFO_II.4.vb (MASTER_PRODUCT_UNIT), master_bulk_product.vb
 -- (BULK PRODUCT), MASTER_BULK_UNIT_RATE.vb, MASTER_PRICELIST.vb (BULK_PRODUCT_UNIT).

@@ -17,6 +17,9 @@ Public Class Issue10Tests
                       For i = 0 To texts.Length - 1 : boxes(i).Text = texts(i) : Next
                       d.OK_Button.PerformClick()
                   End Sub)
+        Do While Shell.Run(Function() d.Visible)
+            Thread.Sleep(100)
+        Loop
     End Sub
 
     ''' <summary>Answers the open or save file dialog that the program shows with the file path.</summary>
@@ -73,6 +76,72 @@ Public Class Issue10Tests
         AnswerDialog(#12/10/2026#, #12/15/2026#)
         Dim report = Shell.WaitFor(Of gartaza.LOAD_REPORT)()
         Assert.Equal({"SI-2|525.00", "SI-3|280.00", "SI-4|600.00", "Total|1405.00"}, Cells(report.ReportGrid))
+        Shell.CloseTabs()
+    End Sub
+
+    <Fact>
+    Public Sub EachCrystalReportShowsItsSeededDataAndConfigOpensTheDesigner()
+        Shell.Login("LOCAL", "admin", "admin")
+        For Each r In {({"M10_8_1", "Sales", "", "Sales_Header", "5"}), ({"M10_2_3_7", "", "", "Staffpayroll", "10"}), ({"M10_8_2", "12-2026", "", "Salaryattendance", "2"})}
+            Open(r(0), "CLReport")
+            AnswerDialog(#12/1/2026#, #12/31/2026#, r(1), r(2))
+            Dim viewer = Shell.WaitFor(Of gartaza.CrystalReport)().CrystalReportViewer1
+            Dim data = Shell.Run(Function() CType(viewer.ReportSource.GetType.GetField("Data", Flags).GetValue(viewer.ReportSource), DataSet))
+            Assert.Equal(CInt(r(4)), data.Tables(r(3)).Rows.Count)
+            Shell.CloseTabs()
+        Next
+        Open("M10_8_2", "CLReport")
+        AnswerDialog(#12/1/2026#, #12/31/2026#, "12-2026")
+        Dim crystal = Shell.WaitFor(Of gartaza.CrystalReport)()
+        Shell.Run(Sub() crystal.ConfigToolStripMenuItem.PerformClick())
+        Assert.Equal("M10_8_2", Shell.WaitFor(Of gartaza.GENERATE_REPORT)().txtReportID.Text)
+        Shell.CloseTabs()
+    End Sub
+
+    <Fact>
+    Public Sub ManualAndLedgerReportsShowTheRowsOfTheirQueries()
+        Shell.Login("LOCAL", "admin", "admin")
+        Shell.Launch(Function(h) h.BTN_Reports, "M10_1_2")
+        AnswerDialog(#12/1/2026#, #12/31/2026#, "RAVI STORES")
+        Assert.Equal({"01/12/2026|CREDIT|1050.0000|500.0000|550.0000", "15/12/2026|CREDIT|600.0000|0.0000|600.0000"}, Cells(Shell.WaitFor(Of gartaza.LOAD_REPORT)().ReportGrid))
+        Shell.CloseTabs()
+        Shell.Launch(Function(h) h.BTN_Reports, "M10_1_3")
+        AnswerDialog(#12/1/2026#, #12/31/2026#, "RAVI STORES")
+        Assert.Equal({"SI-1|Sales bill|1050.00|0.00", "BA-1|Received for SI-1|0.00|500.00", "SI-4|Sales bill|600.00|0.00"}, Cells(Shell.WaitFor(Of gartaza.LOAD_REPORT)().ReportGrid))
+        Shell.CloseTabs()
+    End Sub
+
+    ''' <summary>The files of the cups-pdf printer's folder (the PDF queue of printers.sh).</summary>
+    Private Shared Function Pdfs() As String()
+        Dim folder = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Return If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder), {})
+    End Function
+
+    ''' <summary>Waits for a PDF file that was not there before.</summary>
+    Private Shared Function NewPdf(before As String()) As String
+        For i = 1 To 300
+            Dim made = Pdfs().Except(before).ToArray
+            If made.Length > 0 AndAlso New IO.FileInfo(made(0)).Length > 0 Then Return made(0)
+            Thread.Sleep(100)
+        Next
+        Return ""
+    End Function
+
+    <Fact>
+    Public Sub GuiAndCuiReportsPrintToTheChosenPrinter()
+        Shell.Login("LOCAL", "admin", "admin")
+        Shell.Run(Sub() gartaza.My.Settings.PRINTER1 = "PDF")
+        Dim before = Pdfs()
+        Shell.Launch(Function(h) h.BTN_Reports, "M10_8_4")
+        AnswerDialog(Today, Today, "SI-1")
+        Assert.NotEqual("", NewPdf(before))
+        before = Pdfs()
+        Shell.Launch(Function(h) h.BTN_Reports, "M10_8_5")
+        AnswerDialog(#12/1/2026#, #12/31/2026#)
+        Dim preview = Shell.WaitFor(Of gartaza.DOS_PREVIEW)()
+        Assert.Contains("SI-4   15/12/2026 RAVI STORES    600", Shell.Run(Function() preview.Preview.Text))
+        Shell.Run(Sub() preview.PrintToolStripMenuItem.PerformClick())
+        Assert.NotEqual("", NewPdf(before))
         Shell.CloseTabs()
     End Sub
 End Class

@@ -5,7 +5,7 @@
 ''' and lays the rows out as fixed-width text pages: PaperWidth characters a line, PaperRows lines a
 ''' page, PaperMargin in characters and lines, each page headed by the report name and the column heads.
 ''' The preview shows the pages one under the other; Print prints them, one text line a sixth of an
-''' inch in a 10-a-inch monospace font, on General_Class.Report_Printer.
+''' inch in a 10-point monospace font, on General_Class.Report_Printer.
 ''' </summary>
 Public Class DOS_PREVIEW
     Inherits System.Windows.Forms.Form
@@ -90,11 +90,12 @@ Public Class DOS_PREVIEW
     End Sub
 
     Private Sub PrintDoc_PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles PrintDoc.PrintPage
-        Using PageFont As New Font(FontFamily.GenericMonospace, 12)
+        Using PageFont As New Font(FontFamily.GenericMonospace, 10)
+            e.Graphics.PageUnit = GraphicsUnit.Point
             Dim Y As Single = 0
             For Each Line As String In Pages(PrintedPages)
                 e.Graphics.DrawString(Line, PageFont, Brushes.Black, 0, Y)
-                Y += 100 / 6
+                Y += 12
             Next
         End Using
         PrintedPages += 1

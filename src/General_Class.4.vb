@@ -114,21 +114,24 @@ Partial Public Module General_Class
         Dim Done As Integer = 0, Page As Integer = 0
         AddHandler Doc.PrintPage, Sub(sender As Object, e As Printing.PrintPageEventArgs)
                                       Page += 1
-                                      Dim Area As Rectangle = e.MarginBounds, Y As Single = Area.Top
+                                      e.Graphics.PageUnit = GraphicsUnit.Point
+                                      Dim M As Rectangle = e.MarginBounds
+                                      Dim Area As New RectangleF(M.X * 0.72F, M.Y * 0.72F, M.Width * 0.72F, M.Height * 0.72F), Y As Single = Area.Top
                                       For Each Line As DataRow In Lines.Rows
                                           Dim ShowIn As String = Line("PShowIn").ToString
                                           If ShowIn = "All" OrElse (ShowIn = "First" AndAlso Page = 1) OrElse (ShowIn = "Middle" AndAlso Page > 1) Then Y = PrintLine(e.Graphics, Line, Area, Y)
                                       Next
-                                      Dim Body As New Font("Arial", 9), Head As New Font("Arial", 9, FontStyle.Bold)
-                                      Dim W As Single = CSng(Area.Width / Math.Max(Rows.Columns.Count, 1)), H As Single = Body.GetHeight(e.Graphics) + 2
+                                      Dim Body As New Font("Arial", 9), Head As New Font("Arial", 9, FontStyle.Bold), Cell As New StringFormat(StringFormatFlags.NoWrap)
+                                      Dim W As Single = CSng(Area.Width / Math.Max(Rows.Columns.Count, 1)), H As Single = Body.GetHeight(72) + 2
                                       For C As Integer = 0 To Rows.Columns.Count - 1
-                                          e.Graphics.DrawString(Rows.Columns(C).ColumnName, Head, Brushes.Black, New RectangleF(Area.Left + C * W, Y, W, H))
+                                          e.Graphics.DrawString(Rows.Columns(C).ColumnName, Head, Brushes.Black, New RectangleF(Area.Left + C * W, Y, W - 4, H), Cell)
                                       Next
                                       Y += H
                                       e.Graphics.DrawLine(Pens.Black, Area.Left, Y, Area.Right, Y)
+                                      Y += 3
                                       While Done < Rows.Rows.Count AndAlso Y + H <= Area.Bottom
                                           For C As Integer = 0 To Rows.Columns.Count - 1
-                                              e.Graphics.DrawString(Rows.Rows(Done)(C).ToString, Body, Brushes.Black, New RectangleF(Area.Left + C * W, Y, W, H))
+                                              e.Graphics.DrawString(Rows.Rows(Done)(C).ToString, Body, Brushes.Black, New RectangleF(Area.Left + C * W, Y, W - 4, H), Cell)
                                           Next
                                           Y += H : Done += 1
                                       End While
@@ -141,15 +144,15 @@ Partial Public Module General_Class
         Doc.Print()
     End Sub
 
-    ''' <summary>Draws one Report_ConfigPrint line at Y across Area; gives the Y below it.</summary>
-    Private Function PrintLine(ByVal G As Graphics, ByVal Line As DataRow, ByVal Area As Rectangle, ByVal Y As Single) As Single
+    ''' <summary>Draws one Report_ConfigPrint line at Y across Area (in points); gives the Y below it.</summary>
+    Private Function PrintLine(ByVal G As Graphics, ByVal Line As DataRow, ByVal Area As RectangleF, ByVal Y As Single) As Single
         Dim Parts() As String = (Line("PFont").ToString & ",,").Split(","c)
         Dim LineFont As New Font(If(Parts(0) = "", "Arial", Parts(0)), CSng(If(Val(Parts(1)) > 0, Val(Parts(1)), 9)), CType(Val(Parts(2)), FontStyle))
-        Dim Box As New RectangleF(Area.Left, Y, Area.Width, Math.Max(CSng(Val(Line("PHeight").ToString)), LineFont.GetHeight(G)))
-        Dim Format As New StringFormat With {.LineAlignment = StringAlignment.Center}
-        Format.Alignment = CType(Math.Min(Val(Line("PAlign").ToString), 2), StringAlignment)
+        Dim Box As New RectangleF(Area.Left, Y, Area.Width, Math.Max(CSng(Val(Line("PHeight").ToString)), LineFont.GetHeight(72)))
+        Dim Text As String = Line("PHeaderText").ToString.Replace(ChrW(&H986), "'")
+        Dim Free As Single = Area.Width - G.MeasureString(Text, LineFont).Width
         G.FillRectangle(New SolidBrush(Color.FromArgb(CInt(Line("PBackcolor")))), Box)
-        G.DrawString(Line("PHeaderText").ToString.Replace(ChrW(&H986), "'"), LineFont, New SolidBrush(Color.FromArgb(CInt(Line("PForecolor")))), Box, Format)
+        G.DrawString(Text, LineFont, New SolidBrush(Color.FromArgb(CInt(Line("PForecolor")))), Area.Left + CSng(Free * Math.Min(Val(Line("PAlign").ToString), 2) / 2), Y + (Box.Height - LineFont.GetHeight(72)) / 2)
         Return Box.Bottom
     End Function
 End Module

@@ -284,21 +284,21 @@ ErrHand:
         Dtt.TableName = "Menu_Settings"
         DS.Merge(Dtt)
         ' In the five free-text columns, the character in Replace is written out as the token
-        ' "#@~@#". GetQuery removes that token on import.
-        Dtt = Get_Datatable("SELECT REPORTID,REPORTNAME,OP1,GATE,OP2,FUN,OP3,FUNORG1,TABLES,FIELDS,FUNORG2,OP,Replace(VALUE,'আ','#@~@#') As VALUE,CL1,CL2,CL3 FROM Report_ConfigCondition  Where ReportID='" & REPORTID & "'")
+        ' "#@~@#". GetQuery turns that token back into the character on import.
+        Dtt = Get_Datatable("SELECT REPORTID,REPORTNAME,OP1,GATE,OP2,FUN,OP3,FUNORG1,TABLES,FIELDS,FUNORG2,OP,Replace(VALUE,N'আ','#@~@#') As VALUE,CL1,CL2,CL3 FROM Report_ConfigCondition  Where ReportID='" & REPORTID & "'")
         Dtt.TableName = "Report_ConfigCondition"
         DS.Merge(Dtt)
         ' The Convert to nvarchar(4000) means at most 4000 characters of QUERY are exported.
-        Dtt = Get_Datatable("SELECT REPORTID,REPORTNAME,BASETABLE,MASTERTABLE,Replace(Convert(nvarchar(4000),QUERY),'আ','#@~@#') As QUERY,CONDITION,SHOWDIALOG FROM Report_ConfigQuery  Where ReportID='" & REPORTID & "'")
+        Dtt = Get_Datatable("SELECT REPORTID,REPORTNAME,BASETABLE,MASTERTABLE,Replace(Convert(nvarchar(4000),QUERY),N'আ','#@~@#') As QUERY,CONDITION,SHOWDIALOG FROM Report_ConfigQuery  Where ReportID='" & REPORTID & "'")
         Dtt.TableName = "Report_ConfigQuery"
         DS.Merge(Dtt)
-        Dtt = Get_Datatable("SELECT REPORTID,REPORTNAME,FTTDIALOG,FTTTABLENAME,FTTFIELDNAME,Replace(FTTFIELDLIST,'আ','#@~@#') As FTTFIELDLIST,Replace(FTTCONDITION,'আ','#@~@#') As FTTCONDITION,FTTFILTER,FTDIALOG,AGEDIALOG FROM Report_ConfigDialog  Where ReportID='" & REPORTID & "'")
+        Dtt = Get_Datatable("SELECT REPORTID,REPORTNAME,FTTDIALOG,FTTTABLENAME,FTTFIELDNAME,Replace(FTTFIELDLIST,N'আ','#@~@#') As FTTFIELDLIST,Replace(FTTCONDITION,N'আ','#@~@#') As FTTCONDITION,FTTFILTER,FTDIALOG,AGEDIALOG FROM Report_ConfigDialog  Where ReportID='" & REPORTID & "'")
         Dtt.TableName = "Report_ConfigDialog"
         DS.Merge(Dtt)
         Dtt = Get_Datatable("SELECT REPORTID,REPORTNAME,POrder,PHeaderText,PFont,PAlign,PHeight,PDisplay,PShowIn FROM Report_ConfigPrint  Where ReportID='" & REPORTID & "'")
         Dtt.TableName = "Report_ConfigPrint"
         DS.Merge(Dtt)
-        Dtt = Get_Datatable("SELECT REPORTID,REPORTNAME,RNo,HeaderText,TableName,FieldName,MTable,RField,SField,MTable1,RField1,SField1,MTable2,RField2,SField2,MTable3,RField3,SField3,Aggregate,GroupBy,OrderBy,Prefix,Suffix,Total,Hide,Wrap,Replacechar,ColumnType,NoOfDecimal,DateFormat,FooderText,Formula,FormulaType,Replace(FormulaExpression,'আ','#@~@#') As FormulaExpression,Font,BackColor,ForeColor,Align,Width,RepairTotal From Report_ConfigReport Where ReportID='" & REPORTID & "'")
+        Dtt = Get_Datatable("SELECT REPORTID,REPORTNAME,RNo,HeaderText,TableName,FieldName,MTable,RField,SField,MTable1,RField1,SField1,MTable2,RField2,SField2,MTable3,RField3,SField3,Aggregate,GroupBy,OrderBy,Prefix,Suffix,Total,Hide,Wrap,Replacechar,ColumnType,NoOfDecimal,DateFormat,FooderText,Formula,FormulaType,Replace(FormulaExpression,N'আ','#@~@#') As FormulaExpression,Font,BackColor,ForeColor,Align,Width,RepairTotal From Report_ConfigReport Where ReportID='" & REPORTID & "'")
         Dtt.TableName = "Report_ConfigReport"
         DS.Merge(Dtt)
         ' The file is written without a schema. On import every column is read as text. A column
@@ -349,7 +349,7 @@ ErrHand:
                 NewReportID = ReportID
                 DeleteReport(ReportID)
             End If
-            If New_Reporttype = 6 Or New_Reporttype = 7 Or New_Reporttype = 2 Then
+            If New_Reporttype = "SubOridianate" Or New_Reporttype = "Coordinate" Or New_Reporttype = "Replace" Then
                 For M As Integer = 0 To QueryList.Count - 1
                     ' The placeholders are filled after GetQuery escaped the values, so the name
                     ' must be escaped here. Any literal "#reportid#" or "#reportname#" text in the
@@ -397,9 +397,9 @@ ErrHand:
                     Val = "#" & FN.ToLower & "#"
                 End If
                 If FN = "VALUE" Or FN = "QUERY" Or FN = "FTTFIELDLIST" Or FN = "FTTCONDITION" Or FN = "FormulaExpression" Then
-                    Val = Replace(Val, "#@~@#", "")
+                    Val = Replace(Val, "#@~@#", "আ")
                 End If
-                VALUE += ",'" & Replace(Val, "'", "''") & "'"
+                VALUE += ",N'" & Replace(Val, "'", "''") & "'"
             Next
             ' Table and column names come from the file and are bracket-quoted. A table with no
             ' rows yields an empty string.

@@ -144,4 +144,67 @@ Public Class Issue10Tests
         Assert.NotEqual("", NewPdf(before))
         Shell.CloseTabs()
     End Sub
+
+    Private Shared Sub Pick(manager As gartaza.MANAGE_REPORT, id As String)
+        Shell.Run(Sub() manager.TreeView1.SelectedNode = manager.TreeView1.Nodes.Find(id, True).Single)
+    End Sub
+
+    Private Shared Sub NameTheReport(name As String, sibling As Boolean)
+        Dim d = Shell.WaitFor(Of gartaza.MANGAREPORT_DIALOG)()
+        Shell.Run(Sub()
+                      d.ReportName.Text = name
+                      If sibling Then d.RCo.Checked = True Else d.RSub.Checked = True
+                      d.OK_Button.PerformClick()
+                  End Sub)
+        Thread.Sleep(500)
+    End Sub
+
+    Private Shared Function Query(id As String) As String
+        Return Shell.Run(Function() gartaza.SingleString("SELECT QUERY FROM Report_ConfigQuery WHERE REPORTID='" & id & "'"))
+    End Function
+
+    <Fact>
+    Public Sub ManagerCopiesExportsImportsAndDeletesReportsKeepingTheirQuotes()
+        Dim main = Shell.MainWindow()
+        Shell.Login("LOCAL", "admin", "admin")
+        Shell.Run(Sub() main.MAIN_MENU_CLICK(New ToolStripMenuItem With {.Name = "M2_5_7"}, EventArgs.Empty))
+        Dim manager = Shell.WaitFor(Of gartaza.MANAGE_REPORT)()
+        Pick(manager, "M10_8_3")
+        Shell.Run(Sub() Shell.Click(manager.BTN_COPY))
+        Shell.Post(Sub() Shell.Click(manager.BTN_PASTE))
+        NameTheReport("SALES COPY", True)
+        Assert.Equal("Report Created Successfully", Shell.LastMessage())
+        Shell.Run(Sub() Shell.Click(manager.BTN_LOAD))
+        Dim copy = Shell.Run(Function() manager.TreeView1.Nodes.Find("M10_8_6", True).Single.Text)
+        Assert.Equal("SALES COPY", copy)
+        Assert.Equal(Query("M10_8_3"), Query("M10_8_6"))
+
+        Dim file = IO.Path.GetTempFileName() & ".xml"
+        Pick(manager, "M10_8_6")
+        Shell.Post(Sub() Shell.Click(manager.BTN_EXPORT))
+        ChooseFile(file)
+        Thread.Sleep(500)
+        Assert.Equal("Export Successfully", Shell.LastMessage())
+        Pick(manager, "M10_8")
+        Shell.Post(Sub() Shell.Click(manager.BTN_IMPORT))
+        ChooseFile(file)
+        NameTheReport("SALES IMPORTED", False)
+        Assert.Equal("Report Created Sucessfully", Shell.LastMessage())
+        Assert.Contains(ChrW(&H986) & "Total" & ChrW(&H986), Query("M10_8_7"))
+        Assert.Equal(Query("M10_8_3"), Query("M10_8_7"))
+        Shell.Run(Sub() Shell.Click(manager.BTN_LOAD))
+
+        For Each password In {"4321", "1234"}
+            Pick(manager, "M10_8_7")
+            Shell.Post(Sub() Shell.Click(manager.BTN_DELETE))
+            Dim gate = Shell.WaitFor(Of gartaza.PASSWORDFORM)()
+            Shell.Run(Sub()
+                          gate.TextBox1.Text = password
+                          gate.OK_Button.PerformClick()
+                      End Sub)
+            Thread.Sleep(500)
+            Assert.Equal(If(password = "1234", 0, 1), Shell.Run(Function() gartaza.SingleInteger("SELECT COUNT(*) FROM Menu_Settings WHERE REPORTID='M10_8_7'")))
+        Next
+        Shell.CloseTabs()
+    End Sub
 End Class

@@ -256,6 +256,7 @@ Partial Public Class GENERATE_REPORT
             SaveInfor = General_Class.Cmd_Execute("Update  Report_ConfigQuery Set REPORTID='" & SqlText(REPORTID) & "',REPORTNAME='" & SqlText(REPORTNAME) & "',DIALOGQUERY=N'" & Fields & "' Where REPORTID='" & SqlText(REPORTID) & "'")
         End If
         If SaveInfor = True Then
+            DGrid.Rows.Clear()
             LoadDialog()
             MsgBox("Data Stored,Successfully")
         Else

@@ -207,4 +207,77 @@ Public Class Issue10Tests
         Next
         Shell.CloseTabs()
     End Sub
+
+    ''' <summary>Opens the designer for a new report id as a user does: the report's tab, then its Config item.</summary>
+    Private Shared Function Designer(id As String) As gartaza.GENERATE_REPORT
+        Shell.Run(Sub()
+                      gartaza.Cmd_Execute("INSERT INTO Menu_Settings (REPORTID,REPORTNAME,HEADERTEXT,CLICK,VISIBLITY) VALUES ('" & id & "','TEST','TEST','MENUCLICK',1)")
+                      gartaza.Cmd_Execute("INSERT INTO Report_ConfigReport (RNo,REPORTNAME,REPORTID,TableName,FieldName,HeaderText,ColumnType,Width) SELECT RNo,'TEST','" & id & "',TableName,FieldName,HeaderText,ColumnType,Width FROM Report_ConfigReport WHERE REPORTID='M10_1_1'")
+                  End Sub)
+        Shell.Launch(Function(h) h.BTN_Reports, id)
+        Dim report = Shell.WaitFor(Of gartaza.LOAD_REPORT)()
+        Shell.Run(Sub() report.ConfigToolStripMenuItem.PerformClick())
+        Return Shell.WaitFor(Of gartaza.GENERATE_REPORT)()
+    End Function
+
+    Private Shared Function Columns(g As gartaza.GENERATE_REPORT) As String
+        Return Shell.Run(Function() String.Join(",", g.Tree_View.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text)))
+    End Function
+
+    <Fact>
+    Public Sub DesignerReordersAndDeletesColumns()
+        Shell.Login("LOCAL", "admin", "admin")
+        Dim g = Designer("M10_1_8")
+        Dim choose = Sub(text As String) Shell.Run(Sub() g.Tree_View.SelectedNode = g.Tree_View.Nodes(0).Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = text))
+        choose("1-City")
+        Shell.Run(Sub() g.MoveDown.PerformClick())
+        Assert.Equal("0-CustomerName,1-Phone,2-City,3-GroupName", Columns(g))
+        choose("1-Phone")
+        Shell.Answers.Enqueue(DialogResult.Yes)
+        Shell.Post(Sub() g.TSDelete.PerformClick())
+        Thread.Sleep(1500)
+        Assert.Equal("Phone Deleted!", Shell.LastMessage())
+        Assert.Equal("0-CustomerName,1-City,2-GroupName", Columns(g))
+        Shell.CloseTabs()
+    End Sub
+
+    <Fact>
+    Public Sub DesignerStoresDialogHeaderFooterManualQueryAndExportsForTheManager()
+        Shell.Login("LOCAL", "admin", "admin")
+        Dim g = Designer("M10_1_9")
+        Shell.Run(Sub()
+                      g.DGrid.Rows(3).Cells(2).Value = "Party"
+                      g.DGrid.Rows(3).Cells(3).Value = "1"
+                      Shell.Click(g.btnDialogsave)
+                  End Sub)
+        Assert.Equal(12, Shell.Run(Function() g.DGrid.Rows.Count))
+        Assert.Contains("textname1" & ChrW(14) & ChrW(14) & "Party" & ChrW(14) & "1", Shell.Run(Function() gartaza.SingleString("SELECT DIALOGQUERY FROM Report_ConfigQuery WHERE REPORTID='M10_1_9'")))
+        Shell.Run(Sub()
+                      Dim row = g.PRINTGRID.Rows(g.PRINTGRID.Rows.Add())
+                      row.Cells("POrder").Value = 1 : row.Cells("PHeaderText").Value = "Ravi's list" : row.Cells("PShowIn").Value = "First"
+                      Shell.Click(g.BTN_PRINTSAVE)
+                  End Sub)
+        Assert.Equal("Stored Successfully", Shell.LastMessage())
+        Assert.Equal("Ravi" & ChrW(&H986) & "s list", Shell.Run(Function() gartaza.SingleString("SELECT PHeaderText FROM Report_ConfigPrint WHERE REPORTID='M10_1_9'")))
+        For Each q In {"SELECT Nme FROM Master_Account", "SELECT Name FROM Master_Account WHERE City=#textname1#"}
+            Shell.Run(Sub()
+                          g.CBOManual.Text = "Manual"
+                          g.ManualQueryTxt.Text = q
+                          Shell.Click(g.BTN_ManualQueryGenerate)
+                      End Sub)
+            Assert.Equal(If(q.Contains("Nme"), "Invalid column name 'Nme'.", "DATA STORED SUCCESSFULLY"), Shell.LastMessage().Split(ChrW(10))(0))
+        Next
+        Assert.Equal("SELECT Name FROM Master_Account WHERE City=#textname1#", Shell.Run(Function() gartaza.SingleString("SELECT MANUALQUERY FROM Report_ConfigQuery WHERE MANUAL='Manual' AND REPORTID='M10_1_9'")))
+
+        Dim file = IO.Path.GetTempFileName() & ".xml"
+        Shell.Post(Sub() g.BTNExport.PerformClick())
+        ChooseFile(file)
+        Thread.Sleep(500)
+        Assert.Equal("Export Successfully", Shell.LastMessage())
+        Dim exported As New DataSet
+        exported.ReadXml(file)
+        Assert.Equal({"Report_ConfigPrint", "Report_ConfigQuery", "Report_ConfigReport", "Menu_Settings"}, exported.Tables.Cast(Of DataTable).Select(Function(t) t.TableName).ToArray)
+        Assert.Equal(4, exported.Tables("Report_ConfigReport").Rows.Count)
+        Shell.CloseTabs()
+    End Sub
 End Class

@@ -2,10 +2,11 @@
 ''' Tab page of a text-mode (CUI) report (MAINFORM.MENUCLICK, report kind "CUIReport"): MAINFORM sets
 ''' MANUALQUERY (to the report kind), ReportID and ReportName. It runs the report's
 ''' Report_ConfigQuery.MANUALQUERY through General_Class.Run_Report (REPORT_DIALOG asks its values)
-''' and lays the rows out as fixed-width text pages: PaperWidth characters a line, PaperRows lines a
-''' page, PaperMargin in characters and lines, each page headed by the report name and the column heads.
-''' The preview shows the pages one under the other; Print prints them, one text line a sixth of an
-''' inch in a 10-point monospace font, on General_Class.Report_Printer.
+''' and lays the rows out as fixed-width text pages by the page values of CUI_Voucher (the layout
+''' sheets its Config item opens): paper width in characters, rows a page, margins in characters and
+''' lines; each page is headed by the report name and the column heads. The preview shows the pages
+''' one under the other; Print prints them, one text line a sixth of an inch in a 10-point monospace
+''' font, on the sheet's printer or else General_Class.Report_Printer.
 ''' </summary>
 Public Class DOS_PREVIEW
     Inherits System.Windows.Forms.Form
@@ -13,9 +14,6 @@ Public Class DOS_PREVIEW
     Public MANUALQUERY As String = ""
     Public ReportID As String = ""
     Public ReportName As String = ""
-    Public PaperWidth As Integer = 80
-    Public PaperRows As Integer = 66
-    Public PaperMargin As New Padding(2, 1, 2, 1)
     ''' <summary>The laid-out pages, each of PaperRows lines.</summary>
     Public ReadOnly Pages As New List(Of List(Of String))
     Private Rows As New DataTable
@@ -50,6 +48,8 @@ Public Class DOS_PREVIEW
 
     ''' <summary>Lays the rows out again as pages with the current paper values and shows them.</summary>
     Public Sub LayoutPages()
+        Dim PaperWidth As Integer = CUI_Voucher._PPaperSize.Width, PaperRows As Integer = CInt(Val(CUI_Voucher._PPaperRows))
+        Dim PaperMargin As Padding = CUI_Voucher._PMargin
         Dim Widths As New List(Of Integer)
         For Each Column As DataColumn In Rows.Columns
             Dim Width As Integer = Column.ColumnName.Length
@@ -80,11 +80,12 @@ Public Class DOS_PREVIEW
             Pages.Add(Page)
         Loop While Done < Rows.Rows.Count
         Preview.Text = String.Join(vbCrLf & New String("="c, PaperWidth) & vbCrLf, Pages.Select(Function(P) String.Join(vbCrLf, P.Select(Function(L) L.TrimEnd))))
+        Preview.Select(0, 0)
     End Sub
 
     Private Sub Print_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintToolStripMenuItem.Click
         PrintDoc.DocumentName = ReportName
-        PrintDoc.PrinterSettings.PrinterName = Report_Printer()
+        PrintDoc.PrinterSettings.PrinterName = If(CUI_Voucher._PPrinterName <> "", CUI_Voucher._PPrinterName, Report_Printer())
         PrintedPages = 0
         PrintDoc.Print()
     End Sub
@@ -103,10 +104,8 @@ Public Class DOS_PREVIEW
     End Sub
 
     Private Sub Config_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ConfigToolStripMenuItem.Click
-        Dim g As New GENERATE_REPORT
-        g.REPORTNAME = ReportName
-        g.REPORTID = ReportID
-        g.Text = g.REPORTNAME
-        MAINFORM.MDITAB.TabPages.Add(g)
+        CUI_Voucher._PBillName = ReportName
+        CUI_Voucher._PBillID = ReportID
+        MAINFORM.MDITAB.TabPages.Add(New CUI_Voucher With {.Preview = Me})
     End Sub
 End Class

@@ -21,14 +21,16 @@ Public Class DOS_PREVIEW
     Friend WithEvents TITLELabel As New Label With {.Dock = DockStyle.Top, .Height = 32, .TextAlign = ContentAlignment.MiddleLeft,
         .Font = New Font("Microsoft Sans Serif", 9.75!, FontStyle.Bold)}
     Friend WithEvents Preview As New TextBox With {.Dock = DockStyle.Fill, .Multiline = True, .ReadOnly = True, .WordWrap = False,
-        .ScrollBars = ScrollBars.Both, .BackColor = Color.White, .Font = New Font(FontFamily.GenericMonospace, 10), .ContextMenuStrip = New ContextMenuStrip}
+        .ScrollBars = ScrollBars.Both, .BackColor = Color.White, .Font = New Font(FontFamily.GenericMonospace, 10)}
     Friend WithEvents PrintToolStripMenuItem As New ToolStripMenuItem("Print")
     Friend WithEvents ConfigToolStripMenuItem As New ToolStripMenuItem("Config")
     Friend WithEvents PrintDoc As New Printing.PrintDocument
 
     Public Sub New()
-        Preview.ContextMenuStrip.Items.AddRange(New ToolStripItem() {PrintToolStripMenuItem, ConfigToolStripMenuItem})
+        Dim Menu As New MenuStrip With {.Dock = DockStyle.Top}
+        Menu.Items.AddRange(New ToolStripItem() {PrintToolStripMenuItem, ConfigToolStripMenuItem})
         Controls.Add(Preview)
+        Controls.Add(Menu)
         Controls.Add(TITLELabel)
     End Sub
 

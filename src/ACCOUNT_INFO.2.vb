@@ -225,6 +225,7 @@ Partial Public Class ACCOUNT_INFO
                          & "',N'" & SqlText(PartyTypeTxt.Text) _
                          & "',N'" & SqlText(PartyTypeTxt.Tag) _
                          & "'," & DOB & ",'" & Val(DuedaysTxt.Text) & "')")
+                    If qur = True Then IDTxt.Text = SingleInteger("SELECT @@IDENTITY", False)
 
                 End If
                 ' The follow-up writes and the OK result happen only when the main statement

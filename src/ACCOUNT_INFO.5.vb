@@ -159,6 +159,7 @@ Partial Public Class ACCOUNT_INFO
         ' Clear disables the export buttons, and the ENABLE call after it turns them back on.
         Clear(NameData)
         ENABLE()
+        NewMode()
         NameTxt.Focus()
         ' The group picker stays locked for a new account, even though ENABLE just turned it on.
         GroupNameTxt.Enabled = False

@@ -1,6 +1,7 @@
 #!/usr/bin/env bash
 # Sourced by run.sh and test.sh: builds what is asked, gives a display (Xvfb where none is set)
-# and starts the SQL Server stand-in, creating the company database when the data folder has none.
+# and starts the SQL Server stand-in, creating the company database when the data folder has none,
+# and the SMS gateway stand-in.
 set -e
 cd "$(dirname "${BASH_SOURCE[0]}")"
 export MONO_IOMAP=all
@@ -18,4 +19,9 @@ if ! { [ -f build/sqlserver.pid ] && kill -0 "$(cat build/sqlserver.pid)" 2>/dev
   mono build/sqlserver/SqlServer.exe > build/sqlserver.log 2>&1 &
   echo $! > build/sqlserver.pid
   for i in $(seq 50); do grep -q listening build/sqlserver.log && break; sleep 0.2; done
+fi
+dotnet build stubs/SmsGateway/SmsGateway.vbproj -nologo -v q
+if ! { [ -f build/smsgateway.pid ] && kill -0 "$(cat build/smsgateway.pid)" 2>/dev/null; }; then
+  mono build/smsgateway/SmsGateway.exe > build/smsgateway.log 2>&1 &
+  echo $! > build/smsgateway.pid
 fi

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Pictures and documents kept in image columns (the photo, resume and proof files of
 ''' ACCOUNT_INFO and ACCOUNT_INFO_DETAILED, the account photo of MASTER_ACCOUNT_II and the product
-''' photo of PRODUCT_INFO), and the SMS hook of the account windows.
+''' photo of PRODUCT_INFO), and the SMS of the account windows.
 ''' </summary>
 Partial Public Module General_Class
 
@@ -51,9 +51,35 @@ Partial Public Module General_Class
     End Sub
 
     ''' <summary>
-    ''' Sends the SMS of a window (ModuleName, e.g. "MASTER_ACCOUNT") of the given Kind about the
-    ''' record ID. No SMS gateway is set up yet, so nothing is sent.
+    ''' Sends the SMS of a window (ModuleName "MASTER_ACCOUNT": the account browser's Send Sms and the
+    ''' account editor) about the account ID: its name and balance, to its Phone1, through the SMS
+    ''' gateway at My.Settings.SmsGateway (an HTTP POST of the fields "to" and "text"). Kind names a
+    ''' message kind; "None" is the plain balance message. The user is told whether it went.
     ''' </summary>
     Public Sub Send_sms(ByVal ModuleName As String, ByVal Kind As String, ByVal ID As String)
+        Dim Name As String = "", Phone As String = "", Balance As Decimal = 0
+        Try
+            Using Cmd As New SqlCommand("SELECT Name, Phone1, Balance FROM Master_Account WHERE ID=@ID", Con_Open)
+                Cmd.Parameters.AddWithValue("@ID", CInt(Val(ID)))
+                Using Reader As SqlDataReader = Cmd.ExecuteReader()
+                    If Reader.Read() Then
+                        Name = Convert.ToString(Reader("Name"))
+                        Phone = Convert.ToString(Reader("Phone1")).Trim
+                        If Not IsDBNull(Reader("Balance")) Then Balance = CDec(Reader("Balance"))
+                    End If
+                End Using
+            End Using
+            If Phone = "" Then
+                MsgBox("No phone number for " & If(Name = "", "this account", Name) & "; no SMS sent.", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
+            Dim Message As String = "Dear " & Name & ", your balance is " & Balance.ToString("0.00")
+            Using Client As New Net.WebClient
+                Client.UploadValues(My.Settings.SmsGateway, New Specialized.NameValueCollection From {{"to", Phone}, {"text", Message}})
+            End Using
+            MsgBox("SMS sent to " & Phone, MsgBoxStyle.Information)
+        Catch ex As Exception
+            MsgBox("The SMS could not be sent: " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 End Module

@@ -250,12 +250,12 @@ Partial Public Class ACCOUNT_INFO
     End Sub
 
     ''' <summary>A caption label, sized to its text.</summary>
-    Private Shared Function ViewCaption(ByVal Name As String, ByVal Text As String) As Label
+    Friend Shared Function ViewCaption(ByVal Name As String, ByVal Text As String) As Label
         Return New Label With {.Name = Name, .Text = Text, .AutoSize = True, .Anchor = AnchorStyles.Left}
     End Function
 
     ''' <summary>A label that shows a value (starting empty), framed like a read-only box.</summary>
-    Private Shared Function ViewValue(ByVal Name As String) As Label
+    Friend Shared Function ViewValue(ByVal Name As String) As Label
         Return New Label With {.Name = Name, .Text = "", .BorderStyle = Windows.Forms.BorderStyle.FixedSingle, .TextAlign = ContentAlignment.MiddleLeft, .AutoEllipsis = True, .Height = 22}
     End Function
 
@@ -263,7 +263,7 @@ Partial Public Class ACCOUNT_INFO
     ''' A table of caption/field pairs, Width wide: each caption column is as wide as given, the field
     ''' columns share the rest (one pair per row for one width, two pairs for two widths).
     ''' </summary>
-    Private Shared Function ViewTable(ByVal Name As String, ByVal Width As Integer, ByVal ParamArray CaptionWidths() As Integer) As TableLayoutPanel
+    Friend Shared Function ViewTable(ByVal Name As String, ByVal Width As Integer, ByVal ParamArray CaptionWidths() As Integer) As TableLayoutPanel
         Dim Table As New TableLayoutPanel With {.Name = Name, .Width = Width, .ColumnCount = CaptionWidths.Length * 2}
         For Each CaptionWidth As Integer In CaptionWidths
             Table.ColumnStyles.Add(New ColumnStyle(SizeType.Absolute, CaptionWidth))
@@ -273,7 +273,7 @@ Partial Public Class ACCOUNT_INFO
     End Function
 
     ''' <summary>Adds a row to Table with Cells in its columns; fields stretch across their column.</summary>
-    Private Shared Sub ViewRow(ByVal Table As TableLayoutPanel, ByVal ParamArray Cells() As Control)
+    Friend Shared Sub ViewRow(ByVal Table As TableLayoutPanel, ByVal ParamArray Cells() As Control)
         Table.RowCount += 1
         Table.RowStyles.Add(New RowStyle(SizeType.Absolute, ViewRowHeight))
         Table.Height = Table.RowCount * ViewRowHeight
@@ -287,7 +287,7 @@ Partial Public Class ACCOUNT_INFO
     End Sub
 
     ''' <summary>Puts the tables one under another inside Box and makes Box as tall as they are.</summary>
-    Private Shared Sub ViewBox(ByVal Box As GroupBox, ByVal ParamArray Tables() As TableLayoutPanel)
+    Friend Shared Sub ViewBox(ByVal Box As GroupBox, ByVal ParamArray Tables() As TableLayoutPanel)
         Dim Top As Integer = 20
         For Each Table As TableLayoutPanel In Tables
             Table.Location = New Point(6, Top)

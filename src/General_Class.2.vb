@@ -56,4 +56,18 @@ Partial Public Module General_Class
     ''' </summary>
     Public Sub Send_sms(ByVal ModuleName As String, ByVal Kind As String, ByVal ID As String)
     End Sub
+
+    ''' <summary>
+    ''' Opens the account editor ACCOUNT_INFO on account ID (0: a new account of PartyType/AccountType,
+    ''' its name proposed as Name) and, when it is saved, writes the account's name and ID into
+    ''' Target.Text and Target.Tag (PRODUCT_INFO_II's supplier F5). Issue 6 writes the account jobs;
+    ''' this is the plainest form its caller needs until then.
+    ''' </summary>
+    Public Sub EDIT_ACCOUNT(ByVal Target As Control, ByVal ID As Integer, ByVal PartyType As String, ByVal AccountType As Integer, ByVal Name As String)
+        Using OBJ As New ACCOUNT_INFO
+            OBJ.IDTxt.Text = ID : OBJ.PartyTypeTxt.Text = PartyType : OBJ.PartyTypeTxt.Tag = AccountType
+            AddHandler OBJ.Shown, Sub() If OBJ.NameTxt.Text = "" Then OBJ.NameTxt.Text = Name
+            If OBJ.ShowDialog = DialogResult.OK Then Target.Text = OBJ.NameTxt.Text : Target.Tag = OBJ.IDTxt.Text
+        End Using
+    End Sub
 End Module

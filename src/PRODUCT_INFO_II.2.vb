@@ -117,13 +117,13 @@ Partial Public Class PRODUCT_INFO_II
             NameTxt.Focus()
             Return False
         End If
-        If MAINFORM.GENERAL_OPTIONS_1("NOTDUPLICATEBARCODE") = 1 Then
+        If MAINFORM.GENERAL_OPTIONS_1("NOTDUPLICATESHORTNAME") = 1 Then
             If SingleInteger("SELECT COUNT(*) FROM MASTER_PRODUCT WHERE ID<>'" & Replace(IDTxt.Text, "'", "''") & "' AND ShortName='" & Replace(ShortNameTxt.Text, "'", "''") & "'", False) > 0 Then
                 MsgBox("Already Exist,Change ShortName", MsgBoxStyle.Exclamation)
                 Return False
             End If
         End If
-        If MAINFORM.GENERAL_OPTIONS_1("NOTDUPLICATESHORTNAME") = 1 Then
+        If MAINFORM.GENERAL_OPTIONS_1("NOTDUPLICATEBARCODE") = 1 Then
 
             ' Blank barcodes skip the check, so any number of products may have no barcode.
             If BarcodeTxt.Text <> "" Then

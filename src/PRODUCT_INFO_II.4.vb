@@ -254,7 +254,7 @@ Partial Public Class PRODUCT_INFO_II
 
             End Try
 
-            DGV.Hide()
+            dgvsearch.Tag = DGV.CurrentCell.ColumnIndex & "," & DGV.CurrentCell.RowIndex
             dgvsearch.Location = New Point(DGV.Location.X + W, DGV.Location.Y + HT)
             dgvsearch.Width = DGV.Columns(DGV.CurrentCell.ColumnIndex).Width
         Catch ex As Exception

@@ -60,8 +60,9 @@ Public Class MASTER_PRODUCT_II
             DA.Fill(DT)
         End Using
         DGV.DataSource = DT
-        For Each Col As String In {"ID", "Image", "OpeningStock", "Purchase", "PurchaseReturn", "Sales", "SalesReturn"}
-            DGV.Columns(Col).Visible = False
+        ' Mono makes no column for the Image bytes; the preview reads them from the bound row.
+        For Each Col As DataGridViewColumn In DGV.Columns
+            Col.Visible = Array.IndexOf({"ID", "Image", "OpeningStock", "Purchase", "PurchaseReturn", "Sales", "SalesReturn"}, Col.Name) < 0
         Next
         DGV.Columns("Name").FillWeight = 250
     End Sub
@@ -78,13 +79,13 @@ Public Class MASTER_PRODUCT_II
             SEARCHTXT.Tag = 0 : MPID.Text = "ID" : MPName.Text = "" : BTN_Image.BackgroundImage = Nothing : BTN_Image.Text = ""
             Exit Sub
         End If
-        Dim Row As DataGridViewRow = DGV.CurrentRow
-        SEARCHTXT.Tag = Row.Cells("ID").Value
-        MPID.Text = Row.Cells("ID").Value : MPName.Text = Row.Cells("Name").Value : MPGroup.Text = Row.Cells("GroupName").Value
+        Dim Row As DataRowView = CType(DGV.CurrentRow.DataBoundItem, DataRowView)
+        SEARCHTXT.Tag = Row("ID")
+        MPID.Text = Row("ID") : MPName.Text = Row("Name") : MPGroup.Text = Row("GroupName")
         BTN_Image.Text = MPName.Text
-        BTN_Image.BackgroundImage = Get_Image(Row.Cells("Image").Value)
+        BTN_Image.BackgroundImage = Get_Image(Row("Image"))
         For i As Integer = 0 To tdgv.Rows.Count - 1
-            tdgv.Rows(i).Cells(1).Value = Row.Cells(tdgv.Rows(i).Cells(0).Value).Value
+            tdgv.Rows(i).Cells(1).Value = Row(tdgv.Rows(i).Cells(0).Value)
         Next
     End Sub
 
@@ -153,7 +154,7 @@ Public Class MASTER_PRODUCT_II
         ListProducts("Parent=@Value", Group)
         MPGroup.Text = Group
         For Each Row As DataGridViewRow In DGV.Rows
-            If Row.Cells("Name").Value = Selected Then DGV.CurrentCell = Row.Cells("Name")
+            If CType(Row.DataBoundItem, DataRowView)("Name") = Selected Then DGV.CurrentCell = Row.Cells("Name")
         Next
         SetData()
         SEARCHTXT.Focus()

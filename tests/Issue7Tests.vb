@@ -1,4 +1,10 @@
 Public Class Issue7Tests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Shell.CloseTabs()
+    End Sub
+
     ''' <summary>Types Text into a cell of Grid as a user does (begin edit, type, leave the cell).</summary>
     Private Shared Sub Type(grid As DataGridView, row As Integer, column As String, text As String)
         grid.CurrentCell = grid.Rows(row).Cells(column)
@@ -15,6 +21,18 @@ Public Class Issue7Tests
         Else
             GetType(Control).GetMethod("OnKeyDown", flags).Invoke(control, {New KeyEventArgs(k)})
         End If
+    End Sub
+
+    ''' <summary>Types Text into the lookup dialog once it has listed its rows, and chooses the first match (Enter).</summary>
+    Private Shared Sub Search(text As String)
+        Dim s = Shell.WaitFor(Of gartaza.SEARCHDIALOG)()
+        Do Until Shell.Run(Function() s.DGV.DataSource IsNot Nothing)
+            Thread.Sleep(100)
+        Loop
+        Shell.Run(Sub()
+                      s.SEARCHTXT.Text = text
+                      Key(s.SEARCHTXT, Keys.Enter, s)
+                  End Sub)
     End Sub
 
     ''' <summary>The rows of Query, their values joined by spaces and the rows by "|".</summary>
@@ -67,11 +85,7 @@ Public Class Issue7Tests
                       p.PackageTxt.Text = "10NOS"
                   End Sub)
         Shell.Post(Sub() Key(p.SupplierTxt, Keys.F5))
-        Dim s = Shell.WaitFor(Of gartaza.SEARCHDIALOG)()
-        Shell.Run(Sub()
-                      s.SEARCHTXT.Text = "GLOBAL"
-                      Key(s.SEARCHTXT, Keys.Enter, s)
-                  End Sub)
+        Search("GLOBAL")
         Shell.Answers.Enqueue(DialogResult.Yes)
         Shell.Run(Sub()
                       Assert.Equal("GLOBAL FOODS", p.SupplierTxt.Text)
@@ -150,11 +164,7 @@ Public Class Issue7Tests
         Shell.Run(Sub() Shell.Click(b.BTN_Bulkunit))
         Dim f = Shell.WaitFor(Of gartaza.MASTER_BULK_UNIT_RATE)()
         Shell.Post(Sub() f.BTN_SEARCH.PerformClick())
-        Dim s = Shell.WaitFor(Of gartaza.SEARCHDIALOG)()
-        Shell.Run(Sub()
-                      s.SEARCHTXT.Text = "STAT"
-                      Key(s.SEARCHTXT, Keys.Enter, s)
-                  End Sub)
+        Search("STAT")
         Shell.Run(Sub()
                       Dim rows = f.PGrid.Rows.Cast(Of DataGridViewRow)
                       Assert.Equal(CInt(Sql("SELECT COUNT(*) FROM Master_Pricelist WHERE ProductName IN (SELECT ID FROM Master_Product WHERE Parent='STATIONERY')")), rows.Count)

@@ -33,6 +33,10 @@ Public Class Issue7Tests
                       s.SEARCHTXT.Text = text
                       Key(s.SEARCHTXT, Keys.Enter, s)
                   End Sub)
+        Do While Shell.Run(Function() s.Visible)
+            Thread.Sleep(50)
+        Loop
+        Thread.Sleep(200)
     End Sub
 
     ''' <summary>The rows of Query, their values joined by spaces and the rows by "|".</summary>

@@ -265,16 +265,13 @@ Namespace My
         End Property
 
         '''<summary>Address of the SMS gateway that General_Class.Send_sms posts to (fields "to" and "text"); stubs/SmsGateway stands in for it.</summary>
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8086/sms/")>  _
-        Public Property SmsGateway() As String
+        Public ReadOnly Property SmsGateway() As String
             Get
                 Return CType(Me("SmsGateway"),String)
             End Get
-            Set
-                Me("SmsGateway") = value
-            End Set
         End Property
     End Class
 End Namespace

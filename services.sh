@@ -9,6 +9,7 @@ if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:97
   pgrep -f "Xvfb $DISPLAY" >/dev/null || { Xvfb $DISPLAY -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 2; }
 fi
+bash printer.sh
 [ -f stubs/SqlServer/SqlServer.vbproj ] || return 0
 dotnet build stubs/SqlServer/SqlServer.vbproj -nologo -v q
 if [ "${2:-}" = fresh ] || [ ! -f data/gartaza.db ]; then

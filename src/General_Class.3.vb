@@ -58,10 +58,82 @@ Partial Public Module General_Class
     End Function
 
     ''' <summary>
-    ''' Prints voucher VNo of type BillType (the bill clearing's and the daybook's Print/Reprint).
-    ''' Only the shape for now: printing comes with a later issue.
+    ''' Prints voucher VNo of type BillType (the bill clearing's Print and Reprint) as the text lines of
+    ''' VoucherLines, on the printer of My.Settings.PRINTER1 or, when none is set, the default printer.
+    ''' Flag is not used (every caller passes False). A voucher that is not stored prints nothing.
     ''' </summary>
     Public Sub Set_PrintInfo(ByVal BillType As String, ByVal VNo As String, ByVal Flag As Boolean)
+        Dim Lines As List(Of String) = VoucherLines(BillType, VNo)
+        If Lines.Count > 0 Then PrintLines(Lines, BillType & " " & VNo)
+    End Sub
+
+    ''' <summary>
+    ''' A bill-clearing voucher (Cash_Header and its Cash_Body rows) as fixed-width text lines, 48
+    ''' characters wide: company, voucher type, number, date, party and cash/bank account, then one
+    ''' line per bill settled (bill number, mode, amount) and the total. Empty when it is not stored.
+    ''' </summary>
+    Public Function VoucherLines(ByVal BillType As String, ByVal VNo As String) As List(Of String)
+        Dim Lines As New List(Of String)
+        Dim Head As DataTable = VoucherTable("SELECT Date, NetAmount, (SELECT Name FROM Master_Account WHERE ID=CH.Account) AS Party, (SELECT Name FROM Master_Account WHERE ID=CH.Contra) AS Contra, (SELECT Name FROM Master_Company WHERE ID=CH.Company) AS Company FROM Cash_Header CH WHERE VNo=@VNo AND Type=@Type", BillType, VNo)
+        If Head.Rows.Count = 0 Then Return Lines
+        Dim Rule As New String("-"c, 48)
+        For Each Title As String In {Convert.ToString(Head.Rows(0)("Company")), BillType & " VOUCHER"}
+            Lines.Add(Title.PadLeft((48 + Title.Length) \ 2))
+        Next
+        Lines.Add(Rule)
+        Lines.Add(String.Format("{0,-28}{1,20}", "VNo   : " & VNo, "Date: " & Format(CDate(Head.Rows(0)("Date")), "dd/MM/yyyy")))
+        Lines.Add("Party : " & Convert.ToString(Head.Rows(0)("Party")))
+        Lines.Add("By    : " & Convert.ToString(Head.Rows(0)("Contra")))
+        Lines.Add(Rule)
+        Lines.Add(String.Format("{0,-4}{1,-16}{2,-10}{3,18}", "No", "Bill No", "Mode", "Amount"))
+        Dim Body As DataTable = VoucherTable("SELECT TowardsVNo, Comment3, NetAmount FROM Cash_Body WHERE VNo=@VNo AND Type=@Type ORDER BY ID", BillType, VNo)
+        For I As Integer = 0 To Body.Rows.Count - 1
+            Lines.Add(String.Format("{0,-4}{1,-16}{2,-10}{3,18:0.00}", I + 1, Body.Rows(I)("TowardsVNo"), Body.Rows(I)("Comment3"), Val(Body.Rows(I)("NetAmount"))))
+        Next
+        Lines.Add(Rule)
+        Lines.Add(String.Format("{0,30}{1,18:0.00}", "Total", Val(Head.Rows(0)("NetAmount"))))
+        Return Lines
+    End Function
+
+    Private Function VoucherTable(ByVal SSQL As String, ByVal BillType As String, ByVal VNo As String) As DataTable
+        Dim DT As New DataTable
+        Using Cmd As New SqlCommand(SSQL, Con_Open)
+            Cmd.Parameters.AddWithValue("@VNo", VNo)
+            Cmd.Parameters.AddWithValue("@Type", BillType)
+            Using DA As New SqlDataAdapter(Cmd)
+                DA.Fill(DT)
+            End Using
+        End Using
+        Return DT
+    End Function
+
+    ''' <summary>
+    ''' Prints text lines in a fixed-width font, on as many pages as they need, on the printer of
+    ''' My.Settings.PRINTER1 (the default printer when it names none); a failure is shown as a message.
+    ''' </summary>
+    Public Sub PrintLines(ByVal Lines As List(Of String), ByVal Title As String)
+        Dim TextFont As New Font(FontFamily.GenericMonospace, 10)
+        Dim NextLine As Integer = 0
+        Using Doc As New Printing.PrintDocument With {.DocumentName = Title}
+            AddHandler Doc.PrintPage, Sub(sender As Object, e As Printing.PrintPageEventArgs)
+                                          Dim Y As Single = e.MarginBounds.Top
+                                          Dim LineHeight As Single = TextFont.GetHeight(e.Graphics)
+                                          Do While NextLine < Lines.Count AndAlso Y + LineHeight <= e.MarginBounds.Bottom
+                                              e.Graphics.DrawString(Lines(NextLine), TextFont, Brushes.Black, e.MarginBounds.Left, Y)
+                                              Y += LineHeight
+                                              NextLine += 1
+                                          Loop
+                                          e.HasMorePages = NextLine < Lines.Count
+                                      End Sub
+            Try
+                ' The setting's default is the text "" (two quotes), which names no printer either.
+                Dim Printer As String = Convert.ToString(My.Settings.PRINTER1).Trim(""""c, " "c)
+                If Printer <> "" Then Doc.PrinterSettings.PrinterName = Printer
+                Doc.Print()
+            Catch ex As Exception
+                MsgBox("Printing failed: " & ex.Message)
+            End Try
+        End Using
     End Sub
 
     ''' <summary>

@@ -125,6 +125,9 @@ Partial Public Class MASTER_BILLCLEAR
         ' Printing goes through the save path with the PRINT mode.
         BTNSave_Click(sender, e, "PRINT")
     End Sub
+    Private Sub BTNSave_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNSave.Click
+        BTNSave_Click(sender, e, "")
+    End Sub
     Private Sub BTNReprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNReprint.Click
         Set_PrintInfo(SalesType.Text, TVNo.Text, False)
     End Sub

@@ -556,11 +556,13 @@ CREATE TABLE OPENINGSTOCK_Body (
 )
 GO
 
--- MASTER_BILLCLEAR.3.vb (count of uncleared damage returns per party)
+-- MASTER_BILLCLEAR.3.vb (count of uncleared damage returns per party), frmDAMAGECLEAR.vb (list, clear)
 CREATE TABLE Damaged_Header (
     VNo nvarchar(50),
     Account int,
-    TowardsVNo nvarchar(50)          -- 'Cleared' once settled
+    TowardsVNo nvarchar(50),         -- 'Cleared' once settled
+    Date datetime,
+    NetAmount decimal(18,4)
 )
 GO
 

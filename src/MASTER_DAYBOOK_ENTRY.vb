@@ -219,13 +219,13 @@ Public Class MASTER_DAYBOOK_ENTRY
                 ' Val turns an empty Tag into 0. The typed name must match the stored name for
                 ' that ID, ignoring case.
                 If DGV.Rows(i).Cells("DEBITACCOUNT").Value.ToString.ToLower <> SingleString("Select Name from Master_Account Where ID='" & Val(DGV.Rows(i).Cells("Debitaccount").Tag) & "'").ToLower Then
-                    Me.DGV.Rows(i).Cells("Debitaccount").ErrorText = "Invalid " & DGV.Columns.Item("debitaccount").Name
+                    Me.DGV.Rows(i).Cells("Debitaccount").ErrorText = "Invalid " & DGV.Columns.Item("DEBITACCOUNT").Name
                 End If
                 If DGV.Rows(i).Cells("creditACCOUNT").Value.ToString.ToLower <> SingleString("Select Name from Master_Account Where ID='" & Val(DGV.Rows(i).Cells("creditaccount").Tag) & "'").ToLower Then
-                    Me.DGV.Rows(i).Cells("creditACCOUNT").ErrorText = "Invalid " & DGV.Columns.Item("creditACCOUNT").Name
+                    Me.DGV.Rows(i).Cells("creditACCOUNT").ErrorText = "Invalid " & DGV.Columns.Item("CREDITACCOUNT").Name
                 End If
                 If Val(DGV.Rows(i).Cells("amount").Value) = 0 Then
-                    Me.DGV.Rows(i).Cells("amount").ErrorText = "Invalid " & DGV.Columns.Item("amount").Name
+                    Me.DGV.Rows(i).Cells("amount").ErrorText = "Invalid " & DGV.Columns.Item("AMOUNT").Name
                 End If
 
                 Me.DGV.Rows(i).ErrorText = DGV.Rows(i).Cells("Debitaccount").ErrorText & DGV.Rows(i).Cells("creditaccount").ErrorText & DGV.Rows(i).Cells("amount").ErrorText

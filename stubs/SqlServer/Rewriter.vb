@@ -330,9 +330,9 @@ Public Class Rewriter
         Return nd.Kind = NK.Word AndAlso {"NOLOCK", "READPAST", "ROWLOCK", "UPDLOCK", "HOLDLOCK", "TABLOCK", "TABLOCKX", "NOWAIT", "READUNCOMMITTED", "READCOMMITTED", "PAGLOCK", "XLOCK"}.Contains(nd.Text.ToUpperInvariant())
     End Function
 
+    ''' <summary>The tables of this level come before those of its subqueries, so a column of the outer query is typed from its own tables first.</summary>
     Private Sub CollectTables(L As List(Of Node))
         For i = 0 To L.Count - 1
-            If L(i).Kind = NK.Group Then CollectTables(L(i).Kids)
             If (L(i).Is("FROM") OrElse L(i).Is("JOIN") OrElse L(i).Is("UPDATE") OrElse L(i).Is("INTO")) Then
                 Dim j = i + 1
                 Do
@@ -346,6 +346,9 @@ Public Class Rewriter
                     j += 1
                 Loop
             End If
+        Next
+        For Each nd In L
+            If nd.Kind = NK.Group Then CollectTables(nd.Kids)
         Next
     End Sub
 

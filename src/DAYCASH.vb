@@ -3,21 +3,9 @@
 ''' For now it only says what it is and can be closed.
 ''' </summary>
 Public Class DAYCASH
-    Inherits System.Windows.Forms.Form
-
-    Friend WithEvents Label1 As New Label With {.Text = "Day cash summary", .AutoSize = False, .Location = New Point(12, 12), .Size = New Size(296, 40)}
-    Friend WithEvents BTN_Close As New Button With {.Text = "Close", .DialogResult = Windows.Forms.DialogResult.Cancel, .Location = New Point(233, 62), .Size = New Size(75, 26)}
+    Inherits PLAIN_DIALOG
 
     Public Sub New()
-        Text = "DAY CASH"
-        FormBorderStyle = Windows.Forms.FormBorderStyle.FixedDialog
-        MaximizeBox = False
-        MinimizeBox = False
-        ShowInTaskbar = False
-        StartPosition = FormStartPosition.CenterParent
-        ClientSize = New Size(320, 100)
-        Label1.Font = New Font(Font, FontStyle.Bold)
-        Controls.AddRange(New Control() {Label1, BTN_Close})
-        CancelButton = BTN_Close
+        MyBase.New("Day cash summary", "DAY CASH")
     End Sub
 End Class

@@ -5,28 +5,9 @@
 ''' For now it shows them as a plain voucher header and can be closed.
 ''' </summary>
 Public Class MASTER_VOUCHER
-    Inherits System.Windows.Forms.Form
-
-    Friend WithEvents Label1 As New Label With {.Text = "Receipt / payment voucher", .Dock = DockStyle.Top, .Height = 40, .Padding = New Padding(12, 0, 0, 0), .TextAlign = ContentAlignment.MiddleLeft}
-    Friend WithEvents BTN_Type As New Button With {.Location = New Point(12, 52), .Size = New Size(160, 26)}
-    Friend WithEvents TSType As New Label With {.AutoSize = True, .Location = New Point(180, 58)}
-    Friend WithEvents Label2 As New Label With {.Text = "Account", .AutoSize = True, .Location = New Point(12, 92)}
-    Friend WithEvents TAccount As New Label With {.AutoSize = True, .Location = New Point(110, 92)}
-    Friend WithEvents BTN_Close As New Button With {.Text = "Close", .Location = New Point(12, 122), .Size = New Size(75, 26)}
+    Inherits MASTER_CASH
 
     Public Sub New()
-        Text = "voucher"
-        ClientSize = New Size(600, 400)
-        Label1.Font = New Font(Font, FontStyle.Bold)
-        Controls.AddRange(New Control() {BTN_Type, TSType, Label2, TAccount, BTN_Close})
-        Controls.Add(Label1)
-    End Sub
-
-    Private Sub MASTER_VOUCHER_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        TAccount.Text = "account type " & TAccount.AccessibleName
-    End Sub
-
-    Private Sub BTN_Close_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BTN_Close.Click
-        Close()
+        Label1.Text = "Receipt / payment voucher"
     End Sub
 End Class

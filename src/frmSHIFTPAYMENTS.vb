@@ -3,20 +3,9 @@
 ''' For now it only says what it is and can be closed.
 ''' </summary>
 Public Class frmSHIFTPAYMENTS
-    Inherits System.Windows.Forms.Form
-
-    Friend WithEvents Label1 As New Label With {.Text = "Shift payment", .Dock = DockStyle.Top, .Height = 40, .Padding = New Padding(12, 0, 0, 0), .TextAlign = ContentAlignment.MiddleLeft}
-    Friend WithEvents BTN_Close As New Button With {.Text = "Close", .Location = New Point(12, 52), .Size = New Size(75, 26)}
+    Inherits PLAIN_TAB
 
     Public Sub New()
-        Text = "PAYMENT"
-        ClientSize = New Size(600, 400)
-        Label1.Font = New Font(Font, FontStyle.Bold)
-        Controls.Add(BTN_Close)
-        Controls.Add(Label1)
-    End Sub
-
-    Private Sub BTN_Close_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BTN_Close.Click
-        Close()
+        MyBase.New("Shift payment", "PAYMENT")
     End Sub
 End Class

@@ -3,8 +3,6 @@
 ' sending, it appends each message to its log (one line: phone, a tab, the text, with line breaks
 ' as spaces). A GET answers the log. Address and log are set in App.config.
 '   mono SmsGateway.exe
-Imports System.Configuration
-Imports System.Net
 
 Module Program
     Sub Main()

@@ -1,10 +1,6 @@
 ' Stand-in for SQL Server, used because SQL Server can't be had here.
 ' Sessions: one SQLite connection per client connection; runs T-SQL batches statement by statement
 ' and types the results as SQL Server would.
-Imports System.Reflection
-Imports System.Runtime.InteropServices
-Imports System.Text.RegularExpressions
-Imports System.Threading
 
 ''' <summary>The few sqlite3 calls used directly: Mono.Data.Sqlite converts values by declared type, we need them raw.</summary>
 Friend Module Native

@@ -1,6 +1,5 @@
 ' Stand-in for SQL Server, used because SQL Server can't be had here.
 ' Value helpers (dates, numbers, type names) and the T-SQL functions registered with SQLite.
-Imports System.Text.RegularExpressions
 
 Public Module SqlUtil
     Public ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture

@@ -3,11 +3,6 @@
 '   mono SqlServer.exe                                 serve (one thread per connection)
 '   mono SqlServer.exe --create NAME a.sql [b.sql ...]  (re)create database NAME from T-SQL scripts
 '   mono SqlServer.exe --rewrite NAME "T-SQL"           print the SQLite text of each statement (debugging)
-Imports System.Configuration
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Text.RegularExpressions
-Imports System.Threading
 
 Module Program
     Function Main(args As String()) As Integer

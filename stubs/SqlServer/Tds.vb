@@ -1,7 +1,6 @@
 ' Stand-in for SQL Server, used because SQL Server can't be had here.
 ' The TDS 7.4 side: packets, PRELOGIN, LOGIN7, SQL batches, RPC (sp_executesql), attention,
 ' transaction manager requests, and the token stream of the replies.
-Imports System.Net.Sockets
 
 ''' <summary>Builds a reply token stream (little-endian unless said otherwise).</summary>
 Public Class TdsWriter

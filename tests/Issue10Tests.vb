@@ -22,20 +22,6 @@ Public Class Issue10Tests
         Loop
     End Sub
 
-    ''' <summary>Answers the open or save file dialog that the program shows with the file path.</summary>
-    Private Shared Sub ChooseFile(path As String)
-        Dim dialog As Form = Nothing
-        For i = 1 To 200
-            dialog = Shell.Run(Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType.Name = "DialogForm" AndAlso f.Visible))
-            If dialog IsNot Nothing Then Exit For
-            Thread.Sleep(100)
-        Next
-        Shell.Run(Sub()
-                      Dim owner = dialog.GetType.GetField("owner", Flags).GetValue(dialog)
-                      CType(GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(owner), ComboBox).Text = path
-                      CType(GetType(FileDialog).GetField("openSaveButton", Flags).GetValue(owner), Button).PerformClick()
-                  End Sub)
-    End Sub
 
     Private Shared Function Cells(grid As DataGridView) As List(Of String)
         Return Shell.Run(Function() grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Skip(1).Select(Function(c) c.Value.ToString))).ToList)
@@ -182,12 +168,12 @@ Public Class Issue10Tests
         Dim file = IO.Path.GetTempFileName() & ".xml"
         Pick(manager, "M10_8_6")
         Shell.Post(Sub() Shell.Click(manager.BTN_EXPORT))
-        ChooseFile(file)
+        Shell.ChooseFile(file)
         Thread.Sleep(500)
         Assert.Equal("Export Successfully", Shell.LastMessage())
         Pick(manager, "M10_8")
         Shell.Post(Sub() Shell.Click(manager.BTN_IMPORT))
-        ChooseFile(file)
+        Shell.ChooseFile(file)
         NameTheReport("SALES IMPORTED", False)
         Assert.Equal("Report Created Sucessfully", Shell.LastMessage())
         Assert.Contains(ChrW(&H986) & "Total" & ChrW(&H986), Query("M10_8_7"))
@@ -271,7 +257,7 @@ Public Class Issue10Tests
 
         Dim file = IO.Path.GetTempFileName() & ".xml"
         Shell.Post(Sub() g.BTNExport.PerformClick())
-        ChooseFile(file)
+        Shell.ChooseFile(file)
         Thread.Sleep(500)
         Assert.Equal("Export Successfully", Shell.LastMessage())
         Dim exported As New DataSet

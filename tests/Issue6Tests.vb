@@ -77,6 +77,11 @@ Public Class Issue6Tests
 
         Shell.Post(Sub() browser.EDITPRODUCT(id))
         editor = Shell.WaitFor(Of gartaza.ACCOUNT_INFO)()
+        Dim exported = IO.Path.GetTempFileName()
+        Shell.Post(Sub() editor.BTNPROOF1EXPORT.PerformClick())
+        Shell.ChooseFile(exported)
+        Thread.Sleep(500)
+        Assert.Equal(IO.File.ReadAllBytes(proof), IO.File.ReadAllBytes(exported & ".tmp"))
         Shell.Answers.Enqueue(DialogResult.Yes)
         Shell.Run(Sub()
                       editor.BTNEDIT.PerformClick()

@@ -102,6 +102,22 @@ Public Module Shell
             End Sub)
     End Sub
 
+    ''' <summary>Answers the open or save file dialog that the program shows with the file path.</summary>
+    Public Sub ChooseFile(path As String)
+        Dim dialog As Form = Nothing
+        For i = 1 To 200
+            dialog = Shell.Run(Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType.Name = "DialogForm" AndAlso f.Visible))
+            If dialog IsNot Nothing Then Exit For
+            Thread.Sleep(100)
+        Next
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Shell.Run(Sub()
+                      Dim owner = dialog.GetType.GetField("owner", flags).GetValue(dialog)
+                      CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(owner), ComboBox).Text = path
+                      CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(owner), Button).PerformClick()
+                  End Sub)
+    End Sub
+
     Public Function LastMessage() As String
         SyncLock Messages
             Return If(Messages.Count = 0, "", Messages(Messages.Count - 1))

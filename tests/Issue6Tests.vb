@@ -1,5 +1,6 @@
 ' Issue 6: the account browser (MASTER_ACCOUNT_II), the account editors (ACCOUNT_INFO,
-' ACCOUNT_INFO_DETAILED through General_Class.EDIT_ACCOUNT), the type picker of M1_1 and Send_sms.
+' ACCOUNT_INFO_DETAILED through General_Class.EDIT_ACCOUNT, tested with the product editor's supplier
+' search in Issue7Tests), the type picker of M1_1 and Send_sms.
 Public Class Issue6Tests
     Private Shared Function OpenCustomers() As gartaza.MASTER_ACCOUNT_II
         Shell.Login("LOCAL", "admin", "admin")
@@ -155,22 +156,5 @@ Public Class Issue6Tests
         Assert.Equal("SMS sent to 9840011111", Shell.LastMessage())
         Assert.Equal("9840011111" & vbTab & "Dear RAVI STORES, your balance is 1150.00", IO.File.ReadAllLines(log).Skip(before).Single)
         Shell.CloseTabs()
-    End Sub
-
-    <Fact>
-    Public Sub EditAccountCreatesTheNamedAccountAndWritesItBack()
-        Shell.Login("LOCAL", "admin", "admin")
-        Dim target As New TextBox
-        Shell.Post(Sub() gartaza.EDIT_ACCOUNT(target, 0, "SUPPLIER", 4, "NEW SUPPLIER"))
-        Dim editor = Shell.WaitFor(Of gartaza.ACCOUNT_INFO_DETAILED)()
-        Assert.Equal("NEW SUPPLIER", Shell.Run(Function() editor.NameTxt.Text))
-        Shell.Run(Sub()
-                      editor.GroupNameTxt.Text = "SUNDRY CREDITORS"
-                      editor.BankNameTxt.Text = "STATE BANK"
-                      editor.BTNSave.PerformClick()
-                  End Sub)
-        WaitClosed(editor)
-        Assert.Equal("NEW SUPPLIER", target.Text)
-        Assert.Equal("STATE BANK", Cell("SELECT BankName FROM Master_Account WHERE ID=" & CInt(target.Tag) & " AND PartyType='SUPPLIER'"))
     End Sub
 End Class

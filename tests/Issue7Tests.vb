@@ -103,6 +103,28 @@ Public Class Issue7Tests
     End Sub
 
     <Fact>
+    Public Sub UnknownSupplierAtF5IsCreatedThroughEditAccount()
+        Dim p = Editor("BALL")
+        Shell.Run(Sub() p.BTNEDIT.PerformClick())
+        Shell.Post(Sub() Key(p.SupplierTxt, Keys.F5))
+        Search("NEW SUPPLIER")
+        Dim account = Shell.WaitFor(Of gartaza.ACCOUNT_INFO_DETAILED)()
+        Assert.Equal("NEW SUPPLIER", Shell.Run(Function() account.NameTxt.Text))
+        Shell.Run(Sub()
+                      account.GroupNameTxt.Text = "SUNDRY CREDITORS"
+                      account.BankNameTxt.Text = "STATE BANK"
+                      account.BTNSave.PerformClick()
+                  End Sub)
+        Do While Shell.Run(Function() account.Visible)
+            Thread.Sleep(100)
+        Loop
+        Thread.Sleep(300)
+        Assert.Equal("NEW SUPPLIER", Shell.Run(Function() p.SupplierTxt.Text))
+        Assert.Equal("STATE BANK", Sql("SELECT BankName FROM Master_Account WHERE ID=" & Shell.Run(Function() CInt(p.SupplierTxt.Tag)) & " AND PartyType='SUPPLIER'"))
+        Shell.CloseTabs()
+    End Sub
+
+    <Fact>
     Public Sub UnitPickedInTheSearchListGoesToItsOwnCell()
         Dim p = Editor("", True)
         Shell.Run(Sub()

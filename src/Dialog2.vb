@@ -1,9 +1,9 @@
 ''' <summary>
 ''' The launcher of the home page: AGSForm's Master, Transactions, Reports and Backup labels open it
-''' with Tag "m1*", "m2*", "m10*" or "m3*". It shows the visible MENU_SETTINGS rows of that group as a
-''' tree, each under the REPORTID without its last "_" part as MANAGE_REPORT.LOADTREE places them.
-''' Choosing an item (double-click or Enter) runs MAINFORM.MAIN_MENU_CLICK, or MENUCLICK for reports,
-''' as its CLICK column says.
+''' with Tag "m1*", "m2*", "m10*" or "m3*" (MAINFORM's quick window with "*", every group). It shows
+''' the visible MENU_SETTINGS rows of that group as a tree, each under the REPORTID without its last
+''' "_" part as MANAGE_REPORT.LOADTREE places them. Choosing an item (double-click or Enter) runs
+''' MAINFORM.MAIN_MENU_CLICK, or MENUCLICK for reports, as its CLICK column says.
 ''' </summary>
 Public Class Dialog2
     Inherits System.Windows.Forms.Form
@@ -25,7 +25,7 @@ Public Class Dialog2
         Dim Nodes As New Dictionary(Of String, TreeNode)
         For Each Row As DataRow In Rows.Rows
             Dim ID As String = Row(0).ToString
-            If Not ID.ToUpper.StartsWith(Prefix) Then Continue For
+            If Prefix <> "_" AndAlso Not ID.ToUpper.StartsWith(Prefix) Then Continue For
             Dim Node As New TreeNode(Row(1).ToString) With {.Name = ID, .Tag = Row}
             Dim Parent As String = If(ID.Contains("_"), ID.Substring(0, ID.LastIndexOf("_"c)), "")
             If Nodes.ContainsKey(Parent) Then Nodes(Parent).Nodes.Add(Node) Else TreeView1.Nodes.Add(Node)

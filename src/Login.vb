@@ -24,6 +24,7 @@ Public Class Login
             MAINFORM.Username.Text = TUserName.Text
             MAINFORM.SERVERNAME.Text = My.Computer.Name
             MAINFORM.CompanyName.Text = CCompany.Text
+            MAINFORM.Databasename.Text = CCompany.Text
             MAINFORM.CompanyName.Tag = General_Class.SingleInteger("Select ID From Master_Company Where Name='" + CCompany.Text.Replace("'", "''") + "'", False)
             My.Settings.SERVER = TServerName.Text
             My.Settings.DATATBASE = CCompany.Text

@@ -23,4 +23,12 @@ Partial Public Class MAINFORM
     Private Sub BTN_cleartemp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BTN_cleartemp.Click
         IO.File.Delete(IO.Path.Combine(Application.StartupPath, "torrera.temp"))
     End Sub
+
+    ''' <summary>The quick window: while logged in, the launcher with the menu items of every group.</summary>
+    Private Sub BTN_Quickwindow_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BTN_Quickwindow.Click
+        If Login_Menu.Text <> "Logout" Then Exit Sub
+        Using Launcher As New Dialog2 With {.Tag = "*"}
+            Launcher.ShowDialog()
+        End Using
+    End Sub
 End Class

@@ -73,9 +73,9 @@ Public Module Shell
         End SyncLock
     End Function
 
-    ''' <summary>Clicks a control of the program as a user does (Labels have no PerformClick).</summary>
-    Public Sub Click(control As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    ''' <summary>Clicks a control or status-strip label of the program as a user does (Labels have no PerformClick).</summary>
+    Public Sub Click(control As Object)
+        control.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
     End Sub
 
     Public Function Home() As gartaza.AGSForm

@@ -16,6 +16,23 @@ Public Class ShellTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub QuickWindowListsTheItemsOfEveryGroupOnlyWhileLoggedIn()
+        Dim main = Shell.MainWindow()
+        Shell.Login("LOCAL", "admin", "admin")
+        Shell.Post(Sub() Shell.Click(main.BTN_Quickwindow))
+        Dim launcher = Shell.WaitFor(Of gartaza.Dialog2)()
+        Dim names = Shell.Run(Function() AllIds(launcher.TreeView1.Nodes))
+        Shell.Run(Sub() launcher.Close())
+        For Each group In {"M1_", "M2_", "M10_", "M3_"}
+            Assert.Contains(names, Function(id) id.StartsWith(group))
+        Next
+        Shell.Run(Sub() Shell.Click(Shell.Home().BTN_Login))
+        Shell.Post(Sub() Shell.Click(main.BTN_Quickwindow))
+        Thread.Sleep(1000)
+        Assert.False(Shell.Run(Function() Application.OpenForms.OfType(Of gartaza.Dialog2).Any))
+    End Sub
+
     Private Shared Function AllIds(nodes As TreeNodeCollection) As List(Of String)
         Dim ids As New List(Of String)
         For Each node As TreeNode In nodes

@@ -1,6 +1,7 @@
 ' Stand-in for MdiTabControl.TabControl, a third-party tabbed-MDI control that no registry serves.
 ' It holds only the members the program uses: each form added through TabPages.Add is shown
-' inside a new, selected tab, and closing the form removes its tab.
+' inside a new, selected tab, and closing the form removes its tab. Every tab but the first (the
+' home page) carries a close button that closes its form.
 Public Class TabControl
     Inherits UserControl
 
@@ -20,7 +21,7 @@ Public Class TabControl
         RightToLeft
     End Enum
 
-    Private ReadOnly Tabs As New System.Windows.Forms.TabControl
+    Private WithEvents Tabs As New System.Windows.Forms.TabControl
     Private ReadOnly Pages As TabPageCollection
 
     Public Property Alignment As TabAlignment
@@ -48,8 +49,38 @@ Public Class TabControl
 
     Public Sub New()
         Tabs.Dock = DockStyle.Fill
+        Tabs.DrawMode = TabDrawMode.OwnerDrawFixed
+        Tabs.Padding = New Point(16, 4)
         Controls.Add(Tabs)
         Pages = New TabPageCollection(Tabs)
+    End Sub
+
+    ''' <summary>Where the close button of the tab at index is drawn and clicked: the right end of the tab.</summary>
+    Private Function CloseButtonBounds(index As Integer) As Rectangle
+        Dim tab As Rectangle = Tabs.GetTabRect(index)
+        Return New Rectangle(tab.Right - 15, tab.Top + (tab.Height - 9) \ 2, 9, 9)
+    End Function
+
+    Private Sub DrawTab(sender As Object, e As DrawItemEventArgs) Handles Tabs.DrawItem
+        Dim tab As Rectangle = Tabs.GetTabRect(e.Index)
+        Dim text As New Rectangle(tab.X + 4, tab.Y, tab.Width - If(e.Index > 0, 20, 4), tab.Height)
+        TextRenderer.DrawText(e.Graphics, Tabs.TabPages(e.Index).Text, Tabs.Font, text, SystemColors.ControlText, TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
+        If e.Index = 0 Then Return
+        Dim box As Rectangle = CloseButtonBounds(e.Index)
+        Using pen As New Pen(SystemColors.ControlText, 2)
+            e.Graphics.DrawLine(pen, box.Left, box.Top, box.Right, box.Bottom)
+            e.Graphics.DrawLine(pen, box.Left, box.Bottom, box.Right, box.Top)
+        End Using
+    End Sub
+
+    ' A press on a tab's close button closes the tab's form, whose FormClosed handler removes the tab.
+    Private Sub PressTab(sender As Object, e As MouseEventArgs) Handles Tabs.MouseDown
+        For index As Integer = 1 To Tabs.TabCount - 1
+            If CloseButtonBounds(index).Contains(e.Location) Then
+                CType(Tabs.TabPages(index).Controls(0), Form).Close()
+                Return
+            End If
+        Next
     End Sub
 
     Public ReadOnly Property TabPages As TabPageCollection

@@ -1,4 +1,4 @@
-Public Class Issue13Tests
+Public Class WindowsSignInTests
     Private Shared ReadOnly Ags As String = IO.Path.Combine(Application.StartupPath, "sqlcompany.ags")
     Private Shared ReadOnly LastLogin As String = IO.Path.Combine(Application.StartupPath, "torrera.temp")
 
@@ -19,7 +19,7 @@ Public Class Issue13Tests
     End Function
 
     <Fact>
-    Public Sub EscOpensLoginFromTheLastLoginListsTheDatabasesAndSignsInWithWindows()
+    Public Sub EscOpensLoginFromTheLastLoginListsTheDatabasesSignsInWithWindowsAndLogoutBacksItUp()
         Dim main = Shell.MainWindow()
         IO.File.WriteAllText(LastLogin, Server() & ",gartaza,admin" & vbCrLf)
         Dim login = EscOnTheShell()
@@ -45,7 +45,9 @@ Public Class Issue13Tests
         Assert.Equal({"admin", "gartaza"}, Shell.Run(Function() {main.Username.Text, main.CompanyName.Text}))
         Assert.Contains("Integrated Security=True", gartaza.My.MySettings.Default.ConnectionString)
         Assert.Equal(Server() & ",gartaza,admin", IO.File.ReadAllText(LastLogin).Trim)
-        Shell.Run(Sub() main.LOGINDISABLED())
+        Shell.Run(Sub() Shell.Click(Shell.Home().BTN_Login))
+        Assert.StartsWith("Backed up to " & IO.Path.Combine(Application.StartupPath, "Backup", "gartaza_"), Shell.LastMessage())
+        Assert.Equal("Login", Shell.Run(Function() main.Login_Menu.Text))
     End Sub
 
     <Fact>

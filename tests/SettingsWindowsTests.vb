@@ -1,4 +1,4 @@
-Public Class Issue5Tests
+Public Class SettingsWindowsTests
     <Fact>
     Public Sub ConnectionAddedInItsWindowIsUsedByLogon()
         Dim ags = IO.Path.Combine(Application.StartupPath, "sqlcompany.ags")

@@ -1,4 +1,4 @@
-Public Class Issue9Tests
+Public Class BillClearingAnalysesAndDayBookTests
     Private Shared Function Open(Of T As Form)(id As String) As T
         Dim main = Shell.MainWindow()
         Shell.Login("LOCAL", "admin", "admin")

@@ -1,5 +1,5 @@
-' Issue 10: report kinds of the menus, Crystal reports, the report designer and the report manager.
-Public Class Issue10Tests
+' Report kinds of the menus, Crystal reports, the report designer and the report manager.
+Public Class ReportViewerDesignerAndManagerTests
     Private Shared ReadOnly Flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
 
     ''' <summary>Opens a report as the menus do (MAINFORM.MENUCLICK with its kind in AccessibleName).</summary>

@@ -1,4 +1,4 @@
-Public Class Issue8Tests
+Public Class StockEntryAndDiscountSettingsTests
     Implements IDisposable
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -1,4 +1,4 @@
-Public Class Issue12Tests
+Public Class BackupAndRestoreTests
     <Fact>
     Public Sub RestoreUndoesChangesSinceTheBackupAndRefusesAFileThatIsNotABackup()
         Shell.Login("LOCAL", "admin", "admin")

@@ -1,5 +1,5 @@
-' Issue 11: the CUI layout sheets (CUI_Voucher) and their drop-down lists, used by DOS_PREVIEW.
-Public Class Issue11Tests
+' The CUI layout sheets (CUI_Voucher) and their drop-down lists, used by DOS_PREVIEW.
+Public Class CuiLayoutSheetsTests
     ''' <summary>Sets a property on a sheet as the grid does when the user picks or types a value.</summary>
     Private Shared Sub SetOnSheet(grid As PropertyGrid, name As String, value As Object)
         Shell.Run(Sub()

@@ -1,7 +1,7 @@
-' Issue 6: the account browser (MASTER_ACCOUNT_II), the account editors (ACCOUNT_INFO,
+' The account browser (MASTER_ACCOUNT_II), the account editors (ACCOUNT_INFO,
 ' ACCOUNT_INFO_DETAILED through General_Class.EDIT_ACCOUNT, tested with the product editor's supplier
-' search in Issue7Tests), the type picker of M1_1 and Send_sms.
-Public Class Issue6Tests
+' search in ProductBrowserAndEditorTests), the type picker of M1_1 and Send_sms.
+Public Class AccountBrowserAndEditorTests
     Private Shared Function OpenCustomers() As gartaza.MASTER_ACCOUNT_II
         Shell.Login("LOCAL", "admin", "admin")
         Shell.Launch(Function(h) h.BTN_Master, "M1_3")

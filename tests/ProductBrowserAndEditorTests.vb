@@ -1,4 +1,4 @@
-Public Class Issue7Tests
+Public Class ProductBrowserAndEditorTests
     Implements IDisposable
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -42,7 +42,7 @@ Partial Public Class PRODUCT_INFO_II
             ' For example, a purchase rate of 200 at 15 percent gives a margin amount of 30.
             Dim MARGINAMOUNT As Decimal = PURCHASERATE * (MARGINRATE / 100)
             DGV.Rows(e.RowIndex).Cells("MARGINAMOUNT").Value = MARGINAMOUNT
-            FINDDGVTOTAL(e.RowIndex)
+            FINDDGVTOTAL(e.RowIndex, If(DGV.Columns(e.ColumnIndex).Name = "MARGINRATE", "Margin", ""))
 
         ElseIf DGV.Columns(e.ColumnIndex).Name = "MARGINAMOUNT" Then
             If IsDBNull(DGV.Rows(e.RowIndex).Cells("PURCHASERATE").Value) Then Exit Sub
@@ -54,7 +54,7 @@ Partial Public Class PRODUCT_INFO_II
             ' For example, a margin of 30 on a purchase rate of 200 gives a rate of 15.
             Dim MARGINRATE As Decimal = 100 * (MARGINAMOUNT / PURCHASERATE)
             DGV.Rows(e.RowIndex).Cells("MARGINRATE").Value = MARGINRATE
-            FINDDGVTOTAL(e.RowIndex)
+            FINDDGVTOTAL(e.RowIndex, "Margin")
 
         ElseIf DGV.Columns(e.ColumnIndex).Name = "DISCOUNTRATE" Then
             Dim SALESRATE As Decimal = CDec(DGV.Rows(e.RowIndex).Cells("SALESRATE").Value)
@@ -82,11 +82,11 @@ Partial Public Class PRODUCT_INFO_II
     End Sub
     Public Sub SetData(ByVal Value As Object, ByVal ID As Object, ByVal Index As Object, ByVal UnitInfo As String)
         If Not IsNumeric(ID) And Not IsNumeric(Index) Then Exit Sub
-        If Value <> "" Then Exit Sub
+        If Value = "" Then Exit Sub
 
         If UnitInfo.ToLower = "unit" Then
             For I As Integer = 0 To DGV.Rows.Count - 1
-                If DGV.Rows(Index).Cells("UNIT").Value = Value Then MsgBox("Already Used") : Exit Sub
+                If I <> Index AndAlso DGV.Rows(I).Cells("UNIT").Value = Value Then MsgBox("Already Used") : Exit Sub
             Next
             ' The unit is added to the default-unit list only once.
             If Not (Defaultunittxt.Items.Contains(Value)) Then Defaultunittxt.Items.Add(Value)

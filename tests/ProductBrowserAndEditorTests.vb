@@ -140,20 +140,33 @@ Public Class ProductBrowserAndEditorTests
     End Sub
 
     <Fact>
+    Public Sub UnitTypedInAPriceRowBecomesTheDefaultUnitUnlessAnotherRowUsesIt()
+        Dim p = Editor("", True)
+        Shell.Run(Sub() Type(p.DGV, 1, "UNIT", "K"))
+        Assert.Equal("KG 2 KG", Shell.Run(Function() p.Defaultunittxt.Text & " " & p.Defaultunittxt.Tag & " " & String.Join(",", p.Defaultunittxt.Items.Cast(Of Object))))
+        Dim before = Shell.Messages.Count
+        Shell.Run(Sub() Type(p.DGV, 2, "UNIT", "K"))
+        Thread.Sleep(300)
+        Assert.Equal("Already Used", Shell.LastMessage())
+        Assert.Equal(before + 1, Shell.Messages.Count)
+        Shell.Run(Sub() p.Close())
+    End Sub
+
+    <Fact>
     Public Sub PriceArithmeticFollowsTheEditedCell()
         Dim p = Editor("", True)
         Dim row = Function(cols As String) Shell.Run(Function() String.Join(" ", cols.Split(" "c).Select(Function(c) Val(p.DGV.Rows(0).Cells(c).Value))))
         Shell.Run(Sub() Type(p.DGV, 0, "PURCHASERATE", "100"))
         Assert.Equal("100 100 0", row("SALESRATE MRPRATE MARGINAMOUNT"))
         Shell.Run(Sub() Type(p.DGV, 0, "MARGINRATE", "20"))
-        Assert.Equal("20 100", row("MARGINAMOUNT SALESRATE"))
+        Assert.Equal("20 120 120", row("MARGINAMOUNT SALESRATE MRPRATE"))
         Shell.Run(Sub() Type(p.DGV, 0, "SALESRATE", "130"))
         Assert.Equal("30 30", row("MARGINAMOUNT MARGINRATE"))
         Shell.Run(Sub() Type(p.DGV, 0, "MARGINAMOUNT", "50"))
-        Assert.Equal("50", row("MARGINRATE"))
+        Assert.Equal("50 150 150", row("MARGINRATE SALESRATE MRPRATE"))
         Shell.Run(Sub() Type(p.DGV, 0, "DISCOUNTRATE", "10"))
-        Assert.Equal("13", row("DISCOUNTAMOUNT"))
-        Shell.Run(Sub() Type(p.DGV, 0, "DISCOUNTAMOUNT", "26"))
+        Assert.Equal("15", row("DISCOUNTAMOUNT"))
+        Shell.Run(Sub() Type(p.DGV, 0, "DISCOUNTAMOUNT", "30"))
         Assert.Equal("20", row("DISCOUNTRATE"))
         Shell.Run(Sub() Type(p.DGV, 0, "PURCHASERATE", "200"))
         Assert.Equal("250 250 100", row("SALESRATE MRPRATE MARGINAMOUNT"))

@@ -59,13 +59,45 @@ Partial Public Module General_Class
 
     ''' <summary>
     ''' Prints voucher VNo of type BillType (the bill clearing's Print and Reprint) as the text lines of
-    ''' VoucherLines, on the printer of My.Settings.PRINTER1 or, when none is set, the default printer.
-    ''' Flag is not used (every caller passes False). A voucher that is not stored prints nothing.
+    ''' VoucherLines, or for BillType "daybook" (the day book's Print) the entry of DaybookLines, on the
+    ''' printer of My.Settings.PRINTER1 or, when none is set, the default printer. Flag is not used
+    ''' (every caller passes False). A voucher or entry that is not stored prints nothing.
     ''' </summary>
     Public Sub Set_PrintInfo(ByVal BillType As String, ByVal VNo As String, ByVal Flag As Boolean)
-        Dim Lines As List(Of String) = VoucherLines(BillType, VNo)
+        Dim Lines As List(Of String) = If(BillType = "daybook", DaybookLines(VNo), VoucherLines(BillType, VNo))
         If Lines.Count > 0 Then PrintLines(Lines, BillType & " " & VNo)
     End Sub
+
+    ''' <summary>
+    ''' The day-book entry that the day book's Print names by its date as dd/MM/yyyy followed by its
+    ''' S.No (the grid row number; "15/12/20262" is entry 2 of 15 December 2026), as text lines 48
+    ''' characters wide: company, title, S.No and date, then the columns the day book shows (debit and
+    ''' credit account, amount, narrations). Empty when it is not stored.
+    ''' </summary>
+    Public Function DaybookLines(ByVal VNo As String) As List(Of String)
+        Dim Lines As New List(Of String)
+        Dim Entry As New DataTable
+        Using Cmd As New SqlCommand("SELECT (SELECT Name FROM Master_Account WHERE ID=D.Debitaccount) AS Debit, (SELECT Name FROM Master_Account WHERE ID=D.Creditaccount) AS Credit, Amount, Narrations FROM Daybook_Entry D WHERE Date=@Date AND SNo=@SNo", Con_Open)
+            Cmd.Parameters.AddWithValue("@Date", Date.ParseExact(VNo.Substring(0, 10), "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture))
+            Cmd.Parameters.AddWithValue("@SNo", CInt(Val(VNo.Substring(10))))
+            Using DA As New SqlDataAdapter(Cmd)
+                DA.Fill(Entry)
+            End Using
+        End Using
+        If Entry.Rows.Count = 0 Then Return Lines
+        Dim Rule As New String("-"c, 48)
+        For Each Title As String In {MAINFORM.CompanyName.Text, "DAY BOOK"}
+            Lines.Add(Title.PadLeft((48 + Title.Length) \ 2))
+        Next
+        Lines.Add(Rule)
+        Lines.Add(String.Format("{0,-28}{1,20}", "S.No  : " & VNo.Substring(10), "Date: " & VNo.Substring(0, 10)))
+        Lines.Add(Rule)
+        Lines.Add("Debit account  : " & Convert.ToString(Entry.Rows(0)("Debit")))
+        Lines.Add("Credit account : " & Convert.ToString(Entry.Rows(0)("Credit")))
+        Lines.Add(String.Format("Amount         : {0:0.00}", Val(Entry.Rows(0)("Amount"))))
+        Lines.Add("Narrations     : " & Convert.ToString(Entry.Rows(0)("Narrations")))
+        Return Lines
+    End Function
 
     ''' <summary>
     ''' A bill-clearing voucher (Cash_Header and its Cash_Body rows) as fixed-width text lines, 48

@@ -151,8 +151,10 @@ Partial Public Module General_Class
         Dim Box As New RectangleF(Area.Left, Y, Area.Width, Math.Max(CSng(Val(Line("PHeight").ToString)), LineFont.GetHeight(72)))
         Dim Text As String = Line("PHeaderText").ToString.Replace(ChrW(&H986), "'")
         Dim Free As Single = Area.Width - G.MeasureString(Text, LineFont).Width
-        G.FillRectangle(New SolidBrush(Color.FromArgb(CInt(Line("PBackcolor")))), Box)
-        G.DrawString(Text, LineFont, New SolidBrush(Color.FromArgb(CInt(Line("PForecolor")))), Area.Left + CSng(Free * Math.Min(Val(Line("PAlign").ToString), 2) / 2), Y + (Box.Height - LineFont.GetHeight(72)) / 2)
+        ' A colour never picked in the designer is stored as 0 (an empty colour's ToArgb): no fill, black text.
+        Dim Back As Integer = CInt(Line("PBackcolor")), Fore As Integer = CInt(Line("PForecolor"))
+        If Back <> 0 Then G.FillRectangle(New SolidBrush(Color.FromArgb(Back)), Box)
+        G.DrawString(Text, LineFont, If(Fore = 0, Brushes.Black, New SolidBrush(Color.FromArgb(Fore))), Area.Left + CSng(Free * Math.Min(Val(Line("PAlign").ToString), 2) / 2), Y + (Box.Height - LineFont.GetHeight(72)) / 2)
         Return Box.Bottom
     End Function
 End Module

@@ -141,23 +141,23 @@ Public Class MASTER_PRODUCT_ANALYSIS
     ''' </summary>
     Dim SORTCONDITION As String = ""
     Private Sub BTN_SORT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_SORT.Click
-        If BTN_LANG.Text.ToLower = "SALES" Then
-            BTN_LANG.Text = "PRODUCT"
+        If BTN_SORT.Text.ToUpper = "SALES" Then
+            BTN_SORT.Text = "PRODUCT"
             SORTCONDITION = " (Select Name from Master_Product Where ID=PA.Product) "
-        ElseIf BTN_LANG.Text.ToLower = "PRODUCT" Then
-            BTN_LANG.Text = "PURCHASE"
+        ElseIf BTN_SORT.Text.ToUpper = "PRODUCT" Then
+            BTN_SORT.Text = "PURCHASE"
             SORTCONDITION = " Sum(PURCHASE) Desc "
-        ElseIf BTN_LANG.Text.ToLower = "PURCHASE" Then
-            BTN_LANG.Text = "PURCHASERETURN"
+        ElseIf BTN_SORT.Text.ToUpper = "PURCHASE" Then
+            BTN_SORT.Text = "PURCHASERETURN"
             SORTCONDITION = " Sum(PURCHASERETURN) Desc "
-        ElseIf BTN_LANG.Text.ToLower = "PURCHASERETURN" Then
-            BTN_LANG.Text = "SALESRETURN"
+        ElseIf BTN_SORT.Text.ToUpper = "PURCHASERETURN" Then
+            BTN_SORT.Text = "SALESRETURN"
             SORTCONDITION = " Sum(SALESRETURN) Desc "
-        ElseIf BTN_LANG.Text.ToLower = "SALESRETURN" Then
-            BTN_LANG.Text = "PHYSICALSTOCK"
+        ElseIf BTN_SORT.Text.ToUpper = "SALESRETURN" Then
+            BTN_SORT.Text = "PHYSICALSTOCK"
             SORTCONDITION = " Sum(PHYSICALSTOCK) Desc "
         Else
-            BTN_LANG.Text = "SALES"
+            BTN_SORT.Text = "SALES"
             SORTCONDITION = " Sum(Sales) Desc "
 
         End If

@@ -36,21 +36,6 @@ Public Class BillClearingAnalysesAndDayBookTests
         Return Shell.Run(Function() gartaza.SingleInteger(sql))
     End Function
 
-    ''' <summary>The text of the PDF the CUPS-PDF printer wrote since a time that holds every word given.</summary>
-    Private Shared Function Printed(since As Date, ParamArray words() As String) As String
-        Dim folder = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        For i = 1 To 60
-            For Each pdf In If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder, "*.pdf"), {})
-                If IO.File.GetLastWriteTime(pdf) < since.AddSeconds(-1) Then Continue For
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim text = p.StandardOutput.ReadToEnd()
-                If words.All(Function(w) text.Contains(w)) Then Return text
-            Next
-            Thread.Sleep(500)
-        Next
-        Return ""
-    End Function
-
     <Fact>
     Public Sub BillClearingChecksAmountsSavesPrintsReopensAndDeletesBehindThePassword()
         Dim bill = Open(Of gartaza.MASTER_BILLCLEAR)("M2_3_2")
@@ -80,7 +65,7 @@ Public Class BillClearingAnalysesAndDayBookTests
             Assert.Equal({"200", "300"}, Column(bill.PGrid, "Netamount").Select(Function(a) CStr(Val(a))))
             Dim since = Now
             If password = "wrong" Then Shell.Run(Sub() Shell.Click(bill.BTNReprint))
-            If password = "wrong" Then Assert.Contains("Total            500.00", Printed(since, vno, "RAVI STORES", "SI-4            CREDIT                300.00"))
+            If password = "wrong" Then Assert.Contains("Total            500.00", Shell.Printed(since, vno, "RAVI STORES", "SI-4            CREDIT                300.00"))
             Shell.Post(Sub() Shell.Click(bill.BTNDELETE))
             Dim gate = Shell.WaitFor(Of gartaza.PASSWORDFORM)()
             Shell.Answers.Enqueue(DialogResult.Yes)
@@ -137,8 +122,8 @@ Public Class BillClearingAnalysesAndDayBookTests
         Shell.CloseTabs()
     End Sub
 
-    <Fact>
-    Public Sub ProductAnalysisOfAGroupOverADateRange()
+    ''' <summary>Opens the product analysis over 1-15 December 2026 (Show, Sales) and shows the group GROCERY (Show, Groupname).</summary>
+    Private Shared Function GroceryFromTheFirstToTheFifteenth() As gartaza.MASTER_PRODUCT_ANALYSIS
         Dim analysis = Open(Of gartaza.MASTER_PRODUCT_ANALYSIS)("M2_5_6")
         Shell.Post(Sub() Shell.Click(analysis.BTNSearch))
         Choose(Of gartaza.frmSEARCH)("Sales")
@@ -149,15 +134,44 @@ Public Class BillClearingAnalysesAndDayBookTests
                       range.OK_Button.PerformClick()
                   End Sub)
         Thread.Sleep(1000)
+        ShowGrocery(analysis)
+        Return analysis
+    End Function
+
+    Private Shared Sub ShowGrocery(analysis As gartaza.MASTER_PRODUCT_ANALYSIS)
         Shell.Post(Sub() Shell.Click(analysis.BTNSearch))
         Choose(Of gartaza.frmSEARCH)("Groupname")
         Choose(Of gartaza.SEARCHDIALOG)("GROCERY")
+    End Sub
+
+    <Fact>
+    Public Sub ProductAnalysisOfAGroupOverADateRange()
+        Dim analysis = GroceryFromTheFirstToTheFifteenth()
         Assert.StartsWith("GROCERY", Shell.Run(Function() analysis.LLINENAME.Text))
         Dim table = Shell.Run(Function() CType(analysis.PGrid.DataSource, DataTable).Rows.Cast(Of DataRow).ToDictionary(Function(r) CStr(r("Particulars")), Function(r) Val(r("Opening")) & "/" & CStr(r("Purchase")) & "/" & CStr(r("Sales")) & "/" & Val(r("Total"))))
         Assert.Equal(3, table.Count)
         Assert.Equal("70/0/20/50", table("SUGAR 1KG"))
         Assert.Equal("30/0/5/25", table("TEA POWDER 250G"))
         Assert.Equal("10/10/2/18", table("RICE 5KG"))
+        Shell.CloseTabs()
+    End Sub
+
+    <Fact>
+    Public Sub ProductAnalysisSortStepsThroughItsOrdersAndShowListsInTheOneChosen()
+        Dim analysis = GroceryFromTheFirstToTheFifteenth()
+        Dim listed = Function() String.Join(",", Shell.Run(Function() CType(analysis.PGrid.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Particulars"))).ToArray))
+        ' Sales is listed as text, so the first order, by Sales descending, compares it as text.
+        Assert.Equal("TEA POWDER 250G,SUGAR 1KG,RICE 5KG", listed())
+        For Each order In {"PRODUCT", "PURCHASE", "PURCHASERETURN", "SALESRETURN", "PHYSICALSTOCK", "SALES", "PRODUCT"}
+            Shell.Run(Sub() Shell.Click(analysis.BTN_SORT))
+            Assert.Equal(order, Shell.Run(Function() analysis.BTN_SORT.Text))
+        Next
+        Assert.Equal("English", Shell.Run(Function() analysis.BTN_LANG.Text))
+        ShowGrocery(analysis)
+        Assert.Equal("RICE 5KG,SUGAR 1KG,TEA POWDER 250G", listed())
+        Shell.Run(Sub() Shell.Click(analysis.BTN_SORT))
+        ShowGrocery(analysis)
+        Assert.StartsWith("RICE 5KG,", listed())
         Shell.CloseTabs()
     End Sub
 
@@ -180,6 +194,25 @@ Public Class BillClearingAnalysesAndDayBookTests
         Assert.Equal(3, Shell.Run(Function() book.DGV.Rows.Count))
         Shell.Run(Sub() book.TDate.Value = #12/16/2026#)
         Assert.Equal({"SALARY", "CASH", "1200", "December salary"}, Shell.Run(Function() Enumerable.Range(0, 4).Select(Function(c) If(c = 2, CStr(Val(book.DGV.Rows(0).Cells(c).Value)), CStr(book.DGV.Rows(0).Cells(c).Value))).ToArray))
+        Shell.CloseTabs()
+    End Sub
+
+    <Fact>
+    Public Sub DaybookPrintsTheEntryOfTheChosenRow()
+        Dim book = Open(Of gartaza.MASTER_DAYBOOK_ENTRY)("M2_5_1")
+        Shell.Run(Sub() gartaza.My.Settings.PRINTER1 = "PDF")
+        Shell.Run(Sub() book.TDate.Value = #12/15/2026#)
+        Dim since = Now
+        Shell.Run(Sub()
+                      book.DGV.CurrentCell = book.DGV.Rows(1).Cells(0)
+                      book.BTNPrint_2.PerformClick()
+                  End Sub)
+        ' pdftotext may narrow the spaces of the fixed-width lines, so runs of spaces are compared as one.
+        Dim printed = System.Text.RegularExpressions.Regex.Replace(Shell.Printed(since, "DAY BOOK", "15/12/2026"), " +", " ")
+        Dim accounts = Shell.Run(Function() {gartaza.SingleString("SELECT Name FROM Master_Account WHERE ID=1"), gartaza.SingleString("SELECT Name FROM Master_Account WHERE ID=10")})
+        For Each line In {"S.No : 2 Date: 15/12/2026", "Debit account : " & accounts(0), "Credit account : " & accounts(1), "Amount : 750.00", "Narrations : Commission from agency"}
+            Assert.Contains(line, printed)
+        Next
         Shell.CloseTabs()
     End Sub
 End Class

@@ -131,6 +131,25 @@ Public Class ReportViewerDesignerAndManagerTests
         Shell.CloseTabs()
     End Sub
 
+    <Fact>
+    Public Sub GuiReportPrintsAFooterLineAddedWithoutColours()
+        Shell.Login("LOCAL", "admin", "admin")
+        Shell.Run(Sub() gartaza.My.Settings.PRINTER1 = "PDF")
+        Shell.Run(Sub() Shell.MainWindow().MDITAB.TabPages.Add(New gartaza.GENERATE_REPORT With {.REPORTID = "M10_8_4", .REPORTNAME = "SALES BILL PRINT", .Text = "SALES BILL PRINT"}))
+        Dim g = Shell.WaitFor(Of gartaza.GENERATE_REPORT)()
+        Shell.Run(Sub()
+                      Dim row = g.PRINTGRID.Rows(g.PRINTGRID.Rows.Add())
+                      row.Cells("POrder").Value = 4 : row.Cells("PHeaderText").Value = "Printed by ADMIN" : row.Cells("PShowIn").Value = "Last" : row.Cells("PDisplay").Value = True
+                      Shell.Click(g.BTN_PRINTSAVE)
+                  End Sub)
+        Assert.Equal("0 0", Shell.Run(Function() gartaza.SingleString("SELECT Convert(Nvarchar(20),PForecolor)+' '+Convert(Nvarchar(20),PBackcolor) FROM Report_ConfigPrint WHERE REPORTID='M10_8_4' AND PHeaderText='Printed by ADMIN'")))
+        Dim since = Now
+        Shell.Launch(Function(h) h.BTN_Reports, "M10_8_4")
+        AnswerDialog(Today, Today, "SI-1")
+        Assert.Contains("Thank you, visit again", Shell.Printed(since, "Printed by ADMIN"))
+        Shell.CloseTabs()
+    End Sub
+
     Private Shared Sub Pick(manager As gartaza.MANAGE_REPORT, id As String)
         Shell.Run(Sub() manager.TreeView1.SelectedNode = manager.TreeView1.Nodes.Find(id, True).Single)
     End Sub

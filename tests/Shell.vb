@@ -118,6 +118,21 @@ Public Module Shell
                   End Sub)
     End Sub
 
+    ''' <summary>The text of the PDF the CUPS-PDF printer wrote since a time that holds every word given.</summary>
+    Public Function Printed(since As Date, ParamArray words() As String) As String
+        Dim folder = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        For i = 1 To 60
+            For Each pdf In If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder, "*.pdf"), {})
+                If IO.File.GetLastWriteTime(pdf) < since.AddSeconds(-1) Then Continue For
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim text = p.StandardOutput.ReadToEnd()
+                If words.All(Function(w) text.Contains(w)) Then Return text
+            Next
+            Thread.Sleep(500)
+        Next
+        Return ""
+    End Function
+
     Public Function LastMessage() As String
         SyncLock Messages
             Return If(Messages.Count = 0, "", Messages(Messages.Count - 1))

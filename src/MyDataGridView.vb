@@ -14,14 +14,28 @@ Public Class MyDataGridView
         Return New ColumnCollection(Me)
     End Function
 
+    ''' <summary>The picture columns added for the current binding.</summary>
+    Private ReadOnly PictureColumns As New List(Of DataGridViewColumn)
+
+    ''' <summary>
+    ''' Each binding drops the picture columns added for the one before (Mono keeps them, first) and
+    ''' inserts them anew at their fields' positions, where .NET's grid generates them, so that the
+    ''' forms reading a row's Cells by position find the query's order.
+    ''' </summary>
     Protected Overrides Sub OnDataSourceChanged(ByVal e As EventArgs)
+        For Each Picture As DataGridViewColumn In PictureColumns
+            If MyBase.Columns.Contains(Picture) Then MyBase.Columns.Remove(Picture)
+        Next
+        PictureColumns.Clear()
         MyBase.OnDataSourceChanged(e)
         FitRows(0, Rows.Count)
         Dim Table As DataTable = TryCast(DataSource, DataTable)
         If Table Is Nothing OrElse Not AutoGenerateColumns Then Exit Sub
         For Each Field As DataColumn In Table.Columns
             If Field.DataType Is GetType(Byte()) AndAlso Columns(Field.ColumnName) Is Nothing Then
-                MyBase.Columns.Add(New DataGridViewImageColumn With {.Name = Field.ColumnName, .HeaderText = Field.ColumnName, .DataPropertyName = Field.ColumnName})
+                Dim Picture As New DataGridViewImageColumn With {.Name = Field.ColumnName, .HeaderText = Field.ColumnName, .DataPropertyName = Field.ColumnName}
+                MyBase.Columns.Insert(Math.Min(Field.Ordinal, MyBase.Columns.Count), Picture)
+                PictureColumns.Add(Picture)
             End If
         Next
     End Sub

@@ -95,6 +95,19 @@ Public Class AccountBrowserAndEditorTests
         Shell.CloseTabs()
     End Sub
 
+    <Fact>
+    Public Sub SearchThenEnterOpensTheAccountFoundWithTheColumnsInTheQuerysOrder()
+        Dim browser = OpenCustomers()
+        Shell.Run(Sub() browser.SEARCHTXT.Text = "ra")
+        Assert.Equal({"ID", "Name"}, Shell.Run(Function() {browser.DGV.Columns(0).Name, browser.DGV.Columns(1).Name}))
+        Shell.Post(Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(browser.SEARCHTXT, {New KeyEventArgs(Keys.Enter)}))
+        Dim editor = Shell.WaitFor(Of gartaza.ACCOUNT_INFO)()
+        Assert.Equal("RAVI STORES", Shell.Run(Function() editor.NameTxt.Text))
+        Shell.Run(Sub() editor.Close())
+        WaitClosed(editor)
+        Shell.CloseTabs()
+    End Sub
+
     ''' <summary>The InputBox the program shows (a form of Mono's Microsoft.VisualBasic), once it is up.</summary>
     Private Shared Function WaitForInputBox() As Form
         For i = 1 To 100

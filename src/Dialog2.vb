@@ -20,12 +20,13 @@ Public Class Dialog2
     End Sub
 
     Private Sub Dialog2_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Dim Prefix As String = CStr(Tag).Replace("*", "").ToUpper & "_"
+        Dim Prefix As String = CStr(Tag).Replace("*", "").ToUpper
+        If Prefix <> "" Then Prefix &= "_"
         Dim Rows As DataTable = Get_Datatable("SELECT M.REPORTID,M.HEADERTEXT,M.CLICK,IsNull((SELECT MANUAL FROM Report_ConfigQuery R WHERE R.REPORTID=M.REPORTID),'None') FROM MENU_SETTINGS M WHERE M.VISIBLITY='True' ORDER BY LEN(M.REPORTID),M.REPORTID")
         Dim Nodes As New Dictionary(Of String, TreeNode)
         For Each Row As DataRow In Rows.Rows
             Dim ID As String = Row(0).ToString
-            If Prefix <> "_" AndAlso Not ID.ToUpper.StartsWith(Prefix) Then Continue For
+            If Not ID.ToUpper.StartsWith(Prefix) Then Continue For
             Dim Node As New TreeNode(Row(1).ToString) With {.Name = ID, .Tag = Row}
             Dim Parent As String = If(ID.Contains("_"), ID.Substring(0, ID.LastIndexOf("_"c)), "")
             If Nodes.ContainsKey(Parent) Then Nodes(Parent).Nodes.Add(Node) Else TreeView1.Nodes.Add(Node)

@@ -75,23 +75,12 @@ Partial Public Module General_Class
     ''' credit account, amount, narrations). Empty when it is not stored.
     ''' </summary>
     Public Function DaybookLines(ByVal VNo As String) As List(Of String)
-        Dim Lines As New List(Of String)
-        Dim Entry As New DataTable
-        Using Cmd As New SqlCommand("SELECT (SELECT Name FROM Master_Account WHERE ID=D.Debitaccount) AS Debit, (SELECT Name FROM Master_Account WHERE ID=D.Creditaccount) AS Credit, Amount, Narrations FROM Daybook_Entry D WHERE Date=@Date AND SNo=@SNo", Con_Open)
-            Cmd.Parameters.AddWithValue("@Date", Date.ParseExact(VNo.Substring(0, 10), "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture))
-            Cmd.Parameters.AddWithValue("@SNo", CInt(Val(VNo.Substring(10))))
-            Using DA As New SqlDataAdapter(Cmd)
-                DA.Fill(Entry)
-            End Using
-        End Using
-        If Entry.Rows.Count = 0 Then Return Lines
-        Dim Rule As New String("-"c, 48)
-        For Each Title As String In {MAINFORM.CompanyName.Text, "DAY BOOK"}
-            Lines.Add(Title.PadLeft((48 + Title.Length) \ 2))
-        Next
-        Lines.Add(Rule)
+        Dim Entry As DataTable = ParameterTable("SELECT (SELECT Name FROM Master_Account WHERE ID=D.Debitaccount) AS Debit, (SELECT Name FROM Master_Account WHERE ID=D.Creditaccount) AS Credit, Amount, Narrations FROM Daybook_Entry D WHERE Date=@Date AND SNo=@SNo",
+                                                "@Date", Date.ParseExact(VNo.Substring(0, 10), "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture), "@SNo", CInt(Val(VNo.Substring(10))))
+        If Entry.Rows.Count = 0 Then Return New List(Of String)
+        Dim Lines As List(Of String) = PrintHeading(MAINFORM.CompanyName.Text, "DAY BOOK")
         Lines.Add(String.Format("{0,-28}{1,20}", "S.No  : " & VNo.Substring(10), "Date: " & VNo.Substring(0, 10)))
-        Lines.Add(Rule)
+        Lines.Add(New String("-"c, 48))
         Lines.Add("Debit account  : " & Convert.ToString(Entry.Rows(0)("Debit")))
         Lines.Add("Credit account : " & Convert.ToString(Entry.Rows(0)("Credit")))
         Lines.Add(String.Format("Amount         : {0:0.00}", Val(Entry.Rows(0)("Amount"))))
@@ -105,20 +94,16 @@ Partial Public Module General_Class
     ''' line per bill settled (bill number, mode, amount) and the total. Empty when it is not stored.
     ''' </summary>
     Public Function VoucherLines(ByVal BillType As String, ByVal VNo As String) As List(Of String)
-        Dim Lines As New List(Of String)
-        Dim Head As DataTable = VoucherTable("SELECT Date, NetAmount, (SELECT Name FROM Master_Account WHERE ID=CH.Account) AS Party, (SELECT Name FROM Master_Account WHERE ID=CH.Contra) AS Contra, (SELECT Name FROM Master_Company WHERE ID=CH.Company) AS Company FROM Cash_Header CH WHERE VNo=@VNo AND Type=@Type", BillType, VNo)
-        If Head.Rows.Count = 0 Then Return Lines
+        Dim Head As DataTable = ParameterTable("SELECT Date, NetAmount, (SELECT Name FROM Master_Account WHERE ID=CH.Account) AS Party, (SELECT Name FROM Master_Account WHERE ID=CH.Contra) AS Contra, (SELECT Name FROM Master_Company WHERE ID=CH.Company) AS Company FROM Cash_Header CH WHERE VNo=@VNo AND Type=@Type", "@VNo", VNo, "@Type", BillType)
+        If Head.Rows.Count = 0 Then Return New List(Of String)
         Dim Rule As New String("-"c, 48)
-        For Each Title As String In {Convert.ToString(Head.Rows(0)("Company")), BillType & " VOUCHER"}
-            Lines.Add(Title.PadLeft((48 + Title.Length) \ 2))
-        Next
-        Lines.Add(Rule)
+        Dim Lines As List(Of String) = PrintHeading(Convert.ToString(Head.Rows(0)("Company")), BillType & " VOUCHER")
         Lines.Add(String.Format("{0,-28}{1,20}", "VNo   : " & VNo, "Date: " & Format(CDate(Head.Rows(0)("Date")), "dd/MM/yyyy")))
         Lines.Add("Party : " & Convert.ToString(Head.Rows(0)("Party")))
         Lines.Add("By    : " & Convert.ToString(Head.Rows(0)("Contra")))
         Lines.Add(Rule)
         Lines.Add(String.Format("{0,-4}{1,-16}{2,-10}{3,18}", "No", "Bill No", "Mode", "Amount"))
-        Dim Body As DataTable = VoucherTable("SELECT TowardsVNo, Comment3, NetAmount FROM Cash_Body WHERE VNo=@VNo AND Type=@Type ORDER BY ID", BillType, VNo)
+        Dim Body As DataTable = ParameterTable("SELECT TowardsVNo, Comment3, NetAmount FROM Cash_Body WHERE VNo=@VNo AND Type=@Type ORDER BY ID", "@VNo", VNo, "@Type", BillType)
         For I As Integer = 0 To Body.Rows.Count - 1
             Lines.Add(String.Format("{0,-4}{1,-16}{2,-10}{3,18:0.00}", I + 1, Body.Rows(I)("TowardsVNo"), Body.Rows(I)("Comment3"), Val(Body.Rows(I)("NetAmount"))))
         Next
@@ -127,11 +112,23 @@ Partial Public Module General_Class
         Return Lines
     End Function
 
-    Private Function VoucherTable(ByVal SSQL As String, ByVal BillType As String, ByVal VNo As String) As DataTable
+    ''' <summary>The start of a 48-character printout: each title centred, then a rule.</summary>
+    Private Function PrintHeading(ByVal ParamArray Titles() As String) As List(Of String)
+        Dim Lines As New List(Of String)
+        For Each Title As String In Titles
+            Lines.Add(Title.PadLeft((48 + Title.Length) \ 2))
+        Next
+        Lines.Add(New String("-"c, 48))
+        Return Lines
+    End Function
+
+    ''' <summary>The rows of SSQL, its @parameters given as name, value pairs.</summary>
+    Private Function ParameterTable(ByVal SSQL As String, ByVal ParamArray NamesAndValues() As Object) As DataTable
         Dim DT As New DataTable
         Using Cmd As New SqlCommand(SSQL, Con_Open)
-            Cmd.Parameters.AddWithValue("@VNo", VNo)
-            Cmd.Parameters.AddWithValue("@Type", BillType)
+            For I As Integer = 0 To NamesAndValues.Length - 2 Step 2
+                Cmd.Parameters.AddWithValue(CStr(NamesAndValues(I)), NamesAndValues(I + 1))
+            Next
             Using DA As New SqlDataAdapter(Cmd)
                 DA.Fill(DT)
             End Using

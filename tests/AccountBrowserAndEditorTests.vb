@@ -100,7 +100,7 @@ Public Class AccountBrowserAndEditorTests
         Dim browser = OpenCustomers()
         Shell.Run(Sub() browser.SEARCHTXT.Text = "ra")
         Assert.Equal({"ID", "Name"}, Shell.Run(Function() {browser.DGV.Columns(0).Name, browser.DGV.Columns(1).Name}))
-        Shell.Post(Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(browser.SEARCHTXT, {New KeyEventArgs(Keys.Enter)}))
+        Shell.Post(Sub() Shell.Press(browser.SEARCHTXT, Keys.Enter))
         Dim editor = Shell.WaitFor(Of gartaza.ACCOUNT_INFO)()
         Assert.Equal("RAVI STORES", Shell.Run(Function() editor.NameTxt.Text))
         Shell.Run(Sub() editor.Close())

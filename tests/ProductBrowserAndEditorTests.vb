@@ -19,7 +19,7 @@ Public Class ProductBrowserAndEditorTests
         If form IsNot Nothing Then
             form.GetType.GetMethod("ProcessCmdKey", flags).Invoke(form, {New Message, k})
         Else
-            GetType(Control).GetMethod("OnKeyDown", flags).Invoke(control, {New KeyEventArgs(k)})
+            Shell.Press(control, k)
         End If
     End Sub
 

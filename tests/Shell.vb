@@ -73,6 +73,11 @@ Public Module Shell
         End SyncLock
     End Function
 
+    ''' <summary>Presses a key in a control of the program (its KeyDown event) as a user does.</summary>
+    Public Sub Press(control As Control, key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyEventArgs(key)})
+    End Sub
+
     ''' <summary>Clicks a control or status-strip label of the program as a user does (Labels have no PerformClick).</summary>
     Public Sub Click(control As Object)
         control.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})

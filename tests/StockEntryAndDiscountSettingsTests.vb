@@ -5,11 +5,6 @@ Public Class StockEntryAndDiscountSettingsTests
         Shell.CloseTabs()
     End Sub
 
-    ''' <summary>Presses Key in Control (its KeyDown event) as a user does.</summary>
-    Private Shared Sub Key(control As Control, k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyEventArgs(k)})
-    End Sub
-
     ''' <summary>Types Text into the InputBox once it is open and presses OK.</summary>
     Private Shared Sub Answer(text As String)
         Dim box As Form = Nothing
@@ -51,19 +46,19 @@ Public Class StockEntryAndDiscountSettingsTests
         Assert.Equal(1, Shell.Run(Function() Application.OpenForms.OfType(Of gartaza.MASTER_OP_STOCK).Count))
         Dim scan = Sub(batch As String)
                        f.TBatchNo.Text = batch
-                       Key(f.TBatchNo, Keys.Enter)
+                       Shell.Press(f.TBatchNo, Keys.Enter)
                    End Sub
         Shell.Run(Sub() scan("AAA0001"))
         Shell.Run(Sub() scan("AAB0001"))
         Assert.Equal("No Data Found", Message(Sub() scan("ZZZ999")))
         Shell.Run(Sub()
-                      Key(f.TBatchNo, Keys.Add)
-                      Key(f.TBatchNo, Keys.Add)
-                      Key(f.TBatchNo, Keys.Subtract)
+                      Shell.Press(f.TBatchNo, Keys.Add)
+                      Shell.Press(f.TBatchNo, Keys.Add)
+                      Shell.Press(f.TBatchNo, Keys.Subtract)
                   End Sub)
         Dim vno = "VNo='" & Shell.Run(Function() f.TVNo.Text) & "'"
         Assert.Equal("1 1|2 2", Sql("SELECT BatchNo,Quantity FROM OPENINGSTOCK_Body WHERE " & vno & " ORDER BY ID"))
-        Shell.Post(Sub() Key(f, Keys.F9))
+        Shell.Post(Sub() Shell.Press(f, Keys.F9))
         Answer("7")
         Thread.Sleep(500)
         Assert.Equal("TEA POWDER 250G AAB0001 7", Shell.Run(Function() String.Join(" ", {"Productname", "BatchNo", "Quantity"}.Select(Function(c) f.PGrid.CurrentRow.Cells(c).Value))))

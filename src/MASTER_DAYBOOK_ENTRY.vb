@@ -57,6 +57,9 @@ Public Class MASTER_DAYBOOK_ENTRY
         ' offsets stored in al.
         alLoad()
         dgvsearch.Visible = False
+        ' Mono makes the form's BindingContext the first time a control asks for it and then rebinds
+        ' DGV, ending its edit. The lookup list first asks when a letter is typed, so it is made here.
+        BindingContext = New BindingContext
         AssignQuery()
         Loaddata()
         DGV.Focus()

@@ -20,7 +20,7 @@ Partial Public Class ACCOUNT_INFO
 
             ' Single quotes are doubled so the value stays inside the N'' literal. If no row
             ' matches, Rows(0) throws and the Catch clears the form.
-            Using tblsales As Object = General_Class.Get_Datatable("Select * From Master_Account Where ID=N'" & Replace(ProductName, "'", "''") & "'")
+            Using tblsales As DataTable = General_Class.Get_Datatable("Select * From Master_Account Where ID=N'" & Replace(ProductName, "'", "''") & "'")
                 ' IdStatus stays False only while IDTxt is set. The Catch also sets it True if a
                 ' later step fails.
                 IdStatus = False
@@ -96,7 +96,9 @@ Partial Public Class ACCOUNT_INFO
                     BasicSalaryTxt.Text = tblsales.Rows(0).Item("BasicSalary")
                     DebitlimitTxt.Text = tblsales.Rows(0).Item("DebitLimit")
                     CreditLimitTxt.Text = tblsales.Rows(0).Item("CreditLimit")
-                    DateofreleaveTxt.Text = tblsales.Rows(0).Item("Dateofreleave")
+                    If IsDBNull(tblsales.Rows(0).Item("Dateofreleave")) = False Then
+                        DateofreleaveTxt.Text = tblsales.Rows(0).Item("Dateofreleave")
+                    End If
                     EmployeeIDTxt.Text = tblsales.Rows(0).Item("EmployeeID")
                 Catch ex As Exception
 

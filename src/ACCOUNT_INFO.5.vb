@@ -313,10 +313,10 @@ Partial Public Class ACCOUNT_INFO
                 imageBytes = CType(dt.Rows(0).Item(0), Byte())
                 imagetype = ""
                 Try
-                    ' The extension is the text after the first dot of the stored name: "cv.pdf"
-                    ' gives "pdf" and "my.cv.pdf" gives "cv". A name with no dot, or a null name,
+                    ' The extension is the text after the last dot of the stored name: "cv.pdf"
+                    ' gives "pdf" and "my.cv.pdf" gives "pdf". A name with no dot, or a null name,
                     ' throws here and falls back to "jpg".
-                    imagetype = dt.Rows(0).Item(1).ToString.Split(".")(1)
+                    imagetype = System.IO.Path.GetExtension(dt.Rows(0).Item(1).ToString).Substring(1)
                 Catch ex As Exception
                     imagetype = "jpg"
                 End Try

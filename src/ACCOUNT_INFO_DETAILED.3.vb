@@ -11,7 +11,7 @@ Partial Public Class ACCOUNT_INFO_DETAILED
             Dim Dt As String = ""
             ' Doubling single quotes stops a quote inside the ID from ending the N'...' literal,
             ' e.g. O'Neil becomes O''Neil.
-            Using Da As Object = Get_Datatable("Select * From Master_Account Where ID=N'" & Replace(ProductName, "'", "''") & "'")
+            Using Da As System.Data.DataTable = Get_Datatable("Select * From Master_Account Where ID=N'" & Replace(ProductName, "'", "''") & "'")
 
                 ' IdStatus stays False only while IDTxt is written. The Catch also sets it back to
                 ' True, so a failure here cannot leave it False.
@@ -112,6 +112,7 @@ Partial Public Class ACCOUNT_INFO_DETAILED
             ' never shows a partial record.
             Clear()
             IdStatus = True
+            MsgBox(ex.Message)
         Finally
 
         End Try

@@ -46,7 +46,7 @@ Public Class AGSForm
         Dim ServerParts() As String = Dbname.Split("\"c)
         Dim COMPUTERNAME As String = ServerParts(0)
         Dim LOCALCOMPUTER As String = My.Computer.Name
-        If LOCALCOMPUTER <> COMPUTERNAME Then
+        If Not String.Equals(LOCALCOMPUTER, COMPUTERNAME, StringComparison.OrdinalIgnoreCase) AndAlso COMPUTERNAME <> "." AndAlso Not String.Equals(COMPUTERNAME, "(local)", StringComparison.OrdinalIgnoreCase) AndAlso Not String.Equals(COMPUTERNAME, "localhost", StringComparison.OrdinalIgnoreCase) Then
             Exit Sub
         End If
         Dim BAck As New BACKUP_DB
@@ -121,17 +121,19 @@ Public Class AGSForm
         End If
     End Sub
     Private Sub BTNClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_Master.Click, BTN_Backup.Click, BTN_Reports.Click, BTN_Transactions.Click
-        Dim DIALOG As New Dialog2()
-        DIALOG.Tag = CType(sender, Label).Tag
-        If DIALOG.ShowDialog() = Windows.Forms.DialogResult.OK Then
-        End If
+        Using DIALOG As New Dialog2()
+            DIALOG.Tag = CType(sender, Label).Tag
+            If DIALOG.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            End If
+        End Using
     End Sub
     Private Sub BTN_Connection_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BTN_Connection.Click
         If PASSWORDFORM.ShowDialog() = Windows.Forms.DialogResult.OK Then
             If PASSWORDFORM.TextBox1.Text.ToLower = "your-connection-password" Then
-                Dim CONNECTION_CHECK As New Connection()
-                If CONNECTION_CHECK.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                End If
+                Using CONNECTION_CHECK As New Connection()
+                    If CONNECTION_CHECK.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    End If
+                End Using
             Else
                 MsgBox("Wrong Password!")
             End If
@@ -147,19 +149,21 @@ Public Class AGSForm
             Return
         End If
         If NAME = "Tamil" Or NAME = "About" Then
-            Dim D As New Tamil
-            D.Tag = CType(sender, Button).Tag
-            If D.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            End If
+            Using D As New Tamil
+                D.Tag = CType(sender, Button).Tag
+                If D.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                End If
+            End Using
         ElseIf NAME = "Settings" Then
             Load_Common_Settings()
         ElseIf NAME = "Printer" Then
-            Dim Prn As New PRINTERFORM
-            If Prn.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                MsgBox("Stored Successfully")
-            Else
-                MsgBox("Stored Failed")
-            End If
+            Using Prn As New PRINTERFORM
+                If Prn.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    MsgBox("Stored Successfully")
+                Else
+                    MsgBox("Stored Failed")
+                End If
+            End Using
         ElseIf NAME = "Newcompany" Then
 
         ElseIf NAME = "Help" Then
@@ -169,8 +173,9 @@ Public Class AGSForm
     Sub Load_Common_Settings()
         If PASSWORDFORM.ShowDialog() = Windows.Forms.DialogResult.OK Then
             If General_Class.SingleInteger("select Count(*) from Master_User Where UserType ='ADMIN' And Password='" & PASSWORDFORM.TextBox1.Text.Replace("'", "''") & "'", False) <> 0 Then
-                Dim COMMON As New COMMON_SETTINGS
-                COMMON.ShowDialog()
+                Using COMMON As New COMMON_SETTINGS
+                    COMMON.ShowDialog()
+                End Using
             Else
                 MsgBox("Wrong Password!")
                 Exit Sub

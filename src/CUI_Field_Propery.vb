@@ -111,7 +111,7 @@ Public Class CUI_Field_Propery
 
     <System.ComponentModel.Category("05.Border Info"), _
     System.ComponentModel.TypeConverter(GetType(Cls_CUS_BorderStyle)), _
-    System.ComponentModel.DefaultValue(5)> _
+    System.ComponentModel.DefaultValue("")> _
     Public Property F15_Borderstyle() As String
         Get
             Return CUI_Voucher._FBorderStyle

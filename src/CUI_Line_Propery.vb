@@ -77,7 +77,7 @@ Public Class CUI_Line_Propery
     End Property
 
 
-    <CategoryAttribute("02.Appearance"), DefaultValue(5)> _
+    <CategoryAttribute("02.Appearance"), DefaultValue(True)> _
     Public Property L07_Visible() As Boolean
         Get
             Return CUI_Voucher._LVisible
@@ -98,7 +98,7 @@ Public Class CUI_Line_Propery
         End Set
     End Property
 
-    <CategoryAttribute("05.Border"), DefaultValue(5)> _
+    <CategoryAttribute("05.Border"), DefaultValue("")> _
     <TypeConverter(GetType(Cls_CUS_BorderStyle))> _
     Public Property L13_Borderstyle() As String
         Get
@@ -109,7 +109,7 @@ Public Class CUI_Line_Propery
         End Set
     End Property
 
-    <CategoryAttribute("06.Size"), DefaultValue(5)> _
+    <CategoryAttribute("06.Size"), DefaultValue(GetType(Size), "76, 1")> _
     Public Property L15_Size() As Size
         Get
             Return CUI_Voucher._LSize
@@ -148,7 +148,7 @@ Public Class CUI_Line_Propery
             Return True
         End Function
     End Class
-    <CategoryAttribute("06.MERGE LINE"), DefaultValue(5)> _
+    <CategoryAttribute("06.MERGE LINE"), DefaultValue("")> _
     <TypeConverter(GetType(ClsMergeLine))> _
     Public Property L15_MergeLine() As String
         Get

@@ -28,7 +28,7 @@ Public Class CUI_Page_Property
             CUI_Voucher._PBillID = value
         End Set
     End Property
-    <CategoryAttribute("01.GENERAL"), DefaultValue(5)> _
+    <CategoryAttribute("01.GENERAL"), DefaultValue("")> _
     Public Property P03_BillName() As String
         Get
             Return CUI_Voucher._PBillName
@@ -42,7 +42,7 @@ Public Class CUI_Page_Property
     ''' Line widths are checked against this margin only when a line size is set. Changing the
     ''' margin later does not re-check sizes already stored.
     ''' </summary>
-    <CategoryAttribute("04.MARGIN"), DefaultValue(5)> _
+    <CategoryAttribute("04.MARGIN"), DefaultValue(GetType(Padding), "2, 1, 2, 1")> _
     Public Property P12_Margin() As Padding
         Get
             Return CUI_Voucher._PMargin
@@ -64,7 +64,7 @@ Public Class CUI_Page_Property
             CUI_Voucher._PSetDefault = value
         End Set
     End Property
-    <CategoryAttribute("06.PAGE TYPE"), DefaultValue(5)> _
+    <CategoryAttribute("06.PAGE TYPE"), DefaultValue("")> _
     <TypeConverter(GetType(ClsPageType))> _
     Public Property P14_Pagetype() As String
         Get
@@ -74,7 +74,7 @@ Public Class CUI_Page_Property
             CUI_Voucher._PPaperType = value
         End Set
     End Property
-    <CategoryAttribute("07.PAGE MAXROW"), DefaultValue(5)> _
+    <CategoryAttribute("07.PAGE MAXROW"), DefaultValue("66")> _
     Public Property P15_Rows() As String
         Get
             Return CUI_Voucher._PPaperRows
@@ -87,7 +87,7 @@ Public Class CUI_Page_Property
     ''' This width, less the left and right margins, is the widest a line may be set to on the line
     ''' sheet.
     ''' </summary>
-    <CategoryAttribute("08.PAGE SIZE"), DefaultValue(5)> _
+    <CategoryAttribute("08.PAGE SIZE"), DefaultValue(GetType(Drawing.Size), "80, 66")> _
     Public Property P16_Size() As Drawing.Size
         Get
             Return CUI_Voucher._PPaperSize
@@ -96,7 +96,7 @@ Public Class CUI_Page_Property
             CUI_Voucher._PPaperSize = value
         End Set
     End Property
-    <CategoryAttribute("08.PAGE SIZE"), DefaultValue(5)> _
+    <CategoryAttribute("08.PAGE SIZE"), DefaultValue("")> _
     <TypeConverter(GetType(ClsPaperName))> _
     Public Property P17_PaperName() As String
         Get
@@ -106,7 +106,7 @@ Public Class CUI_Page_Property
             CUI_Voucher._PPaperName = value
         End Set
     End Property
-    <CategoryAttribute("09.PRINTER"), DefaultValue(5)> _
+    <CategoryAttribute("09.PRINTER"), DefaultValue("")> _
     <TypeConverter(GetType(ClsPrinterName))> _
     Public Property P18_Printername() As String
         Get
@@ -116,7 +116,7 @@ Public Class CUI_Page_Property
             CUI_Voucher._PPrinterName = value
         End Set
     End Property
-    <CategoryAttribute("10.TABLES"), DefaultValue(5)> _
+    <CategoryAttribute("10.TABLES"), DefaultValue("")> _
     <TypeConverter(GetType(ClsTableList))> _
     Public Property P19_Table() As String
         Get

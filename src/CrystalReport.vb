@@ -77,9 +77,10 @@ Public Class CrystalReport
             rptDoc.SetDataSource(ds)
             CrystalReportViewer1.ReportSource = rptDoc
         Catch ex As Exception
-            ' On any failure the connection is closed and the viewer keeps no report. No message
-            ' is shown.
+            ' On any failure the connection is closed and the viewer keeps no report. The error
+            ' message is shown to the user.
             ConClosed()
+            MsgBox(ex.Message)
         End Try
     End Sub
     Public Sub payrollREPORT()
@@ -103,6 +104,7 @@ Public Class CrystalReport
             CrystalReportViewer1.ReportSource = rptDoc
         Catch ex As Exception
             ConClosed()
+            MsgBox(ex.Message)
         End Try
     End Sub
     Public Sub attendanceREPORT()
@@ -125,6 +127,7 @@ Public Class CrystalReport
             CrystalReportViewer1.ReportSource = rptDoc
         Catch ex As Exception
             ConClosed()
+            MsgBox(ex.Message)
         End Try
     End Sub
 

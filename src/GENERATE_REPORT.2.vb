@@ -208,7 +208,7 @@ Partial Public Class GENERATE_REPORT
                                 FIELD = spqry.Replace("#field#", "DBO.REMOVECHAR(" & CURFIELD & ")")
                             Else : FIELD = "DBO.REMOVECHAR(" & CURFIELD & ")"
                             End If
-                            QUERYARRAY.Add(PREFIX & "REPLACE(CONVERT(NVARCHAR(256)," & DT.Rows(k).Item("AGGREGATE") & "(" & CURFIELD & "))," & REPLACECHAR & ")" & SUFFIX & " AS " & DT.Rows(k).Item("HEADERTEXT"))
+                            QUERYARRAY.Add(PREFIX & "REPLACE(CONVERT(NVARCHAR(256)," & DT.Rows(k).Item("AGGREGATE") & "(" & FIELD & "))," & REPLACECHAR & ")" & SUFFIX & " AS " & DT.Rows(k).Item("HEADERTEXT"))
 
                         ElseIf COLUMNTYPE = "NUMBER" Then
                             If spqry.Contains("#field#") = True Then
@@ -298,7 +298,7 @@ Partial Public Class GENERATE_REPORT
                 If ORDERBYARRAY.Count >= 1 Then
                     Dim ORDERBYSTR1 As String = ""
                     For itr = 0 To ORDERBYARRAY.Count - 1
-                        ORDERBYSTR1 = ORDERBYSTR1 & "," & ORDERBYARRAY(itr)
+                        ORDERBYSTR1 = ORDERBYSTR1 & "," & ORDERBYARRAY.GetByIndex(itr)
                     Next
                     If ORDERBYSTR1 <> "" Then ORDERBYSTR1 = ORDERBYSTR1.Substring(1)
                     If ORDERBYSTR1.Length <> 0 Then If ORDERBYSTR1.Substring(0, 1) = "," Then ORDERBYSTR1 = ORDERBYSTR1.Substring(1)
@@ -374,13 +374,11 @@ Partial Public Class GENERATE_REPORT
             For k = 0 To LEFTARRAY.Count - 1
                 LEFTJOINTABLE = LEFTJOINTABLE & " " & LEFTARRAY(k)
             Next
-            For I = 0 To ORDERBYARRAY.Count
-                If Not ORDERBYARRAY.Contains(I) Then Continue For
-                GROUPSTR = GROUPSTR & "," & ORDERBYARRAY(I)
+            For I = 0 To ORDERBYARRAY.Count - 1
+                GROUPSTR = GROUPSTR & "," & ORDERBYARRAY.GetByIndex(I)
             Next
-            For I = 0 To GROUPBYARRAY.Count
-                If Not GROUPBYARRAY.Contains(I) Then Continue For
-                TOTALFIELD = TOTALFIELD & "," & GROUPBYARRAY(I)
+            For I = 0 To GROUPBYARRAY.Count - 1
+                TOTALFIELD = TOTALFIELD & "," & GROUPBYARRAY.GetByIndex(I)
             Next
             If Query <> "" Then Query = Query.Substring(1)
             If Query1 <> "" Then Query1 = Query1.Substring(1)
@@ -398,7 +396,7 @@ Partial Public Class GENERATE_REPORT
             If LCondition.Text.Replace(" ", "") <> "" Then CONDITIONSTR = "WHERE " & CONDITIONSTR
             Dim CONDSTR As String = CONDITIONSTR & " " & SelectQrystr
             If nocols >= 1 Then
-                FINALQUERY = MAINQUERY & " " & CONDSTR & " UNION ALL " & TOTALQUERY & " " & CONDITIONSTR
+                FINALQUERY = MAINQUERY & " " & CONDITIONSTR & If(TOTALFIELD <> "", " GROUP BY " & TOTALFIELD, "") & " UNION ALL " & TOTALQUERY & " " & CONDITIONSTR
             Else
                 FINALQUERY = MAINQUERY & " " & CONDSTR
             End If
@@ -409,6 +407,7 @@ Partial Public Class GENERATE_REPORT
             End If
             MsgBox("Generated Successfully")
         Catch ex As Exception
+            MsgBox(ex.Message)
             Exit Sub
         End Try
     End Sub

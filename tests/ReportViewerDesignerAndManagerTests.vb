@@ -48,7 +48,7 @@ Public Class ReportViewerDesignerAndManagerTests
                           g.TSNew.PerformClick()
                           g.TFIELDNAME.Text = col(0)
                           g.THeaderText.Text = col(1)
-                          If col(1) = "BillNo" Then g.TFOODERTEXT.Text = "Total"
+                          If col(1) = "BillNo" Then g.TFOODERTEXT.Text = "Total" : g.TORDERBY.Text = "1"
                           g.TSSave.PerformClick()
                       Next
                       g.LCondition.Text = "Sales_Header0.Date BETWEEN #fromdate# AND #todate#"

@@ -56,8 +56,8 @@ Partial Public Class GENERATE_REPORT
                 CHKRemoveChar.CheckState & "','" & SQLTEXT(TPREFIX.Text) & "','" & SQLTEXT(TSUFFIX.Text) & "','" & CKTOTAL.Checked & "','" & _
                 CKHide.Checked & "','" & CKWRAP.Checked & "','" & SQLTEXT(TFIND.Text & "?" & TREPLACE.Text) & "','" & SQLTEXT(TCOLUMNTYPE.Text) & "','" & _
                 SQLTEXT(TNOOFDECIMAL.Text) & "','" & SQLTEXT(TDATEFORMAT.Text) & "','" & _
-                SQLTEXT(TFOODERTEXT.Text) & "','" & CKFORMULA.Checked & "','" & SQLTEXT(TFORMULATYPE.Text) & "','" & _
-                SQLTEXT(TFORMULAEXPRESSION.Text) & "','" & SQLTEXT(TFONT.Text) & "','" & SQLTEXT(TBACKCOLOR.Text) & "','" & SQLTEXT(TFORECOLOR.Text) & "','" & _
+                SQLTEXT(TFOODERTEXT.Text) & "','" & CKFORMULA.Checked & "','" & SQLTEXT(TFORMULATYPE.Text) & "',N'" & _
+                SQLTEXT(TFORMULAEXPRESSION.Text.Replace("'", "আ")) & "','" & SQLTEXT(TFONT.Text) & "','" & TBACKCOLOR.BackColor.ToArgb & "','" & TFORECOLOR.BackColor.ToArgb & "','" & _
                 SQLTEXT(TALIGN.Text) & "','" & SQLTEXT(TWidth.Text) & "','" & CKRepairTotal.Checked & "',N'" & SQLTEXT(TSpecilafield.Text.Replace("'", "আ")) & "')")
             Else
                 Dim STR As String = Tree_View.SelectedNode.Text
@@ -87,7 +87,7 @@ Partial Public Class GENERATE_REPORT
                 LOADGROUPORDER()
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -117,14 +117,19 @@ Partial Public Class GENERATE_REPORT
     End Sub
 
     Private Sub Tree_View_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles Tree_View.AfterSelect
+        Dim HEADERTEXT As String = Nothing
         Try
             Dim STR As String = Tree_View.SelectedNode.Text
             ' Node text is expected as "RNo-HeaderText". A node without a dash throws here, and
             ' the empty handler ignores it.
-            Dim HEADERTEXT As String = STR.Split("-")(1)
+            HEADERTEXT = STR.Split(New Char() {"-"c}, 2)(1)
             DATA_LOAD(HEADERTEXT)
         Catch ex As Exception
-
+            If HEADERTEXT IsNot Nothing Then
+                CLEAR()
+                DISABLE()
+                MsgBox(ex.Message)
+            End If
         End Try
     End Sub
     Public Sub DATA_LOAD(Optional ByVal HEADERTEXT As String = "")
@@ -397,9 +402,15 @@ Partial Public Class GENERATE_REPORT
                     ' The header is read before the tree reload, so the message names the deleted
                     ' column.
                     MsgBox(THeaderText.Text & " Deleted!")
+                    Try
+                        CLEAR()
+                    Catch ex As Exception
+                        CLEAR()
+                    End Try
 
                     TreeLoad()
                     DISABLE()
+                    LOADGROUPORDER()
                 End If
             End If
         End If

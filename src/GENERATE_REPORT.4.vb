@@ -34,6 +34,7 @@ Partial Public Class GENERATE_REPORT
 
     Public Sub LOAD_CONDITION()
         LCondition.Text = General_Class.SingleString("SELECT CONDITION FROM Report_ConfigQuery WHERE REPORTID= '" & SqlText(REPORTID) & "'")
+        LCondition.Text = LCondition.Text.Replace("আ", "'")
     End Sub
 
     Private Sub MASTER_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MASTER.Click, BASE.Click
@@ -271,6 +272,7 @@ Partial Public Class GENERATE_REPORT
 
         DIALOGDATA = DIALOGDATA.Replace("আ", "'")
         Dim ArrDialog As String() = DIALOGDATA.Split(ControlChars.Cr)
+        DGrid.Rows.Clear()
         DGrid.Rows.Add()
         DGrid.Rows(0).Cells(0).Value = "quick"
         DGrid.Rows(0).Cells(1).Value = "none"
@@ -336,11 +338,11 @@ Partial Public Class GENERATE_REPORT
 
             Dim Inserted As Boolean = False
             Dim RNO1 As Integer = CInt(Tree_View.SelectedNode.Text.Split("-")(0))
-            Dim HEADERTEXT1 As String = Tree_View.SelectedNode.Text.Split("-")(1)
+            Dim HEADERTEXT1 As String = Tree_View.SelectedNode.Text.Substring(Tree_View.SelectedNode.Text.IndexOf("-"c) + 1)
             Dim ID1 As Integer = General_Class.SingleInteger("SELECT ID FROM REPORT_CONFIGREPORT WHERE HEADERTEXT='" & SqlText(HEADERTEXT1) & "' AND RNO='" & RNO1 & "' AND REPORTID='" & SqlText(REPORTID) & "'", False)
 
             Dim RNO2 As Integer = CInt(Tree_View.SelectedNode.PrevNode.Text.Split("-")(0))
-            Dim HEADERTEXT2 As String = Tree_View.SelectedNode.PrevNode.Text.Split("-")(1)
+            Dim HEADERTEXT2 As String = Tree_View.SelectedNode.PrevNode.Text.Substring(Tree_View.SelectedNode.PrevNode.Text.IndexOf("-"c) + 1)
             Dim ID2 As Integer = General_Class.SingleInteger("SELECT ID FROM REPORT_CONFIGREPORT WHERE HEADERTEXT='" & SqlText(HEADERTEXT2) & "' AND RNO='" & RNO2 & "' AND REPORTID='" & SqlText(REPORTID) & "'", False)
 
             Inserted = General_Class.Cmd_Execute("UPDATE REPORT_CONFIGREPORT SET RNO='" & RNO2 & "' WHERE ID='" & ID1 & "'")
@@ -358,11 +360,11 @@ Partial Public Class GENERATE_REPORT
 
             Dim Inserted As Boolean = False
             Dim RNO1 As Integer = CInt(Tree_View.SelectedNode.Text.Split("-")(0))
-            Dim HEADERTEXT1 As String = Tree_View.SelectedNode.Text.Split("-")(1)
+            Dim HEADERTEXT1 As String = Tree_View.SelectedNode.Text.Substring(Tree_View.SelectedNode.Text.IndexOf("-"c) + 1)
             Dim ID1 As Integer = General_Class.SingleInteger("SELECT ID FROM REPORT_CONFIGREPORT WHERE HEADERTEXT='" & SqlText(HEADERTEXT1) & "' AND RNO='" & RNO1 & "' AND REPORTID='" & SqlText(REPORTID) & "'", False)
 
             Dim RNO2 As Integer = CInt(Tree_View.SelectedNode.NextNode.Text.Split("-")(0))
-            Dim HEADERTEXT2 As String = Tree_View.SelectedNode.NextNode.Text.Split("-")(1)
+            Dim HEADERTEXT2 As String = Tree_View.SelectedNode.NextNode.Text.Substring(Tree_View.SelectedNode.NextNode.Text.IndexOf("-"c) + 1)
             Dim ID2 As Integer = General_Class.SingleInteger("SELECT ID FROM REPORT_CONFIGREPORT WHERE HEADERTEXT='" & SqlText(HEADERTEXT2) & "' AND RNO='" & RNO2 & "' AND REPORTID='" & SqlText(REPORTID) & "'", False)
 
             Inserted = General_Class.Cmd_Execute("UPDATE REPORT_CONFIGREPORT SET RNO='" & RNO2 & "' WHERE ID='" & ID1 & "'")

@@ -26,7 +26,7 @@ Partial Public Class GENERATE_REPORT
             TCOLUMNTYPE.SelectedIndex = 2 : TDATEFORMAT.SelectedIndex = 3 : TALIGN.SelectedIndex = 1 : TNOOFDECIMAL.Visible = False
         ElseIf TYPE.Contains("time") Then
             TCOLUMNTYPE.SelectedIndex = 2 : TDATEFORMAT.SelectedIndex = 7 : TALIGN.SelectedIndex = 1 : TNOOFDECIMAL.Visible = False
-        ElseIf TYPE.Contains("int") Or TYPE.Contains("decimal") Then
+        ElseIf TYPE.Contains("int") Or TYPE.Contains("decimal") Or TYPE.Contains("numeric") Or TYPE.Contains("float") Or TYPE.Contains("money") Then
             TCOLUMNTYPE.SelectedIndex = 1 : TNOOFDECIMAL.Text = 2 : TALIGN.SelectedIndex = 2 : TDATEFORMAT.Visible = False
             CKTOTAL.Checked = True
         Else
@@ -56,11 +56,11 @@ Partial Public Class GENERATE_REPORT
         'Saving gridvalues to GridAdjustment Table
         If General_Class.SingleInteger("Select Count(*) From GridAdjustment Where GridName='" & PRINTGRID.Name & "'", False) = 0 Then
             For I As Integer = 0 To PRINTGRID.ColumnCount - 1
-                chk = General_Class.Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width)Values('" & PRINTGRID.Name & "','" & PRINTGRID.Columns(I).Name & "','" & PRINTGRID.Columns(I).Width & "')")
+                chk = General_Class.Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width)Values('" & PRINTGRID.Name & "','" & PRINTGRID.Columns(I).Name & "','" & PRINTGRID.Columns(I).Width & "')") AndAlso (I = 0 OrElse chk)
             Next
         Else
             For I As Integer = 0 To PRINTGRID.ColumnCount - 1
-                chk = General_Class.Cmd_Execute("Update GridAdjustment Set Width='" & PRINTGRID.Columns(I).Width & "' Where Field='" & PRINTGRID.Columns(I).Name & "' And GridName='" & PRINTGRID.Name & "'")
+                chk = General_Class.Cmd_Execute("Update GridAdjustment Set Width='" & PRINTGRID.Columns(I).Width & "' Where Field='" & PRINTGRID.Columns(I).Name & "' And GridName='" & PRINTGRID.Name & "'") AndAlso (I = 0 OrElse chk)
             Next
         End If
         If chk = True Then
@@ -128,7 +128,7 @@ Partial Public Class GENERATE_REPORT
         General_Class.Cmd_Execute("Delete From Report_ConfigPrint Where ReportID='" & Replace(REPORTID, "'", "''") & "'")
         Dim result As Boolean
         For H As Integer = 0 To PRINTGRID.RowCount - 2
-            result = General_Class.Cmd_Execute("Insert Into Report_ConfigPrint(ReportID,ReportName,POrder,PHeaderText,PFont,PAlign,PHeight,PForecolor,PBackcolor,PDisplay,PShowIn)Values('" & Replace(REPORTID, "'", "''") & "','" & Replace(REPORTNAME, "'", "''") & "','" & PRINTGRID.Rows(H).Cells("POrder").Value & "',N'" & PRINTGRID.Rows(H).Cells("PHeaderText").Value.ToString.Replace("'", "আ") & "','" & PRINTGRID.Rows(H).Cells("PFont").Value & "','" & PRINTGRID.Rows(H).Cells("PAlign").Value & "','" & PRINTGRID.Rows(H).Cells("PHeight").Value & "','" & PRINTGRID.Rows(H).Cells("Pforecolor").Style.BackColor.ToArgb & "','" & PRINTGRID.Rows(H).Cells("PBackcolor").Style.BackColor.ToArgb & "','" & Math.Abs(Val(PRINTGRID.Rows(H).Cells("PDisplay").Value)) & "', '" & (PRINTGRID.Rows(H).Cells("PShowIn").Value) & "')")
+            result = General_Class.Cmd_Execute("Insert Into Report_ConfigPrint(ReportID,ReportName,POrder,PHeaderText,PFont,PAlign,PHeight,PForecolor,PBackcolor,PDisplay,PShowIn)Values('" & Replace(REPORTID, "'", "''") & "','" & Replace(REPORTNAME, "'", "''") & "','" & PRINTGRID.Rows(H).Cells("POrder").Value & "',N'" & Convert.ToString(PRINTGRID.Rows(H).Cells("PHeaderText").Value).Replace("'", "আ") & "','" & PRINTGRID.Rows(H).Cells("PFont").Value & "','" & PRINTGRID.Rows(H).Cells("PAlign").Value & "','" & PRINTGRID.Rows(H).Cells("PHeight").Value & "','" & PRINTGRID.Rows(H).Cells("Pforecolor").Style.BackColor.ToArgb & "','" & PRINTGRID.Rows(H).Cells("PBackcolor").Style.BackColor.ToArgb & "','" & Math.Abs(Val(PRINTGRID.Rows(H).Cells("PDisplay").Value)) & "', '" & (PRINTGRID.Rows(H).Cells("PShowIn").Value) & "')") AndAlso (H = 0 OrElse result)
         Next
         If result = True Then MsgBox("Stored Successfully")
     End Sub
@@ -172,7 +172,8 @@ Partial Public Class GENERATE_REPORT
         End If
         If result = "True" Then
         Else
-            MsgBox(result) : flag = flag + 1
+            If result <> "" Then MsgBox(result)
+            flag = flag + 1
         End If
 
         If CBOManual.Text = "CUIReport" Or CBOManual.Text = "GUIReport" Or CBOManual.Text = "CLReport" Then
@@ -190,7 +191,7 @@ Partial Public Class GENERATE_REPORT
         If PRINTGRID.Columns(e.ColumnIndex).Name.ToLower = "palign" Then
             Dim valuehash As New Hashtable
             valuehash.Add("0", "0.Left") : valuehash.Add("2", "2.Right") : valuehash.Add("1", "1.Center")
-            If valuehash.Contains(PRINTGRID.CurrentCell.Value.ToString.ToUpper.Substring(0, 1)) Then
+            If Convert.ToString(PRINTGRID.CurrentCell.Value) <> "" AndAlso valuehash.Contains(PRINTGRID.CurrentCell.Value.ToString.ToUpper.Substring(0, 1)) Then
                 PRINTGRID.CurrentCell.Value = valuehash(PRINTGRID.CurrentCell.Value.ToString.ToUpper.Substring(0, 1))
             Else : PRINTGRID.CurrentCell.Value = "None"
             End If
@@ -198,7 +199,7 @@ Partial Public Class GENERATE_REPORT
         If PRINTGRID.Columns(e.ColumnIndex).Name.ToLower = "pshowin" Then
             Dim valuehash As New Hashtable
             valuehash.Add("F", "First") : valuehash.Add("M", "Middle") : valuehash.Add("L", "Last") : valuehash.Add("A", "All")
-            If valuehash.Contains(PRINTGRID.CurrentCell.Value.ToString.ToUpper.Substring(0, 1)) Then
+            If Convert.ToString(PRINTGRID.CurrentCell.Value) <> "" AndAlso valuehash.Contains(PRINTGRID.CurrentCell.Value.ToString.ToUpper.Substring(0, 1)) Then
                 PRINTGRID.CurrentCell.Value = valuehash(PRINTGRID.CurrentCell.Value.ToString.ToUpper.Substring(0, 1))
             Else : PRINTGRID.CurrentCell.Value = "None"
             End If

@@ -191,7 +191,7 @@ Partial Class Login
         'TServerName
         '
         Me.TServerName.BackColor = System.Drawing.Color.AliceBlue
-        Me.TServerName.ContextMenuStrip = Me.CMS_Company
+        Me.TServerName.ContextMenuStrip = Me.CMS_Server
         Me.TServerName.Dock = System.Windows.Forms.DockStyle.Left
         Me.TServerName.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TServerName.ForeColor = System.Drawing.Color.DimGray

@@ -82,7 +82,8 @@ Public Class Login
                         Using d2ain As Object = System.Data.Sql.SqlDataSourceEnumerator.Instance.GetDataSources
                             For i As Integer = 0 To d2ain.Rows.Count - 1
 
-                                TServerName.Items.Add(d2ain.Rows(i).Item(0) & "\" & d2ain.Rows(i).Item(1))
+                                Dim inst As String = d2ain.Rows(i).Item(1).ToString()
+                                TServerName.Items.Add(If(inst = "", d2ain.Rows(i).Item(0).ToString(), d2ain.Rows(i).Item(0) & "\" & inst))
                             Next
                         End Using
                     ElseIf Value = "BTNCompany" Then
@@ -96,6 +97,7 @@ Public Class Login
                     End If
 
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
 
                 End Try
             End If

@@ -22,6 +22,7 @@ Public Class Logon
                 List.Add(objArr(i).Split(",")(0), objArr(i))
             Next
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
 
         End Try
     End Sub
@@ -128,12 +129,13 @@ Public Class Logon
             End If
         End If
         If e.KeyCode = Keys.F5 Then
-            Dim SH As New Logon_Search
-            If sender.Name = "Connectiontxt" Then
-                If SH.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    sender.text = SH.SEARCHTXT.Text
+            Using SH As New Logon_Search
+                If sender.Name = "Connectiontxt" Then
+                    If SH.ShowDialog = Windows.Forms.DialogResult.OK Then
+                        sender.text = SH.SEARCHTXT.Text
+                    End If
                 End If
-            End If
+            End Using
         End If
     End Sub
     Private Sub Logon_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown

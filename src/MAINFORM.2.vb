@@ -14,9 +14,11 @@ Partial Public Class MAINFORM
                     ACT.PartyTypeTxt.Text = FRM.CAccountType.Text
                     ACT.PartyTypeTxt.Tag = FRM.LAccountID.Text
                 Else
+                    FRM.Dispose()
                     ACT.Close()
                     Exit Sub
                 End If
+                FRM.Dispose()
                 ACT.Text = ACT.PartyTypeTxt.Text.ToLower
                 MDITAB.TabPages.Add(ACT)
             Case "M1_2"
@@ -341,6 +343,7 @@ Partial Public Class MAINFORM
                 End If
                 Dim obj As New SALES_ADJUSTMENT
                 obj.ShowDialog()
+                obj.Dispose()
             Case "M2_5_3"
                 If PASSWORDFORM.ShowDialog = Windows.Forms.DialogResult.OK Then
                     If 0 <> General_Class.SingleInteger("select Count(*) from Master_User Where UserType IN ('ADMIN','MANAGER') And Password='" & PASSWORDFORM.TextBox1.Text.Replace("'", "''") & "'", False) Then
@@ -355,6 +358,7 @@ Partial Public Class MAINFORM
                 If obj.ShowDialog = Windows.Forms.DialogResult.OK Then
 
                 End If
+                obj.Dispose()
             Case "M2_5_4"
                 Dim obj As New MASTER_INCREMENT
                 obj.Text = "Staffincrement"

@@ -40,6 +40,7 @@ Partial Public Class MAINFORM
         EM = REPORT_DIALOG.Ttextname1.Text
         Call General_Class.Set_Print_GUIReportInfo(P, EM, True, REPORTID, Menutext)
       End If
+      REPORT_DIALOG.Dispose()
     ElseIf (Type.ToLower = "clreport") Then
       ' Same lookup as the GUI branch.
       Dim P As Object = General_Class.SingleString("SELECT IsNull(MANUALQUERY,'') FROM Report_ConfigQuery WHERE REPORTID= '" & Replace(REPORTID, "'", "''") & "'")
@@ -74,8 +75,9 @@ Partial Public Class MAINFORM
         CR_REPORT.Text = Menutext ' REPORTNAME
         MDITAB.TabPages.Add(CR_REPORT)
       End If
+      REPORT_DIALOG.Dispose()
     Else
-      ' Any failure here is swallowed, so no tab opens and no message shows.
+      ' Any failure here is shown in a message box and no tab opens.
       Try
         Dim LOAD_REPORT As New LOAD_REPORT
         LOAD_REPORT.Text = Menutext ' REPORTNAME
@@ -83,6 +85,7 @@ Partial Public Class MAINFORM
         LOAD_REPORT.ReportID = REPORTID
         MDITAB.TabPages.Add(LOAD_REPORT)
       Catch ex As Exception
+        MessageBox.Show(ex.Message)
 
       End Try
 

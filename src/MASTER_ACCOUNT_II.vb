@@ -272,7 +272,7 @@ Public Class MASTER_ACCOUNT_II
 
     Sub Button_Click(ByVal Strname As String)
         Try
-            If PartyTypeTxt.Text = "" Then Par_Text = PartyTypeTxt.Text
+            If PartyTypeTxt.Text <> "" Then Par_Text = PartyTypeTxt.Text
         Catch ex As Exception
         End Try
         If Strname = "Product" Then
@@ -312,7 +312,7 @@ Public Class MASTER_ACCOUNT_II
                 ' entry.
                 Dim POINTSVALUE As Decimal = SingleInteger("select  POINTSVALUE  from Master_Account Where ID='" & Val(MPID.Text) & "'", False)
                 If Val(POINTSVALUE) = 0 Then
-                    Dim DPOINTSVALUE As Decimal = InputBox(MPName.Text & " Points Value")
+                    Dim DPOINTSVALUE As Decimal = Val(InputBox(MPName.Text & " Points Value"))
                     If Val(DPOINTSVALUE) <> 0 Then
                         Dim Weightage As Decimal = Val(MAINFORM.GENERAL_OPTIONS_3("POINTS"))
                         If Weightage <> 0 Then

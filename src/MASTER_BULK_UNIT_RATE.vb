@@ -47,6 +47,7 @@ Public Class MASTER_BULK_UNIT_RATE
 
     Private Sub BTN_SAVE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_SAVE.Click
         Dim FLAGUPDATE As Boolean = False
+        Dim FLAGFAILED As Boolean = False
         For I As Integer = 0 To PGrid.RowCount - 1
             ' Blank or non-numeric IDs give Val 0, so such rows are skipped and never sent as
             ' updates.
@@ -69,9 +70,10 @@ Public Class MASTER_BULK_UNIT_RATE
                                   "',Comments='" & Convert.ToString(PGrid.Rows(I).Cells("Comments").Value).Replace("'", "''") & "' " & _
                                   "Where ID=" & ID
             FLAGUPDATE = General_Class.Cmd_Execute(SSQL)
+            If FLAGUPDATE = False Then FLAGFAILED = True
         Next
         ' With no row holding a nonzero ID the flag stays False and the failure message shows.
-        If FLAGUPDATE = True Then
+        If FLAGUPDATE = True AndAlso FLAGFAILED = False Then
             MsgBox("Data Stored Successfully")
             PGrid.Rows.Clear()
 
@@ -84,18 +86,21 @@ Public Class MASTER_BULK_UNIT_RATE
 
     Private Sub BTN_TEMPLATE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_TEMPLATE.Click
         Dim FLAGUPDATE As Boolean = False
+        Dim FLAGFAILED As Boolean = False
         ' The first save for a grid name inserts every column with its width, header and display
         ' order; later saves change only widths, so stored headers and order are kept.
         If General_Class.SingleInteger("Select Count(*) From GridAdjustment Where GridName='" & BTN_TYPE.Text & "'", False) = 0 Then
             For I As Integer = 0 To PGrid.ColumnCount - 1
                 FLAGUPDATE = General_Class.Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Display_At)Values('" & BTN_TYPE.Text & "','" & PGrid.Columns(I).Name & "','" & PGrid.Columns(I).Width & "','" & PGrid.Columns(I).HeaderText & "','" & PGrid.Columns(I).DisplayIndex & "')")
+                If FLAGUPDATE = False Then FLAGFAILED = True
             Next
         Else
             For I As Integer = 0 To PGrid.ColumnCount - 1
                 FLAGUPDATE = General_Class.Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(I).Width & "' Where Field='" & PGrid.Columns(I).Name & "' And GridName='" & BTN_TYPE.Text & "'")
+                If FLAGUPDATE = False Then FLAGFAILED = True
             Next
         End If
-        If FLAGUPDATE = True Then
+        If FLAGUPDATE = True AndAlso FLAGFAILED = False Then
             MsgBox("Template Saved")
         Else
             MsgBox("Try Again! Failed")

@@ -431,7 +431,7 @@ Partial Class MASTER_DAYBOOK_ENTRY
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.Azure
-        Me.CancelButton = Me.BTNSave
+        Me.CancelButton = Nothing
         Me.ClientSize = New System.Drawing.Size(1046, 607)
         Me.Controls.Add(Me.CenterPanel)
         Me.Controls.Add(Me.TopPanel)

@@ -221,10 +221,10 @@ Public Class MASTER_DAYBOOK_ENTRY
                 Me.DGV.Rows(i).ErrorText = ""
                 ' Val turns an empty Tag into 0. The typed name must match the stored name for
                 ' that ID, ignoring case.
-                If DGV.Rows(i).Cells("DEBITACCOUNT").Value.ToString.ToLower <> SingleString("Select Name from Master_Account Where ID='" & Val(DGV.Rows(i).Cells("Debitaccount").Tag) & "'").ToLower Then
+                If (DGV.Rows(i).Cells("DEBITACCOUNT").Value & "").ToLower <> (SingleString("Select Name from Master_Account Where ID='" & Val(DGV.Rows(i).Cells("Debitaccount").Tag) & "'") & "").ToLower Then
                     Me.DGV.Rows(i).Cells("Debitaccount").ErrorText = "Invalid " & DGV.Columns.Item("DEBITACCOUNT").Name
                 End If
-                If DGV.Rows(i).Cells("creditACCOUNT").Value.ToString.ToLower <> SingleString("Select Name from Master_Account Where ID='" & Val(DGV.Rows(i).Cells("creditaccount").Tag) & "'").ToLower Then
+                If (DGV.Rows(i).Cells("creditACCOUNT").Value & "").ToLower <> (SingleString("Select Name from Master_Account Where ID='" & Val(DGV.Rows(i).Cells("creditaccount").Tag) & "'") & "").ToLower Then
                     Me.DGV.Rows(i).Cells("creditACCOUNT").ErrorText = "Invalid " & DGV.Columns.Item("CREDITACCOUNT").Name
                 End If
                 If Val(DGV.Rows(i).Cells("amount").Value) = 0 Then
@@ -335,7 +335,7 @@ Public Class MASTER_DAYBOOK_ENTRY
             For i As Integer = 0 To DGV.Rows.Count - 2
                 amount = amount + Val(DGV.Rows(i).Cells(2).Value)
             Next
-            LAmount.Text = "Today Amount:" & amount & "       " & DGV.Rows.Count & " Records Available"
+            LAmount.Text = "Today Amount:" & amount & "       " & (DGV.Rows.Count - 1) & " Records Available"
         Catch ex As Exception
         End Try
     End Sub
@@ -344,6 +344,8 @@ Public Class MASTER_DAYBOOK_ENTRY
         If MsgBox("Confirm To Delete Records of " & Format((TDate.Value), "dd/MM/yyyy"), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             ' The prompt shows dd/MM/yyyy, while the query uses MM/dd/yyyy.
             cc = cmd_Execute("delete from Daybook_Entry where date='" & Format((TDate.Value), "MM/dd/yyyy") & "'")
+        Else
+            Exit Sub
         End If
         If cc = True Then
             MsgBox("Deleted Successfully")

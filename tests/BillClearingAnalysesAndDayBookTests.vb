@@ -182,9 +182,12 @@ Public Class BillClearingAnalysesAndDayBookTests
                       book.TDate.Value = #12/16/2026#
                       book.BTNEdit.PerformClick()
                   End Sub)
+        ' A row with only its narration typed has no account to check and is refused for its amount.
+        Type(book.DGV, 0, "NARRATIONS", "December salary")
+        Shell.Run(Sub() book.BTNSave.PerformClick())
+        Assert.Equal(0, Count("SELECT COUNT(*) FROM Daybook_Entry WHERE Date='12/16/2026'"))
         Type(book.DGV, 0, "DEBITACCOUNT", "SAL")
         Type(book.DGV, 0, "CREDITACCOUNT", "CASH")
-        Type(book.DGV, 0, "NARRATIONS", "December salary")
         For Each amount In {"0", "1200"}
             Type(book.DGV, 0, "AMOUNT", amount)
             Shell.Run(Sub() book.BTNSave.PerformClick())
@@ -193,6 +196,7 @@ Public Class BillClearingAnalysesAndDayBookTests
         Shell.Run(Sub() book.TDate.Value = #12/15/2026#)
         Assert.Equal(3, Shell.Run(Function() book.DGV.Rows.Count))
         Shell.Run(Sub() book.TDate.Value = #12/16/2026#)
+        Assert.EndsWith(" 1 Records Available", Shell.Run(Function() book.LAmount.Text))
         Assert.Equal({"SALARY", "CASH", "1200", "December salary"}, Shell.Run(Function() Enumerable.Range(0, 4).Select(Function(c) If(c = 2, CStr(Val(book.DGV.Rows(0).Cells(c).Value)), CStr(book.DGV.Rows(0).Cells(c).Value))).ToArray))
         Shell.CloseTabs()
     End Sub

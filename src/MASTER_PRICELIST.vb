@@ -49,6 +49,7 @@ Public Class MASTER_PRICELIST
 
     Private Sub BTN_SAVE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_SAVE.Click
         Dim Cmd As Boolean = False
+        Dim AllOk As Boolean = True
         For I As Integer = 0 To PGrid.RowCount - 1
             ' Rows with an empty or non-numeric ID give Val 0 and are not saved.
             If Val(PGrid.Rows(I).Cells("ID").Value) = 0 Then
@@ -61,8 +62,9 @@ Public Class MASTER_PRICELIST
             ' "12abc" saves as 12. Comments has its single quotes doubled.
             Str = "UPDATE Master_Pricelist Set Qty='" & Val(PGrid.Rows(I).Cells("Qty").Value) & "',PurchaseRate='" & Val(PGrid.Rows(I).Cells("PurchaseRate").Value) & "',MarginRate='" & Val(PGrid.Rows(I).Cells("MarginRate").Value) & "',MarginAmount='" & Val(PGrid.Rows(I).Cells("MarginAmount").Value) & "',DiscountRate='" & Val(PGrid.Rows(I).Cells("DiscountRate").Value) & "',DiscountAmount='" & Val(PGrid.Rows(I).Cells("DiscountAmount").Value) & "',Salesrate='" & Val(PGrid.Rows(I).Cells("Salesrate").Value) & "',Salesrate1='" & Val(PGrid.Rows(I).Cells("Salesrate1").Value) & "',Salesrate2='" & Val(PGrid.Rows(I).Cells("Salesrate2").Value) & "',Salesrate3='" & Val(PGrid.Rows(I).Cells("Salesrate3").Value) & "',MRPRate='" & Val(PGrid.Rows(I).Cells("MRPRate").Value) & "',Comments='" & Convert.ToString(PGrid.Rows(I).Cells("Comments").Value).Replace("'", "''") & "' Where ID=" & ID
             Cmd = Cmd_Execute(Str)
+            AllOk = AllOk And Cmd
         Next
-        If Cmd = True Then
+        If Cmd = True And AllOk Then
             MsgBox("Data Stored Successfully")
             ' The grid is emptied and the form's result is set only when the save reports success.
             PGrid.Rows.Clear()
@@ -74,18 +76,21 @@ Public Class MASTER_PRICELIST
 
     Private Sub BTN_TEMPLATE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_TEMPLATE.Click
         Dim Cmd As Boolean = False
+        Dim AllOk As Boolean = True
         ' The first save inserts one row per column, with its width, header, and display order.
         ' Later saves update only the width, so header and order changes are not stored again.
         If SingleInteger("Select Count(*) From GridAdjustment Where GridName='" & BTN_TYPE.Text & "'", False) = 0 Then
             For I As Integer = 0 To PGrid.ColumnCount - 1
                 Cmd = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Display_At)Values('" & BTN_TYPE.Text & "','" & PGrid.Columns(I).Name & "','" & PGrid.Columns(I).Width & "','" & PGrid.Columns(I).HeaderText & "','" & PGrid.Columns(I).DisplayIndex & "')")
+                AllOk = AllOk And Cmd
             Next
         Else
             For I As Integer = 0 To PGrid.ColumnCount - 1
                 Cmd = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(I).Width & "' Where Field='" & PGrid.Columns(I).Name & "' And GridName='" & BTN_TYPE.Text & "'")
+                AllOk = AllOk And Cmd
             Next
         End If
-        If Cmd = True Then
+        If Cmd = True And AllOk Then
             MsgBox("Template Saved")
         Else
             MsgBox("Try Again! Failed")

@@ -18,7 +18,7 @@ Public Class MASTER_SUB_TRANS_ANALYSIS
 
         For I As Integer = 0 To PGrid.Rows.Count - 1
             ' Rows carrying this marker show their first two cells blank.
-            If PGrid.Rows(I).Cells(1).Value = "zzz@@@zzz" Then
+            If Convert.ToString(PGrid.Rows(I).Cells(1).Value) = "zzz@@@zzz" Then
                 PGrid.Rows(I).Cells(0).Value = ""
                 PGrid.Rows(I).Cells(1).Value = ""
             End If

@@ -351,6 +351,7 @@ Public Class MASTER_TRANS_ANALYSIS
                     Dim DT1 = SubString.Replace("#VALUE#", DateValue)
                     Dim DTPP As New MASTER_SUB_TRANS_ANALYSIS
                     DTPP.DateIn = DateIN
+                    DTPP.Text = PGrid.Rows(e.RowIndex).Cells(Particulars.Name).Value
                     DTPP.SubString = SubString
                     DTPP.BTN_REFRESH.Text = PGrid.Rows(e.RowIndex).Cells(Total.Name).Value
                     DTPP.ShowDialog()

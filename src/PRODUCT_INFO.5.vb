@@ -157,8 +157,8 @@ Loop1:
         weightscalechk.Checked = False
         Pointschk.Checked = False
         Stopsales.Checked = False
-        ' Points always starts checked, whatever the PRODUCTPOINTS option holds.
-        Pointschk.CheckState = CheckState.Checked
+        ' Points starts unchecked and is checked only when the PRODUCTPOINTS option is on.
+        Pointschk.CheckState = CheckState.Unchecked
         If Val(MAINFORM.GENERAL_OPTIONS_1!AUTOBATCH) = 1 Then
             AutoBatchCHK.Checked = True
         End If
@@ -318,7 +318,7 @@ Loop1:
 
     Private Sub TImage_Click(sender As Object, e As EventArgs) Handles TImage.Click
         Dim FILESELECT As New OpenFileDialog
-        FILESELECT.Filter = "IMAGEFILES(*.jpg;*.gif;*.bmp;*.png;)|Image Files -*.jpg;*.gif;*.bmp;*.png;"
+        FILESELECT.Filter = "IMAGEFILES(*.jpg;*.gif;*.bmp;*.png;)|*.jpg;*.gif;*.bmp;*.png"
         If FILESELECT.ShowDialog = Windows.Forms.DialogResult.OK Then
             Select Case CType(sender, PictureBox).Name
                 Case "TImage"
@@ -382,7 +382,7 @@ Loop1:
             If DGV.Columns(e.ColumnIndex).Name = "UNIT" Then
                 Dim Current_Unit_OLD As String = DGV.Rows(e.RowIndex).Cells("UNIT").Value
                 Dim I As Integer
-                Dim UNIT As New SEARCHDIALOG
+                Using UNIT As New SEARCHDIALOG
                 UNIT.Tag = "UNIT"
                 If UNIT.ShowDialog = Windows.Forms.DialogResult.OK Then
                     For I = 0 To DGV.Rows.Count - 1
@@ -408,10 +408,11 @@ Loop1:
                     If Not Defaultunittxt.Items.Contains(UNIT.SEARCHTXT.Text) Then Defaultunittxt.Items.Add(UNIT.SEARCHTXT.Text)
 
                 End If
+                End Using
                 ' Runs whether or not a unit was picked. Any exception in this handler is ignored.
                 SendKeys.Send("{TAB}")
             ElseIf DGV.Columns(e.ColumnIndex).Name = "FREEPRODUCT" Then
-                Dim PRODUCTSEARCH As New SEARCHDIALOG
+                Using PRODUCTSEARCH As New SEARCHDIALOG
                 PRODUCTSEARCH.Tag = "PRODUCT"
                 If PRODUCTSEARCH.ShowDialog = Windows.Forms.DialogResult.OK Then
                     DGV.Rows(e.RowIndex).Cells("FREEPRODUCT").Value = PRODUCTSEARCH.SEARCHTXT.Text
@@ -419,6 +420,7 @@ Loop1:
                     DGV.Rows(e.RowIndex).Cells("FREEPRODUCT").Tag = SingleString("SELECT ID FROM MASTER_PRODUCT WHERE NAME='" & PRODUCTSEARCH.SEARCHTXT.Text.Replace("'", "''") & "'")
 
                 End If
+                End Using
                 SendKeys.Send("{TAB}")
             End If
         Catch ex As Exception

@@ -4,18 +4,18 @@ Partial Public Class PRODUCT_INFO
 #Region "MY CODE"
 
     Private Sub Grid_Save_Template_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Grid_Save_Template.Click
-        Dim resultflag As Boolean = False
+        Dim resultflag As Boolean = True
         Dim i As Integer = 0
         ' Single quotes are doubled so names and captions stay inside their SQL string literals.
         For i = 0 To DGV.ColumnCount - 1
             '------------SAVE IN GridAdjustment
             If SingleInteger("Select Count(*) From GridAdjustment Where GridName='MASTER_PRODUCT_UNIT' And Field='" & Replace(DGV.Columns(i).Name, "'", "''") & "'", False) = 0 Then
-                resultflag = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)" & _
+                resultflag = resultflag And Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)" & _
                           "Values('MASTER_PRODUCT_UNIT','" & Replace(DGV.Columns(i).Name, "'", "''") & "','" & DGV.Columns(i).Width & "','" & Replace(DGV.Columns(i).HeaderText, "'", "''") & "','" & DGV.Columns(i).Visible & "','" & DGV.Columns(i).DisplayIndex & "')")
             Else
                 ' Existing rows get only Width updated; caption, visibility and display order keep
                 ' the values written when the row was first inserted.
-                resultflag = Cmd_Execute("Update GridAdjustment Set Width='" & DGV.Columns(i).Width & "' Where Field='" & Replace(DGV.Columns(i).Name, "'", "''") & "' And GridName='MASTER_PRODUCT_UNIT'")
+                resultflag = Cmd_Execute("Update GridAdjustment Set Width='" & DGV.Columns(i).Width & "' Where Field='" & Replace(DGV.Columns(i).Name, "'", "''") & "' And GridName='MASTER_PRODUCT_UNIT'") And resultflag
             End If
         Next
         If resultflag Then

@@ -26,9 +26,11 @@ Partial Public Class PRODUCT_INFO_II
             End If
         Else
             Flag = Cmd_Execute("INSERT INTO Master_Product(Name,Root,Parent,Child,IsGroup,Supplier,Batch,ExpiryDate,InclRate ,Weightscale,DefaultUnit,DefaultQty,Shortname,BarCode,BenefitName,Location,BatchPrefix,Tax,Package,Description,AutoBatch) VALUES(N'" & NameTxt.Text.Replace("'", "''") & "',N'PRODUCT',N'" & GroupNameTxt.Text.Replace("'", "''") & "',N'" & NameTxt.Text.Replace("'", "''") & "',N'0'," & SupplierTxt.Tag & ",'" & BatchChk.CheckState & "','" & ExpiryDateCHK.CheckState & "','" & inclratechk.CheckState & "','" & weightscalechk.CheckState & "','" & Defaultunittxt.Tag & "','" & DefaultqtyTxt.Text.Replace("'", "''") & "',N'" & ShortNameTxt.Text.Replace("'", "''") & "',N'" & BarcodeTxt.Text.Replace("'", "''") & "',N'" & BenefitNametxt.Tag & "',N'" & LocationTxt.Tag & "',N'" & BatchPrefixTxt.Text.Replace("'", "''") & "','" & TaxTxt.Tag & "','" & PackageTxt.Text.Replace("'", "''") & "',N'" & DescriptionTxt.Text.Replace("'", "''") & "','" & AutoBatchCHK.Checked & "')")
-            Dupno = SingleInteger("Select Max(ID) From Master_Product Where Name='" & NameTxt.Text.Replace("'", "''") & "'", False)
-            IDTxt.Text = Dupno
-            Saveunit(Dupno)
+            If Flag = True Then
+                Dupno = SingleInteger("Select Max(ID) From Master_Product Where Name='" & NameTxt.Text.Replace("'", "''") & "'", False)
+                IDTxt.Text = Dupno
+                Saveunit(Dupno)
+            End If
         End If
         Dim pid As Integer
         pid = 0

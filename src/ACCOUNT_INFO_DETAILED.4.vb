@@ -181,7 +181,7 @@ Partial Public Class ACCOUNT_INFO_DETAILED
         dt = Get_Datatable("Select " & ExportParameter & " From Master_Account Where ID='" & IDTxt.Text.Replace("'", "''") & "'")
         If dt Is Nothing OrElse dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0).Item(0)) Then Exit Sub
         Dim imageBytes() As Byte = CType(dt.Rows(0).Item(0), Byte()), imagetype As String = "jpg"
-        If dt.Rows(0).Item(1).ToString.Contains(".") Then imagetype = dt.Rows(0).Item(1).ToString.Split(".")(1)
+        If dt.Rows(0).Item(1).ToString.Contains(".") Then imagetype = dt.Rows(0).Item(1).ToString.Split(".").Last
         Dim savefl As New SaveFileDialog
         If savefl.ShowDialog = Windows.Forms.DialogResult.OK Then IO.File.WriteAllBytes(savefl.FileName & "." & imagetype, imageBytes)
     End Sub

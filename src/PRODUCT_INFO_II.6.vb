@@ -411,7 +411,7 @@ Loop1:
         ' becomes 120.
         If Ploss > Val(DGV.Rows(I).Cells("SALESRATE").Value) Then DGV.Rows(I).Cells("SALESRATE").Value = Ploss + Margin
 
-        If Val(DGV.Rows(I).Cells("SALESRATE").Value) > Val(DGV.Rows(I).Cells("MRPRATE").Value) Then DGV.Rows(I).Cells("MRPRATE").Value = Ploss + Margin
+        If Val(DGV.Rows(I).Cells("SALESRATE").Value) > Val(DGV.Rows(I).Cells("MRPRATE").Value) Then DGV.Rows(I).Cells("MRPRATE").Value = Val(DGV.Rows(I).Cells("SALESRATE").Value)
 
         ' The colon puts both assignments inside the single-line If, so a "Margin" change always
         ' resets the sales and MRP rates to purchase rate plus margin amount. For example, 100 +

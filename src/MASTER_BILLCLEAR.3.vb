@@ -232,9 +232,9 @@ Partial Public Class MASTER_BILLCLEAR
         Dim Bflag As Boolean = False
         For J As Integer = 0 To PGrid.ColumnCount - 1
             If SingleInteger("Select Count(*) From GridAdjustment Where Field='" & QuoteText(PGrid.Columns(J).Name) & "' And GridName='" & QuoteText(SalesType.Text) & "'", False) = 0 Then
-                Bflag = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & QuoteText(SalesType.Text) & "','" & QuoteText(PGrid.Columns(J).Name) & "','" & PGrid.Columns(J).Width & "','" & QuoteText(PGrid.Columns(J).HeaderText) & "','" & PGrid.Columns(J).Visible & "','" & PGrid.Columns(J).DisplayIndex & "')")
+                Bflag = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & QuoteText(SalesType.Text) & "','" & QuoteText(PGrid.Columns(J).Name) & "','" & PGrid.Columns(J).Width & "','" & QuoteText(PGrid.Columns(J).HeaderText) & "','" & PGrid.Columns(J).Visible & "','" & PGrid.Columns(J).DisplayIndex & "')") AndAlso (J = 0 OrElse Bflag)
             Else
-                Bflag = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(J).Width & "' Where Field='" & QuoteText(PGrid.Columns(J).Name) & "' And GridName='" & QuoteText(SalesType.Text) & "'")
+                Bflag = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(J).Width & "' Where Field='" & QuoteText(PGrid.Columns(J).Name) & "' And GridName='" & QuoteText(SalesType.Text) & "'") AndAlso (J = 0 OrElse Bflag)
             End If
         Next
         If Bflag = True Then MsgBox("Template Saved") Else MsgBox("Try Again! Failed")

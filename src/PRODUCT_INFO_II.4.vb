@@ -143,14 +143,14 @@ Partial Public Class PRODUCT_INFO_II
     Private Sub Grid_Save_Template_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Grid_Save_Template.Click
         Dim BlnAns As Boolean = False
         ' An existing row gets only its Width updated. Label, visibility and display index are
-        ' written only on the first insert. The message reflects the result of the last column's
-        ' command.
+        ' written only on the first insert. "Template Saved" shows only when every column's
+        ' command succeeded.
         For I As Integer = 0 To Me.DGV.ColumnCount - 1
             If General_Class.SingleInteger("Select Count(*) From GridAdjustment Where GridName='MASTER_PRODUCT_UNIT' And Field='" & Me.DGV.Columns(I).Name & "'", False) = 0 Then
                 BlnAns = General_Class.Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)" & _
-                     "Values('MASTER_PRODUCT_UNIT','" & Me.DGV.Columns(I).Name & "','" & Me.DGV.Columns(I).Width & "','" & Me.DGV.Columns(I).HeaderText & "','" & Me.DGV.Columns(I).Visible & "','" & Me.DGV.Columns(I).DisplayIndex & "')")
+                     "Values('MASTER_PRODUCT_UNIT','" & Me.DGV.Columns(I).Name & "','" & Me.DGV.Columns(I).Width & "','" & Me.DGV.Columns(I).HeaderText & "','" & Me.DGV.Columns(I).Visible & "','" & Me.DGV.Columns(I).DisplayIndex & "')") AndAlso (I = 0 OrElse BlnAns)
             Else
-                BlnAns = General_Class.Cmd_Execute("Update GridAdjustment Set Width='" & Me.DGV.Columns(I).Width & "' Where Field='" & Me.DGV.Columns(I).Name & "' And GridName='MASTER_PRODUCT_UNIT'")
+                BlnAns = General_Class.Cmd_Execute("Update GridAdjustment Set Width='" & Me.DGV.Columns(I).Width & "' Where Field='" & Me.DGV.Columns(I).Name & "' And GridName='MASTER_PRODUCT_UNIT'") AndAlso (I = 0 OrElse BlnAns)
             End If
         Next
 

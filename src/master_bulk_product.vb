@@ -216,17 +216,17 @@ Public Class MASTER_BULK_PRODUCT
 
     ''' <summary>
     ''' Layout rows are keyed by BTN_TYPE.Text. The first save inserts one row per column; later
-    ''' saves update only the widths. The message reflects the last column's command only.
+    ''' saves update only the widths. "Template Saved" shows only when every column's command succeeded.
     ''' </summary>
     Private Sub BTN_TEMPLATE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_TEMPLATE.Click
         Dim TmpIns As Boolean = False
         If SingleInteger("Select Count(*) From GridAdjustment Where GridName='" & SqlText(BTN_TYPE.Text) & "'", False) = 0 Then
             For i = 0 To PGrid.ColumnCount - 1
-                TmpIns = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width)Values('" & SqlText(BTN_TYPE.Text) & "','" & SqlText(PGrid.Columns(i).Name) & "','" & PGrid.Columns(i).Width & "')")
+                TmpIns = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width)Values('" & SqlText(BTN_TYPE.Text) & "','" & SqlText(PGrid.Columns(i).Name) & "','" & PGrid.Columns(i).Width & "')") AndAlso (i = 0 OrElse TmpIns)
             Next
         Else
             For i = 0 To PGrid.ColumnCount - 1
-                TmpIns = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(i).Width & "' Where Field='" & SqlText(PGrid.Columns(i).Name) & "' And GridName='" & SqlText(BTN_TYPE.Text) & "'")
+                TmpIns = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(i).Width & "' Where Field='" & SqlText(PGrid.Columns(i).Name) & "' And GridName='" & SqlText(BTN_TYPE.Text) & "'") AndAlso (i = 0 OrElse TmpIns)
             Next
         End If
         If TmpIns = True Then

@@ -20,7 +20,7 @@ CREATE TABLE Master_Company (
 )
 GO
 
--- Login.vb, Logon.vb, AGSFORM.vb, MAINFORM.2.vb, MASTER_BILLCLEAR.3.vb, MASTER_TRANS_ANALYSIS.vb
+-- Login.vb, Logon.vb, AGSFORM.vb, MAINFORM.MainMenu.vb, MASTER_BILLCLEAR.Entry.vb, MASTER_TRANS_ANALYSIS.vb
 CREATE TABLE Master_User (
     ID int IDENTITY(1,1) PRIMARY KEY,
     Name nvarchar(50),
@@ -39,7 +39,7 @@ CREATE TABLE General_Options (
 )
 GO
 
--- PRODUCT_INFO.5.vb (Description='ProductDetails' And Value1='Batch')
+-- PRODUCT_INFO.Editing.vb (Description='ProductDetails' And Value1='Batch')
 CREATE TABLE General_Settings (
     Description nvarchar(100),
     Value1 nvarchar(200)
@@ -50,9 +50,9 @@ GO
 -- Accounts
 -- ===================================================================================
 
--- MAINFORM.2.vb, ACCOUNT_INFO.2/.4/.5.vb, ACCOUNT_INFO_DETAILED.2/.3.vb, MASTER_ACCOUNT_II.vb,
--- MASTER_BILLCLEAR.2/.3/.4.vb, MASTER_DAYBOOK_ENTRY.vb, MASTER_TRANS_ANALYSIS.vb, MASTER_OP_STOCK.vb,
--- PRODUCT_INFO.2/.4/.5.vb, PRODUCT_INFO_II.2.vb, master_bulk_product.vb, CrystalReport.vb
+-- MAINFORM.MainMenu.vb, ACCOUNT_INFO.LoadAndSave.vb, ACCOUNT_INFO.SupplierView.vb, ACCOUNT_INFO.Editing.vb, ACCOUNT_INFO_DETAILED.SaveAndModes.vb, ACCOUNT_INFO_DETAILED.SupplierView.vb, MASTER_ACCOUNT_II.vb,
+-- MASTER_BILLCLEAR.Summary.vb, MASTER_BILLCLEAR.Entry.vb, MASTER_BILLCLEAR.Grid.vb, MASTER_DAYBOOK_ENTRY.vb, MASTER_TRANS_ANALYSIS.vb, MASTER_OP_STOCK.vb,
+-- PRODUCT_INFO.LoadAndChecks.vb, PRODUCT_INFO.SupplierView.vb, PRODUCT_INFO.Editing.vb, PRODUCT_INFO_II.LoadAndChecks.vb, master_bulk_product.vb, CrystalReport.vb
 -- Holds group rows (IsGroup=1, Name = group name, Root = party type) and accounts (IsGroup=0,
 -- Parent = group name). AccountType: 1 cash, 3 customer, 4 supplier, 5 bank, 6 staff,
 -- 9 income/expenses, 12 liabilities, 14 points customer, 17 assets, 50 tax; 100-1000 are voucher
@@ -158,7 +158,7 @@ CREATE TABLE Master_Account (
 )
 GO
 
--- ACCOUNT_INFO.2.vb, ACCOUNT_INFO_DETAILED.2.vb: only "Select Count(*) From Nigol_Sys Where
+-- ACCOUNT_INFO.LoadAndSave.vb, ACCOUNT_INFO_DETAILED.SaveAndModes.vb: only "Select Count(*) From Nigol_Sys Where
 -- Upper(UserName) In(...)" (an account may not be named like a login). Read-only, so a view of the
 -- login names.
 CREATE VIEW Nigol_Sys AS
@@ -169,7 +169,7 @@ GO
 -- Products, units, price lists, batches
 -- ===================================================================================
 
--- PRODUCT_INFO.5/.6.vb, PRODUCT_INFO_II.4.vb, MASTER_BULK_UNIT_RATE.vb, MASTER_PRICELIST.vb,
+-- PRODUCT_INFO.Editing.vb, PRODUCT_INFO.Units.vb, PRODUCT_INFO_II.Units.vb, MASTER_BULK_UNIT_RATE.vb, MASTER_PRICELIST.vb,
 -- master_bulk_product.vb, CrystalReport.vb
 CREATE TABLE Master_Unit (
     ID int IDENTITY(1,1) PRIMARY KEY,
@@ -178,14 +178,14 @@ CREATE TABLE Master_Unit (
 )
 GO
 
--- PRODUCT_INFO.2/.4.vb, PRODUCT_INFO_II.2.vb, master_bulk_product.vb
+-- PRODUCT_INFO.LoadAndChecks.vb, PRODUCT_INFO.SupplierView.vb, PRODUCT_INFO_II.LoadAndChecks.vb, master_bulk_product.vb
 CREATE TABLE Master_Benefit (
     ID int IDENTITY(1,1) PRIMARY KEY,
     Name nvarchar(100)
 )
 GO
 
--- PRODUCT_INFO.2/.4.vb, PRODUCT_INFO_II.2.vb, master_bulk_product.vb
+-- PRODUCT_INFO.LoadAndChecks.vb, PRODUCT_INFO.SupplierView.vb, PRODUCT_INFO_II.LoadAndChecks.vb, master_bulk_product.vb
 CREATE TABLE Master_Location (
     ID int IDENTITY(1,1) PRIMARY KEY,
     Name nvarchar(100)
@@ -199,7 +199,7 @@ CREATE TABLE Master_Size (
 )
 GO
 
--- PRODUCT_INFO.2/.3/.4/.5.vb, PRODUCT_INFO_II.2/.3/.4.vb, master_bulk_product.vb,
+-- PRODUCT_INFO.LoadAndChecks.vb, PRODUCT_INFO.SaveAndModes.vb, PRODUCT_INFO.SupplierView.vb, PRODUCT_INFO.Editing.vb, PRODUCT_INFO_II.LoadAndChecks.vb, PRODUCT_INFO_II.SaveAndModes.vb, PRODUCT_INFO_II.Units.vb, master_bulk_product.vb,
 -- MASTER_BULK_UNIT_RATE.vb, MASTER_PRICELIST.vb, MASTER_OP_STOCK.vb, MASTER_PRODUCT_ANALYSIS.vb,
 -- CrystalReport.vb
 -- Group rows: IsGroup=1, Name = group name; products: IsGroup=0, Root='PRODUCT', Parent = group.
@@ -245,7 +245,7 @@ CREATE TABLE Master_Product (
 )
 GO
 
--- PRODUCT_INFO.2/.3/.4/.6.vb, PRODUCT_INFO_II.2/.3/.4/.5.vb, MASTER_BULK_UNIT_RATE.vb,
+-- PRODUCT_INFO.LoadAndChecks.vb, PRODUCT_INFO.SaveAndModes.vb, PRODUCT_INFO.SupplierView.vb, PRODUCT_INFO.Units.vb, PRODUCT_INFO_II.LoadAndChecks.vb, PRODUCT_INFO_II.SaveAndModes.vb, PRODUCT_INFO_II.Units.vb, PRODUCT_INFO_II.PriceGrid.vb, MASTER_BULK_UNIT_RATE.vb,
 -- MASTER_PRICELIST.vb, master_bulk_product.vb, MASTER_OP_STOCK.vb, CrystalReport.vb
 -- One row per product and unit ("BASE", "UNIT1", ...). ProductName holds Master_Product.ID.
 CREATE TABLE Master_Pricelist (
@@ -344,7 +344,7 @@ CREATE TABLE SalesReturn_Header (
 )
 GO
 
--- MASTER_BILLCLEAR.2.vb (refdate, refvno, ESTIMATEVALUE of "PI-" bills), MASTER_TRANS_ANALYSIS.vb,
+-- MASTER_BILLCLEAR.Summary.vb (refdate, refvno, ESTIMATEVALUE of "PI-" bills), MASTER_TRANS_ANALYSIS.vb,
 -- CrystalReport.vb (generic prefix); views Balancevoucher, Product_Analysis
 CREATE TABLE Purchase_Header (
     VNo nvarchar(50),
@@ -420,7 +420,7 @@ CREATE TABLE OPENINGSTOCK_Header (
 )
 GO
 
--- PRODUCT_INFO.5.vb (stock repair: UnitQty, FreeProductQty), CrystalReport.vb ([Sales_BODY]);
+-- PRODUCT_INFO.Editing.vb (stock repair: UnitQty, FreeProductQty), CrystalReport.vb ([Sales_BODY]);
 -- views Product_Analysis, StockLedger
 CREATE TABLE Sales_Body (
     VNo nvarchar(50),
@@ -443,7 +443,7 @@ CREATE TABLE Sales_Body (
 )
 GO
 
--- PRODUCT_INFO.5.vb, CrystalReport.vb (generic prefix); views Product_Analysis, StockLedger
+-- PRODUCT_INFO.Editing.vb, CrystalReport.vb (generic prefix); views Product_Analysis, StockLedger
 CREATE TABLE SalesReturn_Body (
     VNo nvarchar(50),
     Product int,
@@ -465,7 +465,7 @@ CREATE TABLE SalesReturn_Body (
 )
 GO
 
--- PRODUCT_INFO.5.vb, CrystalReport.vb (generic prefix); views Product_Analysis, StockLedger
+-- PRODUCT_INFO.Editing.vb, CrystalReport.vb (generic prefix); views Product_Analysis, StockLedger
 CREATE TABLE Purchase_Body (
     VNo nvarchar(50),
     Product int,
@@ -487,7 +487,7 @@ CREATE TABLE Purchase_Body (
 )
 GO
 
--- PRODUCT_INFO.5.vb, CrystalReport.vb (generic prefix); views Product_Analysis, StockLedger
+-- PRODUCT_INFO.Editing.vb, CrystalReport.vb (generic prefix); views Product_Analysis, StockLedger
 CREATE TABLE PurchaseReturn_Body (
     VNo nvarchar(50),
     Product int,
@@ -509,7 +509,7 @@ CREATE TABLE PurchaseReturn_Body (
 )
 GO
 
--- MASTER_OP_STOCK.vb (every column of its INSERT; ID read back), PRODUCT_INFO.5.vb,
+-- MASTER_OP_STOCK.vb (every column of its INSERT; ID read back), PRODUCT_INFO.Editing.vb,
 -- CrystalReport.vb (generic prefix); views Product_Analysis, StockLedger.
 -- MASTER_OP_STOCK writes NetAmount into Inclrate and PurchaseRate into Remarks2 and SPInclrate,
 -- and '' into Weightscale; the types follow what it writes.
@@ -556,7 +556,7 @@ CREATE TABLE OPENINGSTOCK_Body (
 )
 GO
 
--- MASTER_BILLCLEAR.3.vb (count of uncleared damage returns per party), frmDAMAGECLEAR.vb (list, clear)
+-- MASTER_BILLCLEAR.Entry.vb (count of uncleared damage returns per party), frmDAMAGECLEAR.vb (list, clear)
 CREATE TABLE Damaged_Header (
     VNo nvarchar(50),
     Account int,
@@ -566,7 +566,7 @@ CREATE TABLE Damaged_Header (
 )
 GO
 
--- MASTER_BILLCLEAR.3.vb (save/delete/search of a bill-clearing voucher)
+-- MASTER_BILLCLEAR.Entry.vb (save/delete/search of a bill-clearing voucher)
 CREATE TABLE Cash_Header (
     VNo nvarchar(50),
     Date datetime,
@@ -581,7 +581,7 @@ CREATE TABLE Cash_Header (
 )
 GO
 
--- MASTER_BILLCLEAR.3/.4.vb, MASTER_TRANS_ANALYSIS.vb, MASTER_SUB_TRANS_ANALYSIS.vb; view Balancevoucher
+-- MASTER_BILLCLEAR.Entry.vb, MASTER_BILLCLEAR.Grid.vb, MASTER_TRANS_ANALYSIS.vb, MASTER_SUB_TRANS_ANALYSIS.vb; view Balancevoucher
 -- Bill clearing writes one row per bill: Comment3 = the bill's Mode; DEBIT rows have
 -- Account = party, Contra = cash/bank; CREDIT rows the other way round.
 CREATE TABLE Cash_Body (
@@ -640,7 +640,7 @@ GO
 -- Menu, report designer, grid layouts
 -- ===================================================================================
 
--- MANAGE_REPORT.vb (tree, copy, delete, export, import), GENERATE_REPORT.5.vb (export spec)
+-- MANAGE_REPORT.vb (tree, copy, delete, export, import), GENERATE_REPORT.PrintSettings.vb (export spec)
 -- REPORTID is a "_"-separated path (M2_3_14, M10_8_1); every id must contain "_".
 CREATE TABLE Menu_Settings (
     ID int IDENTITY(1,1) PRIMARY KEY,
@@ -652,7 +652,7 @@ CREATE TABLE Menu_Settings (
 )
 GO
 
--- GENERATE_REPORT.2/.4/.5.vb, MANAGE_REPORT.vb, MAINFORM.3.vb (MANUALQUERY)
+-- GENERATE_REPORT.QueryGeneration.vb, GENERATE_REPORT.ConditionsAndDialog.vb, GENERATE_REPORT.PrintSettings.vb, MANAGE_REPORT.vb, MAINFORM.ReportMenu.vb (MANUALQUERY)
 -- Stored SQL and free text have ' replaced by the letter U+0986; written as N'' literals.
 CREATE TABLE Report_ConfigQuery (
     REPORTID nvarchar(200),
@@ -669,7 +669,7 @@ CREATE TABLE Report_ConfigQuery (
 )
 GO
 
--- GENERATE_REPORT.2/.3/.4.vb, MANAGE_REPORT.vb: one row per report column.
+-- GENERATE_REPORT.QueryGeneration.vb, GENERATE_REPORT.Columns.vb, GENERATE_REPORT.ConditionsAndDialog.vb, MANAGE_REPORT.vb: one row per report column.
 -- LOADDATA and DATA_LOAD read the text columns without DBNull checks, and MANAGE_REPORT's copy
 -- leaves SpecialField and RemoveChar out, hence the defaults.
 CREATE TABLE Report_ConfigReport (
@@ -719,7 +719,7 @@ CREATE TABLE Report_ConfigReport (
 )
 GO
 
--- GENERATE_REPORT.5.vb, MANAGE_REPORT.vb: header/footer lines of a report.
+-- GENERATE_REPORT.PrintSettings.vb, MANAGE_REPORT.vb: header/footer lines of a report.
 -- PForecolor/PBackcolor are ARGB integers read with CInt; MANAGE_REPORT's copy leaves them out.
 CREATE TABLE Report_ConfigPrint (
     ID int IDENTITY(1,1) PRIMARY KEY,
@@ -784,8 +784,8 @@ CREATE TABLE Report_Ledger (
 )
 GO
 
--- MASTER_BILLCLEAR.3/.4.vb (CASH, BANK, DEBITNOTE_BILLS, CREDITNOTE_BILLS), GENERATE_REPORT.5.vb
--- (PRINTGRID), PRODUCT_INFO.7.vb, PRODUCT_INFO_II.4.vb (MASTER_PRODUCT_UNIT), master_bulk_product.vb
+-- MASTER_BILLCLEAR.Entry.vb, MASTER_BILLCLEAR.Grid.vb (CASH, BANK, DEBITNOTE_BILLS, CREDITNOTE_BILLS), GENERATE_REPORT.PrintSettings.vb
+-- (PRINTGRID), PRODUCT_INFO.Template.vb, PRODUCT_INFO_II.Units.vb (MASTER_PRODUCT_UNIT), master_bulk_product.vb
 -- (BULK PRODUCT), MASTER_BULK_UNIT_RATE.vb, MASTER_PRICELIST.vb (BULK_PRODUCT_UNIT).
 -- Most grids hide every column first and show only the ones listed here.
 CREATE TABLE GridAdjustment (
@@ -802,7 +802,7 @@ GO
 -- Views (objects the code only reads)
 -- ===================================================================================
 
--- MASTER_BILLCLEAR.2/.3.vb: open bills per party. One row per bill (the amount to settle and what
+-- MASTER_BILLCLEAR.Summary.vb, MASTER_BILLCLEAR.Entry.vb: open bills per party. One row per bill (the amount to settle and what
 -- was paid on the bill itself) and one row per bill-clearing line (Cash_Body.TowardsVNo), summed by
 -- Mode+VNo. Mode is the side the settlement posts to the party: settling a sales bill (or a
 -- purchase return) credits the party; settling a purchase bill (or a sales return) debits it. This
@@ -902,7 +902,7 @@ SELECT b.Product, h.Date,
 FROM PurchaseReturn_Body b INNER JOIN PurchaseReturn_Header h ON h.VNo=b.VNo
 GO
 
--- PRODUCT_INFO.6.vb, PRODUCT_INFO_II.4.vb: "Select Count(*) From StockLedger Where UNIT=<price-list
+-- PRODUCT_INFO.Units.vb, PRODUCT_INFO_II.Units.vb: "Select Count(*) From StockLedger Where UNIT=<price-list
 -- id>" decides whether a product unit has been used. Read-only, so a view of the units used by
 -- the voucher bodies.
 CREATE VIEW StockLedger AS

@@ -1,4 +1,4 @@
--- Reports of the kinds seed.sql has none of (issue 10): a Ledger report (LOAD_REPORT runs the
+-- Reports of the kinds seed.sql has none of: a Ledger report (LOAD_REPORT runs the
 -- command part of LedgerQUERY, then shows the rows of its query part), a GUIReport (printed by
 -- General_Class.Set_Print_GUIReportInfo with its Report_ConfigPrint lines) and a CUIReport (the text
 -- page of DOS_PREVIEW). # stands for a quote in these queries; #fromdate#, #todate# and #textname1#

@@ -1,4 +1,4 @@
--- seed.8.sql (issue 8): second batches of sugar and rice, priced at a 35% margin (the 30-39.9999 band of
+-- seed.marginbatches.sql: second batches of sugar and rice, priced at a 35% margin (the 30-39.9999 band of
 -- frmDiscountsettings, which no other batch is in) and numbered in later ID blocks of "Update Stock Value".
 SET IDENTITY_INSERT Master_BatchList ON
 INSERT INTO Master_BatchList (ID, BatchNo, Product, BDescription, Package, Size, PurchaseRate, SalesRate, Discount, Quantity, Openingstock, Comment3) VALUES

@@ -129,7 +129,7 @@ Public Class AGSForm
     End Sub
     Private Sub BTN_Connection_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BTN_Connection.Click
         If PASSWORDFORM.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            If PASSWORDFORM.TextBox1.Text.ToLower = "your-connection-password" Then
+            If PASSWORDFORM.TextBox1.Text = My.Settings.ConnectionPassword Then
                 Using CONNECTION_CHECK As New Connection()
                     If CONNECTION_CHECK.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     End If

@@ -16,7 +16,7 @@ Public Class MANAGE_REPORT
     Private Sub BTN_DELETE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_DELETE.Click
         Dim Mstatus As Boolean
         If PASSWORDFORM.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            If PASSWORDFORM.TextBox1.Text = "1234" Then
+            If PASSWORDFORM.TextBox1.Text = My.Settings.ReportDeletePassword Then
                 ' REPORTID is the last selected node, and DELETE is enabled only on leaves. The
                 ' tree is not reloaded here; LOAD refreshes it.
                 Mstatus = DeleteReport(REPORTID)

@@ -7,6 +7,14 @@ Public Class SettingsWindowsTests
         Shell.MainWindow()
         Try
             Shell.Post(Sub() Shell.Click(Shell.Home().BTN_Connection))
+            Dim wrongCase = Shell.WaitFor(Of gartaza.PASSWORDFORM)()
+            Shell.Run(Sub()
+                          wrongCase.TextBox1.Text = "YOUR-CONNECTION-PASSWORD"
+                          wrongCase.DialogResult = DialogResult.OK
+                      End Sub)
+            Thread.Sleep(500)
+            Assert.Equal("Wrong Password!", Shell.LastMessage())
+            Shell.Post(Sub() Shell.Click(Shell.Home().BTN_Connection))
             Dim gate = Shell.WaitFor(Of gartaza.PASSWORDFORM)()
             Shell.Run(Sub()
                           gate.TextBox1.Text = "your-connection-password"

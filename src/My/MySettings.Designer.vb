@@ -273,5 +273,25 @@ Namespace My
                 Return CType(Me("SmsGateway"),String)
             End Get
         End Property
+
+        '''<summary>Password that AGSFORM asks before it opens the connection settings.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("your-connection-password")>  _
+        Public ReadOnly Property ConnectionPassword() As String
+            Get
+                Return CType(Me("ConnectionPassword"),String)
+            End Get
+        End Property
+
+        '''<summary>Password that MANAGE_REPORT asks before it deletes a report.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("1234")>  _
+        Public ReadOnly Property ReportDeletePassword() As String
+            Get
+                Return CType(Me("ReportDeletePassword"),String)
+            End Get
+        End Property
     End Class
 End Namespace

@@ -171,7 +171,7 @@ Public Class CUI_Line_Propery
         End Set
     End Property
 
-    <TypeConverter(GetType(ClsPrintOnPage))> _
+    <TypeConverter(GetType(StringConverter))> _
     <CategoryAttribute("08.Total Field Width")> _
     Public Property L16_LineWidth() As String
         Get

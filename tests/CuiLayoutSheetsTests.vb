@@ -74,5 +74,6 @@ Public Class CuiLayoutSheetsTests
         line.L15_Size = New Size(77, 1)
         Assert.Equal(New Size(76, 1), gartaza.CUI_Voucher._LSize)
         Assert.Equal({"None", "Single", "Double", "Dash"}, ComponentModel.TypeDescriptor.GetProperties(line)("L13_Borderstyle").Converter.GetStandardValues().Cast(Of String).ToArray)
+        Assert.False(ComponentModel.TypeDescriptor.GetProperties(line)("L16_LineWidth").Converter.GetStandardValuesSupported())
     End Sub
 End Class

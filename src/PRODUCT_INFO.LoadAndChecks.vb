@@ -141,14 +141,14 @@ Partial Public Class PRODUCT_INFO
             Me.NameTxt.Focus()
             Return False
         End If
-        If MAINFORM.GENERAL_OPTIONS_1.Item("NOTDUPLICATEBARCODE") = 1 Then
+        If MAINFORM.GENERAL_OPTIONS_1.Item("NOTDUPLICATESHORTNAME") = 1 Then
             If SingleInteger("SELECT COUNT(*) FROM MASTER_PRODUCT WHERE ID<>'" & Replace(IDTxt.Text, "'", "''") & "' AND ShortName='" & Replace(ShortNameTxt.Text, "'", "''") & "'") > 0 Then
                 MsgBox("Already Exist,Change ShortName", MsgBoxStyle.Exclamation)
                 Return False
             End If
         End If
 
-        If MAINFORM.GENERAL_OPTIONS_1.Item("NOTDUPLICATESHORTNAME") = 1 Then
+        If MAINFORM.GENERAL_OPTIONS_1.Item("NOTDUPLICATEBARCODE") = 1 Then
             If BarcodeTxt.Text <> "" Then
                 If SingleInteger("SELECT COUNT(*) FROM MASTER_PRODUCT WHERE ID<>'" & Replace(IDTxt.Text, "'", "''") & "' AND BarCode='" & Replace(BarcodeTxt.Text, "'", "''") & "'") > 0 Then
                     MsgBox("Already Exist,Change BarCode", MsgBoxStyle.Exclamation)

@@ -66,8 +66,12 @@ Public Class MANAGE_REPORT
                     ' SPFNode.Length - 2 is the number of levels the parent sits below its root.
                     ' For "A_B_C" it is 1, so the parent is the root "A_B". Each branch walks down
                     ' by Name through every longer prefix, so the first two segments must form a
-                    ' root node.
-                    If SPFNode.Length - 2 = 1 Then
+                    ' root node. A parent placed higher than its ID says, because an ID above it is
+                    ' hidden, is found by name instead.
+                    Dim PARENT As TreeNode = TreeView1.Nodes.Find(PFNODE, True).FirstOrDefault
+                    If PARENT IsNot Nothing AndAlso PARENT.Level < SPFNode.Length - 3 Then
+                        PARENT.Nodes.Add(NOde)
+                    ElseIf SPFNode.Length - 2 = 1 Then
                         TreeView1.Nodes.Item(PFNODE).Nodes.Add(NOde)
                     ElseIf SPFNode.Length - 2 = 2 Then
                         TreeView1.Nodes.Item(SPFNode(0) & "_" & SPFNode(1)).Nodes.Item(PFNODE).Nodes.Add(NOde)
@@ -371,7 +375,7 @@ ErrHand:
     End Sub
     Dim Cur_ReportID As String = ""
     ''' <summary>
-    ''' Builds one INSERT per row, with every value as a quoted string. REPORTID becomes
+    ''' Builds one INSERT per row, with every value but NULL as a quoted string. REPORTID becomes
     ''' "#reportid#" in every table, and HEADERTEXT becomes "#reportname#" only in Menu_Settings.
     ''' </summary>
     Function GetQuery(ByVal Table As DataTable) As String
@@ -382,8 +386,8 @@ ErrHand:
             For M As Integer = 0 To Table.Columns.Count - 1
                 Dim FN As String = Table.Columns(M).ColumnName
                 FIELD += "," & QuoteName(FN)
-                ' A DBNull cell cannot convert to String and throws here, so every cell present in
-                ' the table must hold a value.
+                ' A cell left out of its row in the file (NULL when exported) is inserted as NULL.
+                If IsDBNull(Table.Rows(L).Item(M)) Then VALUE += ",NULL" : Continue For
                 Dim Val As String = Table.Rows(L).Item(M)
                 If FN.ToLower = "reportid" Then
                     Cur_ReportID = Val

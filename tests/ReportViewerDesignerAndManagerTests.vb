@@ -172,8 +172,12 @@ Public Class ReportViewerDesignerAndManagerTests
     Public Sub ManagerCopiesExportsImportsAndDeletesReportsKeepingTheirQuotes()
         Dim main = Shell.MainWindow()
         Shell.Login("LOCAL", "admin", "admin")
+        Dim hidden = "INSERT INTO Menu_Settings (REPORTID,REPORTNAME,HEADERTEXT,CLICK,VISIBLITY) VALUES ('M90_1','T','T','MENUCLICK',0),('M90_1_1','T','T','MENUCLICK',1),('M90_1_1_1','T','T','MENUCLICK',1)"
+        Shell.Run(Sub() gartaza.Cmd_Execute(hidden))
         Shell.Run(Sub() main.MAIN_MENU_CLICK(New ToolStripMenuItem With {.Name = "M2_5_7"}, EventArgs.Empty))
         Dim manager = Shell.WaitFor(Of gartaza.MANAGE_REPORT)()
+        Assert.Equal("M90_1_1", Shell.Run(Function() manager.TreeView1.Nodes.Find("M90_1_1_1", True).Single.Parent.Name))
+        Shell.Run(Sub() gartaza.Cmd_Execute("DELETE FROM Menu_Settings WHERE REPORTID LIKE 'M90%'"))
         Pick(manager, "M10_8_3")
         Shell.Run(Sub() Shell.Click(manager.BTN_COPY))
         Shell.Post(Sub() Shell.Click(manager.BTN_PASTE))
@@ -186,6 +190,7 @@ Public Class ReportViewerDesignerAndManagerTests
 
         Dim file = IO.Path.GetTempFileName() & ".xml"
         Pick(manager, "M10_8_6")
+        Shell.Run(Sub() gartaza.Cmd_Execute("UPDATE Report_ConfigReport SET Prefix=NULL WHERE REPORTID='M10_8_6' AND RNo=1"))
         Shell.Post(Sub() Shell.Click(manager.BTN_EXPORT))
         Shell.ChooseFile(file)
         Thread.Sleep(500)
@@ -197,6 +202,7 @@ Public Class ReportViewerDesignerAndManagerTests
         Assert.Equal("Report Created Sucessfully", Shell.LastMessage())
         Assert.Contains(ChrW(&H986) & "Total" & ChrW(&H986), Query("M10_8_7"))
         Assert.Equal(Query("M10_8_3"), Query("M10_8_7"))
+        Assert.Equal(1, Shell.Run(Function() gartaza.SingleInteger("SELECT COUNT(*) FROM Report_ConfigReport WHERE REPORTID='M10_8_7' AND Prefix IS NULL")))
         Shell.Run(Sub() Shell.Click(manager.BTN_LOAD))
 
         For Each password In {"4321", "1234"}

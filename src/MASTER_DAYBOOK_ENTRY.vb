@@ -247,16 +247,20 @@ Public Class MASTER_DAYBOOK_ENTRY
             Return False
         Else
             ' Saving replaces the whole day: every row for the date is deleted, then the grid is
-            ' re-inserted. The date is written as MM/dd/yyyy.
+            ' re-inserted, in one transaction that a failed insert rolls back. The date is written
+            ' as MM/dd/yyyy.
+            cmd_Execute("BEGIN TRANSACTION")
             cmd_Execute("delete from Daybook_Entry where date='" & Format((TDate.Value), "MM/dd/yyyy") & "'")
             For i = 0 To DGV.Rows.Count - 2
                 ' SNo follows grid order, and Loaddata sorts by SNo, so the row order is kept on
                 ' reload.
                 aa = cmd_Execute("Insert Into Daybook_Entry(SNo,Date,Debitaccount,Creditaccount,Amount,Narrations)" & _
                                  "Values('" & i + 1 & "','" & Format((TDate.Value), "MM/dd/yyyy") & "','" & Val(DGV.Rows(i).Cells("debitaccount").Tag) & "','" & Val(DGV.Rows(i).Cells("Creditaccount").Tag) & "','" & Val(DGV.Rows(i).Cells("Amount").Value) & "','" & Replace(DGV.Rows(i).Cells("Narrations").Value & "", "'", "''") & "')")
+                If aa = False Then Exit For
             Next
-            ' The result reflects only the last insert. With no rows it is False, so the caller
-            ' does not reload.
+            cmd_Execute(If(aa OrElse DGV.Rows.Count < 2, "COMMIT TRANSACTION", "ROLLBACK TRANSACTION"))
+            ' The result is False when an insert failed. With no rows it is also False, so the
+            ' caller does not reload.
             If aa = True Then
                 Return True
             Else

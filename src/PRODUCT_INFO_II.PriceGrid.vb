@@ -57,12 +57,17 @@ Partial Public Class PRODUCT_INFO_II
             FINDDGVTOTAL(e.RowIndex, "Margin")
 
         ElseIf DGV.Columns(e.ColumnIndex).Name = "DISCOUNTRATE" Then
+            If IsDBNull(DGV.Rows(e.RowIndex).Cells("SALESRATE").Value) Then Exit Sub
             Dim SALESRATE As Decimal = CDec(DGV.Rows(e.RowIndex).Cells("SALESRATE").Value)
             Dim DISCOUNTRATE As Decimal = CDec(DGV.Rows(e.RowIndex).Cells("DISCOUNTRATE").Value)
             ' For example, a sales rate of 500 at 10 percent gives a discount of 50.
             Dim DISCOUNTAMOUNT As Decimal = SALESRATE * (DISCOUNTRATE / 100)
             DGV.Rows(e.RowIndex).Cells("DISCOUNTAMOUNT").Value = DISCOUNTAMOUNT
         ElseIf DGV.Columns(e.ColumnIndex).Name = "DISCOUNTAMOUNT" Then
+            If IsDBNull(DGV.Rows(e.RowIndex).Cells("SALESRATE").Value) Then Exit Sub
+            ' A zero sales rate ends here before the division, so the discount rate keeps its old
+            ' value.
+            If DGV.Rows(e.RowIndex).Cells("SALESRATE").Value = 0 Then Exit Sub
             Dim SALESRATE As Decimal = CDec(DGV.Rows(e.RowIndex).Cells("SALESRATE").Value)
             Dim DISCOUNTAMOUNT As Decimal = CDec(DGV.Rows(e.RowIndex).Cells("DISCOUNTAMOUNT").Value)
             Dim DISCOUNTRATE As Decimal = 100 * (DISCOUNTAMOUNT / SALESRATE)

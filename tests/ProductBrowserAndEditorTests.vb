@@ -170,6 +170,9 @@ Public Class ProductBrowserAndEditorTests
         Assert.Equal("20", row("DISCOUNTRATE"))
         Shell.Run(Sub() Type(p.DGV, 0, "PURCHASERATE", "200"))
         Assert.Equal("250 250 100", row("SALESRATE MRPRATE MARGINAMOUNT"))
+        Shell.Run(Sub() Type(p.DGV, 0, "SALESRATE", "0"))
+        Shell.Run(Sub() Type(p.DGV, 0, "DISCOUNTAMOUNT", "5"))
+        Assert.Equal("20", row("DISCOUNTRATE"))
         Shell.Run(Sub() p.Close())
     End Sub
 

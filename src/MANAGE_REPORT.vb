@@ -348,9 +348,10 @@ ErrHand:
             ElseIf New_Reporttype = "Coordinate" Then
                 NewReportID = Co_Last_ID(ReportID)
             ElseIf New_Reporttype = "Replace" Then
-                ' Replace deletes the existing report first. If a later insert fails, the
-                ' DeleteReport below removes the partial import, and the old report stays gone.
+                ' Replace deletes the existing report first, in a transaction: if a later insert
+                ' fails, it is rolled back below and the old report stays.
                 NewReportID = ReportID
+                Cmd_Execute("BEGIN TRANSACTION")
                 DeleteReport(ReportID)
             End If
             If New_Reporttype = "SubOridianate" Or New_Reporttype = "Coordinate" Or New_Reporttype = "Replace" Then
@@ -367,6 +368,7 @@ ErrHand:
                         Exit For
                     End If
                 Next
+                If New_Reporttype = "Replace" Then Cmd_Execute(If(Status, "COMMIT TRANSACTION", "ROLLBACK TRANSACTION"))
                 If Status = True Then
                     MsgBox("Report Created Sucessfully")
                 End If

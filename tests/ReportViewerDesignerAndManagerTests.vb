@@ -205,6 +205,20 @@ Public Class ReportViewerDesignerAndManagerTests
         Assert.Equal(1, Shell.Run(Function() gartaza.SingleInteger("SELECT COUNT(*) FROM Report_ConfigReport WHERE REPORTID='M10_8_7' AND Prefix IS NULL")))
         Shell.Run(Sub() Shell.Click(manager.BTN_LOAD))
 
+        Dim newer = IO.Path.GetTempFileName() & ".xml"
+        IO.File.WriteAllText(newer, IO.File.ReadAllText(file).Replace("REPORTNAME>", "REPORTTITLE>"))
+        Pick(manager, "M10_8_7")
+        Shell.Post(Sub() Shell.Click(manager.BTN_IMPORT))
+        Shell.ChooseFile(newer)
+        Dim d = Shell.WaitFor(Of gartaza.MANGAREPORT_DIALOG)()
+        Shell.Run(Sub()
+                      d.ReportName.Text = "SALES REPLACED"
+                      d.RReplace.Checked = True
+                      d.OK_Button.PerformClick()
+                  End Sub)
+        Thread.Sleep(500)
+        Assert.Equal(Query("M10_8_3"), Query("M10_8_7"))
+
         For Each password In {"4321", "1234"}
             Pick(manager, "M10_8_7")
             Shell.Post(Sub() Shell.Click(manager.BTN_DELETE))

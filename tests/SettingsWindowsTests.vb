@@ -6,20 +6,18 @@ Public Class SettingsWindowsTests
         Dim local = shipped.Split("~"c)(0).Split(","c)
         Shell.MainWindow()
         Try
-            Shell.Post(Sub() Shell.Click(Shell.Home().BTN_Connection))
-            Dim wrongCase = Shell.WaitFor(Of gartaza.PASSWORDFORM)()
-            Shell.Run(Sub()
-                          wrongCase.TextBox1.Text = "YOUR-CONNECTION-PASSWORD"
-                          wrongCase.DialogResult = DialogResult.OK
-                      End Sub)
+            Dim openWith = Sub(password As String)
+                               Shell.Post(Sub() Shell.Click(Shell.Home().BTN_Connection))
+                               Dim gate = Shell.WaitFor(Of gartaza.PASSWORDFORM)()
+                               Shell.Run(Sub()
+                                             gate.TextBox1.Text = password
+                                             gate.DialogResult = DialogResult.OK
+                                         End Sub)
+                           End Sub
+            openWith("YOUR-CONNECTION-PASSWORD")
             Thread.Sleep(500)
             Assert.Equal("Wrong Password!", Shell.LastMessage())
-            Shell.Post(Sub() Shell.Click(Shell.Home().BTN_Connection))
-            Dim gate = Shell.WaitFor(Of gartaza.PASSWORDFORM)()
-            Shell.Run(Sub()
-                          gate.TextBox1.Text = "your-connection-password"
-                          gate.DialogResult = DialogResult.OK
-                      End Sub)
+            openWith("your-connection-password")
             Dim win = Shell.WaitFor(Of gartaza.Connection)()
             Dim row = Shell.Run(Function() win.DGV.Rows.Add("LOCAL", local(1), local(2), local(3), local(4), local(5), local(6)))
             Shell.Run(Sub() win.OK_Button.PerformClick())
